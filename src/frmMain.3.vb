@@ -1,0 +1,13 @@
+Imports NETXP.Controls
+Imports NETXP.Controls.Bars
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+
+#End Region
+
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuFile_SecurityOptions As NETXP.Controls.Bars.CommandBarLabelItem
+    Friend WithEvents mnuCust_CustInfo As NETXP.Controls.Bars.CommandBarLabelItem
+    Friend WithEvents mnuCust_Contracts As NETXP.Controls.Bars.CommandBarLabelItem
+    Friend WithEvents TopcomSept4 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents TopcomSep7 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents TopcmdSep7 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents cmdNewRentalItem As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents cmdWinCalc As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuView_TopToolBar As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents TopcmdSep8 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents cmdExporttoExcel As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_CrossCatPromo_HalfPrice As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCrossCatPromo_HalpPrice_Edit As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCrossCatPromo_HalpPrice_New As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuRentals_ChangeRefNo As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTrans_SwopRentedItem As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents statusbar As NETXP.Controls.Bars.StatusBar
+    Friend WithEvents cmdLockVJ As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuFile_LockVJ As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuRentals_RentalType As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCust_AdjustBalance As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuLogOut As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents dockingManagerExtender1 As NETXP.Controls.Docking.DockingManagerExtender
+    Friend WithEvents mnuTools_CreateUser As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_Users As NETXP.Controls.Bars.CommandBarLabelItem
+    Friend WithEvents mnuTools_ViewEditUsers As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTrans_NewCustReturn As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTrans_VoidRentalTrans As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCust_PayFines As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuReportManager As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents cmdReportManager As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuView_ShowLoggedOnUser As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents pnlSysUser As System.Windows.Forms.Panel
+    Friend WithEvents mnuRentals_ManageGenres As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents mnuRentals_TagLookup As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCust_AddRemoveTypes As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_CustTypeDiscounts As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCustTypeDisc_New As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuCustTypeDisc_Edit As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_Sep1 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents mnuTools_ErrorViewer As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_LabelMaker As NETXP.Controls.Bars.CommandBarButtonItem
+    Friend WithEvents mnuTools_Sep2 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents mnuHelp_Sep1 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents mnuHelp_Sep2 As NETXP.Controls.Bars.CommandBarSeparatorItem
+    Friend WithEvents mnuHelp_EULA As NETXP.Controls.Bars.CommandBarButtonItem
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmUsers_EditUserInfo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tabProducts As System.Windows.Forms.TabPage
+    Friend WithEvents BlendPanel9 As VbPowerPack.BlendPanel
+    Friend WithEvents chbAddSuppliers As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbViewEditSuppliers As NETXP.Controls.XPCheckBox
+    Friend WithEvents ImgVJUser As NETXP.Components.ImageStore
+    Friend WithEvents chbManageProductTypes As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbAddProducts As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbViewEditProducts As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbAdjustStockLevels As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbReceiveStock As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbNewCustWhishlist As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbEditCustWhishlist As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbPrintReceipts As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbNewSale As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbVoidSale As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbPrintBClbls As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbVjErrViewer As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbRegFingerprint As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbSendSMS As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbReadSMS As NETXP.Controls.XPCheckBox
+    Friend WithEvents chbCreateSMSTemplates As NETXP.Controls.XPCheckBox
+    Friend WithEvents ctxtmnu_General As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Customers As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Rentals As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Products As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Trans As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Tools As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_DB As System.Windows.Forms.ContextMenu
+    Friend WithEvents ctxtmnu_Reports As System.Windows.Forms.ContextMenu
+    Friend WithEvents mnuGen_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuGen_UnSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCust_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuCust_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuRentals_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuRentals_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuProd_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuProd_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTrans_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTrans_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTools_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuTools_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDB_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuDB_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReports_SelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents mnuReports_unSelectAll As System.Windows.Forms.MenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+End Class
