@@ -11,7 +11,7 @@ Imports Video_Junky_2006.SubMain
 Imports NsoftwareSMS
 Imports System.IO
 
-Partial Friend Class frmMain
+Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "MENU SUBROUTINES - PRODUCT"

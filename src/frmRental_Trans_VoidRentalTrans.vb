@@ -174,7 +174,7 @@ Public Class frmRental_Trans_VoidRentalTrans
                     ' The day count depends on lblRentedDTE already holding the rented date, so
                     ' the transaction labels must be filled before this is called. For example,
                     ' rented 01/03 and due 04/03 gives 3 days.
-                    lstviewRentals.Items(c).SubItems.Add(DateDiff(DateInterval.Day, lblRentedDTE.Text, objVJDataSet.Tables(0).Rows(c).Item("RENTL_DUE_DTE")))
+                    lstviewRentals.Items(c).SubItems.Add(DateDiff(DateInterval.Day, CDate(lblRentedDTE.Text), CDate(objVJDataSet.Tables(0).Rows(c).Item("RENTL_DUE_DTE"))))
                     ' The unit price is derived from the line price and the day count just written
                     ' to sub-item 3. For example, 30.00 over 3 days shows 10.00.
                     lstviewRentals.Items(c).SubItems.Add(FormatCurrency((objVJDataSet.Tables(0).Rows(c).Item("RENTL_PRICE") / CInt(lstviewRentals.Items(c).SubItems.Item(3).Text)), 2))

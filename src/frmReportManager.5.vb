@@ -35,7 +35,7 @@ Partial Public Class frmReportManager
         ' This one adapter also runs the second query below, after its CommandText is swapped, so
         ' the store info fill must happen before the swap. Fill opens VJDBConn itself if it is
         ' closed and leaves it in the state it found it.
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -80,7 +80,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_RentalItems.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -123,7 +123,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_RentalItems.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -163,7 +163,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_OutRentals.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -203,7 +203,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_OutRentals.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -243,7 +243,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_OutRentals.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 
@@ -290,7 +290,7 @@ Partial Public Class frmReportManager
         DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
         DS_AllVideoJunky1.vw_Reservations_All.Clear()
         queryString = "SELECT * FROM VJ_STORE_INFO"
-        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, Video_Junky_Globals.SubMain.VJDBConn)
+        Dim daStoreInfo As New OleDb.OleDbDataAdapter(queryString, VJDBConn)
         daStoreInfo.Fill(DS_AllVideoJunky1.VJ_STORE_INFO)
         pgbar1.Value = 30
 

@@ -8,40 +8,9 @@ Imports CrystalDecisions.ReportSource
 Imports VB = Microsoft.VisualBasic
 Imports System.Drawing.Printing
 
-Namespace Global.DravaRio_2006
 Partial Public Class frmRental_Trans_NewRentout
     Inherits System.Windows.Forms.Form
 
-    Friend CustRef As Integer
-    Private PaymentType As String
-    Private LineNo As Integer
-    Private tempval As Double
-
-    Friend WithEvents lblName As System.Windows.Forms.Label
-    Friend WithEvents lblSurname As System.Windows.Forms.Label
-    Friend WithEvents lblIDNumber As System.Windows.Forms.Label
-    Friend WithEvents lblCellNumber As System.Windows.Forms.Label
-    Friend WithEvents picCustPhoto As System.Windows.Forms.PictureBox
-    Friend WithEvents imgList_Icons As System.Windows.Forms.ImageList
-    Friend WithEvents tbxTender As System.Windows.Forms.TextBox
-    Friend WithEvents tbxTagNo As System.Windows.Forms.TextBox
-    Friend WithEvents rdoCash As System.Windows.Forms.RadioButton
-    Friend WithEvents rdoContract As System.Windows.Forms.RadioButton
-    Friend WithEvents lstviewRentals As System.Windows.Forms.ListView
-    Friend WithEvents grpPaymentType As NETXP.Controls.XPGroupBox
-    Friend WithEvents dtpReturnDate As System.Windows.Forms.DateTimePicker
-    Friend WithEvents lblRentalDays As System.Windows.Forms.Label
-    Friend WithEvents lblNewBal As System.Windows.Forms.Label
-    Friend WithEvents tbxNewBal As System.Windows.Forms.Label
-    Friend WithEvents grpTender As NETXP.Controls.XPGroupBox
-    Friend WithEvents lblContractCust As System.Windows.Forms.Label
-    Friend WithEvents tbxPrice As System.Windows.Forms.TextBox
-    Friend WithEvents printDoc_ViewFines As System.Drawing.Printing.PrintDocument
-    Friend WithEvents imgCust As System.Windows.Forms.ImageList
-    Friend WithEvents cmdViewAuthRenters As VbPowerPack.ImageButton
-    Friend WithEvents ImgViewAuthRenters As NETXP.Components.ImageStore
-    Friend WithEvents ImgCloseAuthRenters As NETXP.Components.ImageStore
-    Friend WithEvents lblAddress As System.Windows.Forms.Label
 
     Private Sub tbxTender_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbxTender.Validating
         ' Empty text passes with no message. Non-numeric text pulls focus back and shows a
@@ -442,4 +411,3 @@ Partial Public Class frmRental_Trans_NewRentout
     End Sub
 
 End Class
-End Namespace
