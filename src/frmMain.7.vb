@@ -385,7 +385,7 @@ Partial Public Class frmMain
     Private Sub mnuRentals_ViewEditRentalItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRentals_ViewEditRentalItems.Click
         WaitCursor()
         Try
-            FindRentalItem = New frmFindRental_Item
+            FindRentalItem = New frmRentals_FindItem
             With FindRentalItem
                 .TransType = "EditRentalItem"
                 .MdiParent = MainForm

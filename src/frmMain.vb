@@ -232,7 +232,7 @@ Partial Public Class frmMain
     Private Options As frmOptions
     Private SearchCust As frmFindCustomer
     Private NewRentalItem As frmRentals_Add_Item
-    Private FindRentalItem As frmFindRental_Item
+    Private FindRentalItem As frmRentals_FindItem
     Private BackupDB As frmDB_Backup
 
 

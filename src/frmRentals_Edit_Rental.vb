@@ -108,7 +108,7 @@ Public Class frmRentals_Edit_Rental
     End Sub
 
     Private Sub cmdRemoveActor_Click( _
-            ByVal sender As System.Object, ByVal e As System.EventArgs)
+            ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRemoveActor.Click
 
         WaitCursor()
         Try
@@ -126,7 +126,7 @@ Public Class frmRentals_Edit_Rental
     End Sub
 
     Private Sub cmdAddActor_Click( _
-            ByVal sender As System.Object, ByVal e As System.EventArgs)
+            ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAddActor.Click
 
         WaitCursor()
         If tbxActor.Text <> "" Then

@@ -296,6 +296,16 @@ Public Class frmRentals_FindItem
                             End If
                         End If
                     End With
+                Case "EditRentalItem"
+                    Dim EditRental As New frmRentals_Edit_Rental
+                    With EditRental
+                        .MdiParent = MainForm
+                        ' RENTL_ID is column 5, which only GetDistinctRentals fills.
+                        .Rentl_ID = lstviewRentalItems.SelectedItems(0).SubItems(5).Text
+                        .GetCategories()
+                        .GetRentalItem(.Rentl_ID)
+                        .Show()
+                    End With
             End Select
         End If
     End Sub
@@ -498,7 +508,7 @@ Public Class frmRentals_FindItem
                         GetRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
                     Case "NewRentalTrans"
                         GetRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
-                    Case "AddWhishlistItem"
+                    Case "AddWhishlistItem", "EditRentalItem"
                         GetDistinctRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
                 End Select
             End If
@@ -532,7 +542,7 @@ Public Class frmRentals_FindItem
                         GetRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
                     Case "NewRentalTrans"
                         GetRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
-                    Case "AddWhishlistItem"
+                    Case "AddWhishlistItem", "EditRentalItem"
                         GetDistinctRentals(tbxSearchValue.Text, cmbSearchType.Text, cmbSearchBy.Text)
                 End Select
             End If

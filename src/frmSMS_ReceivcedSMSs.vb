@@ -79,6 +79,21 @@ Partial Public Class frmSMS_ReceivcedSMSs
 
 #End Region
 
+#Region "Read SMS From SIM"
+
+    Private Sub GetSMSsFromSim()
+        ' The overlay stays until the GSMReadComlpete handler reloads the list.
+        Me.pnlStatus.Visible = True
+        Me.lblStatus.Visible = True
+        SMSClass = New clsSMSing_Receive
+        SMSClass.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(3) & ";"
+        SMSClass.User = CurrUser
+        SendSMSThread = New Thread(AddressOf SMSClass.StartGSMRead)
+        SendSMSThread.Start()
+    End Sub
+
+#End Region
+
 #Region "Load SMS From DB"
 
     Private Sub LoadSMS_FROM_DB()

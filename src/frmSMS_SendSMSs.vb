@@ -166,6 +166,23 @@ Public Class frmSMS_SendSMSs
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSend.Click
         SendSMSs()
     End Sub
+    Private Sub SendSMSs()
+        SMSClass = New clsSMSing_Send
+        For Each itm As ListViewItem In lstView_SMSMsgboard.Items
+            SMSClass.lstView_SMSQueu.Items.Add(CType(itm.Clone, ListViewItem))
+        Next
+        SMSClass.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(3) & ";"
+        SMSClass.User = CurrUser
+        pgbarSending.Maximum = lstView_SMSMsgboard.Items.Count
+        pgbarSending.Visible = True
+        cmdSend.Enabled = False
+        cmdClose.Enabled = False
+        cmdStop.Enabled = True
+        SendSMSComplete = False
+        SendSMSStarted = True
+        SendSMSThread = New Thread(AddressOf SMSClass.SendSMSs)
+        SendSMSThread.Start()
+    End Sub
     Private Sub cmdStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdStop.Click
         ' The Send, Close and progress controls are restored by the ThreadAborted handler, not
         ' here.

@@ -1,0 +1,1 @@
+' Skeleton types, to be replaced by the real code.
