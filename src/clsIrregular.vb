@@ -8,7 +8,8 @@ Public Class clsIrregular
 
     Public Sub ScanBitmap(ByVal FileName As String)
         Dim x, y, StartX As Integer
-        ScannedBitmap = New Bitmap(FileName)
+        ' Read through a stream: the callers' paths use "\", which only managed file access maps on Mono.
+        ScannedBitmap = New Bitmap(IO.File.OpenRead(FileName))
         ScannedRegion = New Region(Rectangle.Empty)
         ' Each run of opaque pixels on a row is added as a one-pixel-high rectangle.
         For y = 0 To ScannedBitmap.Height - 1

@@ -59,6 +59,7 @@ Partial Class frmReportManager_DateRangeSelector
         'dtpFromDate
         '
         Me.dtpFromDate.Font = New System.Drawing.Font("Trebuchet MS", 8.25!)
+        Me.dtpFromDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtpFromDate.Location = New System.Drawing.Point(48, 26)
         Me.dtpFromDate.Name = "dtpFromDate"
         Me.dtpFromDate.Size = New System.Drawing.Size(128, 20)
@@ -75,6 +76,7 @@ Partial Class frmReportManager_DateRangeSelector
         'dtpToDate
         '
         Me.dtpToDate.Font = New System.Drawing.Font("Trebuchet MS", 8.25!)
+        Me.dtpToDate.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.dtpToDate.Location = New System.Drawing.Point(208, 26)
         Me.dtpToDate.Name = "dtpToDate"
         Me.dtpToDate.Size = New System.Drawing.Size(128, 20)

@@ -21,28 +21,21 @@ Namespace AxMSMask
             End Get
         End Property
 
-        Public Property SelStart() As Integer
-            Get
-                Return SelectionStart
-            End Get
+        Public WriteOnly Property SelStart() As Integer
             Set(ByVal value As Integer)
                 SelectionStart = value
             End Set
         End Property
 
-        Public Property SelLength() As Integer
-            Get
-                Return SelectionLength
-            End Get
+        Public WriteOnly Property SelLength() As Integer
             Set(ByVal value As Integer)
                 SelectionLength = value
             End Set
         End Property
 
-        Public Property SelText() As String
-            Get
-                Return SelectedText
-            End Get
+        ' Typed in through the mask over the selection, as the ActiveX control does (Mono's
+        ' MaskedTextBox.SelectedText leaves a masked box unchanged).
+        Public WriteOnly Property SelText() As String
             Set(ByVal value As String)
                 Dim p As ComponentModel.MaskedTextProvider = MaskedTextProvider
                 If p Is Nothing Then

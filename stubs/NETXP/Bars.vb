@@ -75,6 +75,7 @@ Namespace NETXP.Controls.Bars
             End Get
             Set(ByVal value As Boolean)
                 Part.Available = value
+                If Part.Owner IsNot Nothing Then Part.Owner.PerformLayout()
             End Set
         End Property
     End Class
@@ -105,6 +106,7 @@ Namespace NETXP.Controls.Bars
 
         Public Sub New()
             MyBase.New(New ToolStripMenuItem)
+            Part.Overflow = ToolStripItemOverflow.AsNeeded
             Items = New CommandBarItemCollection(Menu.DropDownItems)
         End Sub
 
@@ -305,7 +307,7 @@ Namespace NETXP.Controls.Bars
         Protected Overrides Sub OnDrawItem(ByVal e As StatusBarDrawItemEventArgs)
             Dim p As ProgressPanel = TryCast(e.Panel, ProgressPanel), r As Rectangle = e.Bounds
             If p Is Nothing Then
-                TextRenderer.DrawText(e.Graphics, e.Panel.Text, Font, r, ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                TextRenderer.DrawText(e.Graphics, e.Panel.Text, Font, r, ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.NoPrefix)
             ElseIf p.Maximum > p.Minimum Then
                 r.Width = r.Width * Math.Max(0, Math.Min(p.Value, p.Maximum) - p.Minimum) \ (p.Maximum - p.Minimum)
                 e.Graphics.FillRectangle(SystemBrushes.Highlight, r)

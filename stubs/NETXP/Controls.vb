@@ -179,7 +179,7 @@ Namespace NETXP.Controls
                             g.DrawRectangle(bp, r)
                         End Using
                     End If
-                    If i.ShowValueOnTop Then g.DrawString(i.Value.ToString, f, Brushes.Black, Math.Min(r.Right + 3, p.Right - 30), r.Top)
+                    If i.ShowValueOnTop Then g.DrawString(i.Value.ToString("0.##"), f, Brushes.Black, Math.Min(r.Right + 3, p.Right - 30), r.Top)
                 Next
             Else
                 Dim pts(n - 1) As PointF, sx, sy, sxy, sxx As Single, every As Integer = 1 + n * 70 \ p.Width
@@ -190,7 +190,7 @@ Namespace NETXP.Controls
                     sx += i.X : sy += i.Y : sxy += i.X * i.Y : sxx += i.X * i.X
                     g.FillEllipse(Brushes.Black, pts(k).X - 2, pts(k).Y - 2, 5, 5)
                     If k Mod every = 0 Then g.DrawString(i.AxisLabel, f, Brushes.Black, pts(k).X - 10, p.Bottom + 3)
-                    If i.ShowValueOnTop Then g.DrawString(i.Y.ToString, f, Brushes.Black, pts(k).X - 10, pts(k).Y - f.Height - 3)
+                    If i.ShowValueOnTop Then g.DrawString(i.Y.ToString("0.##"), f, Brushes.Black, pts(k).X - 10, pts(k).Y - f.Height - 3)
                 Next
                 Using lp As New Pen(If(LineColor.IsEmpty, GraphItems(0).BarColor, LineColor), LineThickness)
                     If n > 1 Then g.DrawLines(lp, pts)

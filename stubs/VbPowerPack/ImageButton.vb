@@ -19,8 +19,7 @@ Namespace VbPowerPack
         Inherits Control
         Implements IButtonControl
         Private mHover, mPressed As Boolean
-        Public Property NormalImage As Image
-        Public Property HoverImage As Image
+        Private mNormalImage, mHoverImage As Image
         Public Property PressedImage As Image
         Public Property DisabledImage As Image
         Public Property SizeMode As ImageButtonSizeMode
@@ -31,6 +30,27 @@ Namespace VbPowerPack
         Public Sub New()
             SetStyle(ControlStyles.SupportsTransparentBackColor Or ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer, True)
         End Sub
+
+        ' The code swaps these two at run time, so they repaint.
+        Public Property NormalImage() As Image
+            Get
+                Return mNormalImage
+            End Get
+            Set(ByVal value As Image)
+                mNormalImage = value
+                Invalidate()
+            End Set
+        End Property
+
+        Public Property HoverImage() As Image
+            Get
+                Return mHoverImage
+            End Get
+            Set(ByVal value As Image)
+                mHoverImage = value
+                Invalidate()
+            End Set
+        End Property
 
         Public Sub NotifyDefault(ByVal value As Boolean) Implements IButtonControl.NotifyDefault
         End Sub
@@ -73,6 +93,16 @@ Namespace VbPowerPack
         Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
             Invalidate()
             MyBase.OnEnabledChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+            Invalidate()
+            MyBase.OnGotFocus(e)
+        End Sub
+
+        Protected Overrides Sub OnLostFocus(ByVal e As EventArgs)
+            Invalidate()
+            MyBase.OnLostFocus(e)
         End Sub
 
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)

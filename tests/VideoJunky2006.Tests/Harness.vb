@@ -1,0 +1,146 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Starts the program as Sub Main does (splash, then the main window behind the licence check) on one
+''' UI thread, runs each test's steps on that thread, and answers the modal dialogs the steps open:
+''' message boxes and error dialogs are recorded in Dialogs and closed, other modal forms are handed
+''' to OnDialog.
+''' </summary>
+Public Module Harness
+    Private Host As Form
+    Public Dialogs As New List(Of String)
+    Public Answer As DialogResult = DialogResult.Yes
+    Public OnDialog As Func(Of Form, Boolean)
+
+    Public Sub Start()
+        If Host IsNot Nothing Then Return
+        Dim ready As New ManualResetEvent(False)
+        Dim ui As New Thread(Sub()
+                                 Host = New Form
+                                 Host.Handle.ToInt32()
+                                 Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+                                 AddHandler timer.Tick, AddressOf AnswerDialogs
+                                 timer.Start()
+                                 ready.Set()
+                                 Application.Run()
+                             End Sub)
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.IsBackground = True
+        ui.Start()
+        ready.WaitOne()
+        Run(Sub()
+                Dim splash As New frmSplash
+                splash.Show()
+                splash.Close()
+                SubMain.MainForm = New frmMain
+                SubMain.MainPage = New frmMainPage
+                SubMain.MainPage.MdiParent = SubMain.MainForm
+                SubMain.MainForm.Show()
+            End Sub)
+    End Sub
+
+    ''' <summary>Closes the windows without the shutdown dialog and ends the UI thread, so the test run can end.</summary>
+    Public Sub [Stop]()
+        If Host Is Nothing Then Return
+        Host.Invoke(New MethodInvoker(Sub()
+                                          For Each window As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                                              window.Dispose()
+                                          Next
+                                          Application.ExitThread()
+                                      End Sub))
+    End Sub
+
+    ''' <summary>Runs a step on the UI thread and passes on what it throws.</summary>
+    Public Sub Run(ByVal steps As Action)
+        Dim failure As Exception = Nothing
+        Host.Invoke(New MethodInvoker(Sub()
+                                          Try
+                                              steps()
+                                          Catch ex As Exception
+                                              failure = ex
+                                          End Try
+                                      End Sub))
+        If failure IsNot Nothing Then Throw New Exception(failure.Message & " (dialogs: " & String.Join(" | ", Dialogs) & ")", failure)
+    End Sub
+
+    Private Sub AnswerDialogs(ByVal sender As Object, ByVal e As EventArgs)
+        For Each dialog As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            If Not dialog.Modal OrElse Not dialog.Visible Then Continue For
+            If OnDialog IsNot Nothing AndAlso OnDialog(dialog) Then Continue For
+            If dialog.GetType.Name = "MessageBoxForm" Then
+                Dialogs.Add(CStr(dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)))
+                dialog.DialogResult = Answer
+            ElseIf TypeOf dialog Is frmApplicationError Then
+                Dim errorForm As frmApplicationError = dialog
+                Dialogs.Add("Error: " & errorForm.tbxOperation.Text & ": " & errorForm.tbxErrDetailDesc.Text)
+                errorForm.Close()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>A form's control, component or field, by its name in the code.</summary>
+    Public Function Part(ByVal owner As Object, ByVal name As String) As Object
+        Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase
+        Dim prop As PropertyInfo = owner.GetType.GetProperty(name, Flags)
+        If prop IsNot Nothing Then Return prop.GetValue(owner, Nothing)
+        Return owner.GetType.GetField(name, Flags).GetValue(owner)
+    End Function
+
+    ''' <summary>Clicks (or double-clicks ...) a form's button, image button, list or menu item, as the user would.</summary>
+    Public Sub Click(ByVal owner As Object, ByVal name As String, Optional ByVal action As String = "Click")
+        Dim target As Object = Part(owner, name)
+        Dim shownBy As FieldInfo = target.GetType.GetField("Part", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If shownBy IsNot Nothing Then target = shownBy.GetValue(target) ' a command bar item shows through a ToolStripItem
+        Dim perform As MethodInfo = target.GetType.GetMethod("PerformClick", Type.EmptyTypes)
+        If perform IsNot Nothing AndAlso action = "Click" Then
+            perform.Invoke(target, Nothing)
+        Else
+            target.GetType.GetMethod("On" & action, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {EventArgs.Empty})
+        End If
+    End Sub
+
+    ''' <summary>The open form of a type, if any.</summary>
+    Public Function OpenForm(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).LastOrDefault
+    End Function
+End Module
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramFixture)
+End Class
+
+''' <summary>The one program instance that all tests share; stopped after the last test.</summary>
+Public Class ProgramFixture
+    Implements IDisposable
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Harness.Stop()
+    End Sub
+End Class
+
+''' <summary>The log-in steps a user takes from the start page behind the licence check.</summary>
+Public Module Steps
+    Public Const SeededUser As String = "VJ User"
+    Public Const SeededPassword As String = "vjuser"
+
+    ''' <summary>Opens the start page, clicks Login, picks the user and types the password; returns the log-in window.</summary>
+    Public Function LogIn(ByVal user As String, ByVal password As String) As frmSecurity_SelectUser
+        Harness.Start()
+        Dim window As frmSecurity_SelectUser = Nothing
+        Harness.Run(Sub()
+                        Dim page As New frmOpenPage
+                        page.MdiParent = SubMain.MainForm
+                        page.Show()
+                        Harness.Click(page, "cmdLogin")
+                        window = SubMain.SwitchUser
+                        For Each item As ListViewItem In window.lstviewUsers.Items
+                            item.Selected = (item.SubItems(1).Text = user)
+                        Next
+                        Harness.Click(window, "lstviewUsers", "DoubleClick")
+                        window.tbxPassWord.Text = password
+                        Harness.Click(window, "cmdLogin")
+                    End Sub)
+        Return window
+    End Function
+End Module

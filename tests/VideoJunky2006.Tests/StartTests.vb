@@ -1,0 +1,33 @@
+<Collection("Program")>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartShowsTheProductValidityWindowWithoutALicence()
+        Harness.Start()
+        Harness.Run(Sub()
+                        Assert.NotNull(Harness.OpenForm(Of frmProductValidity)())
+                        Assert.Null(Harness.OpenForm(Of frmOpenPage)())
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LogInEnablesTheMenusAndShowsTheUser()
+        Dim login As frmSecurity_SelectUser = Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Harness.Run(Sub()
+                        Assert.False(login.Visible)
+                        Assert.True(SubMain.MainForm.mnuFileMenu.Enabled)
+                        Assert.True(SubMain.MainForm.cmdbarSideBar.Enabled)
+                        Assert.Contains("VJ User", SubMain.MainForm.sbpAppUser.Text)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordIsRefused()
+        Dim login As frmSecurity_SelectUser = Steps.LogIn(Steps.SeededUser, "not the password")
+        Harness.Run(Sub()
+                        Assert.True(login.Visible)
+                        Assert.True(login.picStop.Visible)
+                        login.Dispose()
+                    End Sub)
+    End Sub
+End Class
