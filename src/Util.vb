@@ -30,7 +30,6 @@ Public Class Util
 
     Public Sub WriteLog(ByVal message As String)
         LogList.Items.Add(message)
-        LogList.SelectedIndex = LogList.Items.Count - 1
     End Sub
 
     Public Sub WriteError(ByVal errorCode As Integer)

@@ -9,7 +9,7 @@ mkdir -p "$1"
 R=$(cd "$1" && pwd)
 mkdb() { [ -f "$2" ] || sqlite3 "$2" < "$D/$1.sql"; }
 mkdir -p "$R/ConfigSettings" "$R/Database/Templates" "$R/Photos/Customers" "$R/Photos/Employees" "$R/Photos/Covers" \
-  "$R/Photos/System Photos" "$R/Error Logs" "$R/Backups" "$R/Old Databases" "$R/Trailers" "$R/Synopsis" "$R/Sounds"
+  "$R/Photos/System Photos" "$R/Error Logs" "$R/Backups" "$R/Old Databases" "$R/Trailers" "$R/Synopsis" "$R/Sounds" "$R/SMS/COM1/Inbox" "$R/SMS/COM1/Outbox"
 mkdb Config "$R/ConfigSettings/Config.mdb"
 for f in Database Security Fingerprints; do mkdb "VideoJunky_$f" "$R/Database/VideoJunky_$f.mdb"; done
 for f in "$D"/Templates/*.xls; do [ -f "$R/Database/Templates/${f##*/}" ] || cp "$f" "$R/Database/Templates/"; done

@@ -1,5 +1,5 @@
-' Stand-in for the Microsoft Agent control (AgentObjects), which cannot be had: a character is a small
-' window that shows what it was last told to say and play; no character file is read.
+' Stand-in for the Microsoft Agent control (AgentObjects), which cannot be had: a character keeps what it
+' was last told to show, say and play; no character file is read.
 Namespace AgentObjects
     Public Class Agent
         Public Connected As Boolean
@@ -17,36 +17,15 @@ Namespace AgentObjects
         End Property
     End Class
 
-    Public Class IAgentCtlCharacters
-        Inherits Dictionary(Of String, IAgentCtlCharacter)
-
-        Public Sub Load(ByVal CharacterID As String, Optional ByVal LoadKey As Object = Nothing)
-            Me(CharacterID) = New IAgentCtlCharacter(CharacterID)
-        End Sub
-    End Class
-
+    ' A character shows no window of its own (a second UI thread deadlocks Mono's Windows Forms): it keeps
+    ' whether it is shown, where it stands, and what it was last told to say and play.
     Public Class IAgentCtlCharacter
-        Private frmCharacter As Form, lblSaid As Label, mVisible As Boolean
+        Public ReadOnly Name As String
+        Public Location As Point, Said As String = "", Animation As String = ""
+        Private mVisible As Boolean
 
-        ' The window runs on a thread of its own, as the agent server does, so any thread may drive it.
         Friend Sub New(ByVal name As String)
-            Dim created As New Threading.ManualResetEvent(False)
-            Dim thread As New Threading.Thread(Sub()
-                                                   lblSaid = New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter}
-                                                   frmCharacter = New Form With {.Text = name, .FormBorderStyle = FormBorderStyle.FixedToolWindow, .ControlBox = False, .ShowInTaskbar = False, .TopMost = True, .StartPosition = FormStartPosition.Manual, .Size = New Size(220, 110)}
-                                                   frmCharacter.Controls.Add(lblSaid)
-                                                   AddHandler frmCharacter.FormClosing, Sub(sender, e) e.Cancel = e.CloseReason = CloseReason.UserClosing
-                                                   Dim handle As IntPtr = frmCharacter.Handle
-                                                   created.Set()
-                                                   Application.Run()
-                                               End Sub) With {.IsBackground = True}
-            thread.SetApartmentState(Threading.ApartmentState.STA)
-            thread.Start()
-            created.WaitOne()
-        End Sub
-
-        Private Sub Post(ByVal action As MethodInvoker)
-            frmCharacter.BeginInvoke(action)
+            Me.Name = name
         End Sub
 
         Public ReadOnly Property Visible As Boolean
@@ -57,28 +36,27 @@ Namespace AgentObjects
 
         Public Sub Show()
             mVisible = True
-            Post(AddressOf frmCharacter.Show)
         End Sub
 
         Public Sub Hide()
             mVisible = False
-            Post(AddressOf frmCharacter.Hide)
         End Sub
 
         Public Sub MoveTo(ByVal x As Short, ByVal y As Short)
-            Post(Sub() frmCharacter.Location = New Point(x, y))
+            Location = New Point(x, y)
         End Sub
 
         Public Sub Speak(ByVal Text As String)
-            Post(Sub() lblSaid.Text = Text)
+            Said = Text
         End Sub
 
         Public Sub Play(ByVal Animation As String)
-            Post(Sub() lblSaid.Text &= vbCrLf & "(" & Animation & ")")
+            Me.Animation = Animation
         End Sub
 
         Public Sub StopAll()
-            Post(Sub() lblSaid.Text = "")
+            Said = ""
+            Animation = ""
         End Sub
     End Class
 End Namespace
