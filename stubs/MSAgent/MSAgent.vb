@@ -17,6 +17,14 @@ Namespace AgentObjects
         End Property
     End Class
 
+    Public Class IAgentCtlCharacters
+        Inherits Dictionary(Of String, IAgentCtlCharacter)
+
+        Public Sub Load(ByVal CharacterID As String, Optional ByVal LoadKey As Object = Nothing)
+            Me(CharacterID) = New IAgentCtlCharacter(CharacterID)
+        End Sub
+    End Class
+
     ' A character shows no window of its own (a second UI thread deadlocks Mono's Windows Forms): it keeps
     ' whether it is shown, where it stands, and what it was last told to say and play.
     Public Class IAgentCtlCharacter
