@@ -1,1 +1,0 @@
-' Skeleton types, to be replaced by the real code.
