@@ -30,4 +30,24 @@ Public Class StartTests
                         login.Dispose()
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub AWrongDatabasePasswordInTheConfigDatabaseIsReported()
+        Harness.Start()
+        Harness.Run(Sub()
+                        Dim rightPassword As String = SubMain.GetConSet(3)
+                        SubMain.SetConSet(3, "wrong")
+                        SubMain.CloseConnections()
+                        SubMain.OpenConfigDBConnection()
+                        Harness.Dialogs.Clear()
+                        Try
+                            SubMain.OpenConnections()
+                        Finally
+                            SubMain.SetConSet(3, rightPassword)
+                            SubMain.CloseConnections()
+                            SubMain.OpenConfigDBConnection()
+                        End Try
+                        Assert.Contains("Error: Openning Connections: Not a valid password.", Harness.Dialogs)
+                    End Sub)
+    End Sub
 End Class
