@@ -498,7 +498,7 @@ Public Class frmRentals_Add_Item
         End If
 
         ' Create a Bitmap from the file and show it.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(File.OpenRead(file_name))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
 
         Dim gr As Graphics
@@ -561,7 +561,9 @@ Public Class frmRentals_Add_Item
 
                     ' Whatever the source format, the cover is re-encoded as JPEG at the base
                     ' folder plus \Photos\Covers\ plus the title and .jpg.
-                    NewImage.Save(ImagePath & "\Photos\Covers\" & Me.tbxTitle.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                    Using Cover As FileStream = File.Create(ImagePath & "\Photos\Covers\" & Me.tbxTitle.Text & ".jpg")
+                        NewImage.Save(Cover, System.Drawing.Imaging.ImageFormat.Jpeg)
+                    End Using
                     LoadUnlockedPhoto(ImagePath & "\Photos\Covers\" & Me.tbxTitle.Text & ".jpg")
                     ' Only the path below the base folder is kept. This relative path is what Save
                     ' writes to COVER_PATH.

@@ -225,7 +225,7 @@ Public Class frmRentals_ComingSoon_List
                             .cmbGenre.Text = Me.lstviewRentals.SelectedItems(0).SubItems(2).Text
                             ' Selects the category by the hidden CATEGORY_ID rather than by the
                             ' shown name.
-                            .cmbItemCategory.SelectedValue = Me.lstviewRentals.SelectedItems(0).SubItems(4).Text
+                            .cmbItemCategory.SelectedValue = CLng(Me.lstviewRentals.SelectedItems(0).SubItems(4).Text)
                             .mntCalReleaseDate.SelectionStart = CDate(Me.lstviewRentals.SelectedItems(0).SubItems(3).Text)
 
                             .CS_ID = Me.lstviewRentals.SelectedItems(0).SubItems(5).Text
@@ -289,7 +289,7 @@ Public Class frmRentals_ComingSoon_List
 
                     .tbxTitle.Text = Me.lstviewRentals.SelectedItems(0).Text
                     .cmbGenre.Text = Me.lstviewRentals.SelectedItems(0).SubItems(2).Text
-                    .cmbItemCategory.SelectedValue = Me.lstviewRentals.SelectedItems(0).SubItems(4).Text
+                    .cmbItemCategory.SelectedValue = CLng(Me.lstviewRentals.SelectedItems(0).SubItems(4).Text)
                     .mntCalReleaseDate.SelectionStart = CDate(Me.lstviewRentals.SelectedItems(0).SubItems(3).Text)
 
                     .CS_ID = Me.lstviewRentals.SelectedItems(0).SubItems(5).Text
@@ -326,7 +326,7 @@ Public Class frmRentals_ComingSoon_List
 
                     .tbxTitle.Text = Me.lstviewRentals.SelectedItems(0).Text
                     .cmbGenre.Text = Me.lstviewRentals.SelectedItems(0).SubItems(2).Text
-                    .cmbItemCategory.SelectedValue = Me.lstviewRentals.SelectedItems(0).SubItems(4).Text
+                    .cmbItemCategory.SelectedValue = CLng(Me.lstviewRentals.SelectedItems(0).SubItems(4).Text)
 
                     .CS_ID = Me.lstviewRentals.SelectedItems(0).SubItems(5).Text
                     .Show()

@@ -602,7 +602,7 @@ Public Class frmRentals_Edit_Rental
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load the unlocked image from the file.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(IO.File.OpenRead(file_name))
 
         ' Copy the image into a new bitmap so we can
         ' destroy the Image object.
@@ -667,7 +667,9 @@ Public Class frmRentals_Edit_Rental
                 ' file is Photos\Covers\Alien.jpg below the configured path. Only the relative
                 ' part goes into lblPhotoPath, and GetRentalItem adds the configured path back
                 ' when loading. This is why a title is required before choosing a cover.
-                coverBitmap.Save(currpath & "\Photos\Covers\" & tbxTitle.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Using Cover As IO.FileStream = IO.File.Create(currpath & "\Photos\Covers\" & tbxTitle.Text & ".jpg")
+                    coverBitmap.Save(Cover, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
                 LoadUnlockedPhoto(currpath & "\Photos\Covers\" & tbxTitle.Text & ".jpg")
                 lblPhotoPath.Text = "\Photos\Covers\" & tbxTitle.Text & ".jpg"
                 Me.Refresh()
@@ -781,7 +783,7 @@ Public Class frmRentals_Edit_Rental
                 If System.IO.File.Exists(strConfigVar & lblPhotoPath.Text) = True Then
                     LoadUnlockedPhoto(strConfigVar & lblPhotoPath.Text)
                 Else
-                    picCustPhoto.Image = Image.FromFile(strConfigVar & "\Photos\System Photos\No Cover.png")
+                    picCustPhoto.Image = Image.FromStream(IO.File.OpenRead(strConfigVar & "\Photos\System Photos\No Cover.png"))
                 End If
             End If
 

@@ -135,7 +135,7 @@ Public Class frmRentals_TransferToStock
         If (Not (m_Bitmap Is Nothing)) Then m_Bitmap.Dispose()
 
         ' Load the actual Bitmap.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(IO.File.OpenRead(file_name))
         ' Make the version the user can modify.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         ' Only the copy in m_Bitmap outlives this method. The previous copy is disposed at the top
@@ -193,7 +193,7 @@ Public Class frmRentals_TransferToStock
                 If System.IO.File.Exists(ConStr & PhotoPath) Then
                     LoadUnlockedPhoto(ConStr & PhotoPath)
                 Else
-                    Me.picCover.Image = System.Drawing.Image.FromFile(ConStr & "\Photos\System Photos\No Cover.png")
+                    Me.picCover.Image = System.Drawing.Image.FromStream(IO.File.OpenRead(ConStr & "\Photos\System Photos\No Cover.png"))
                 End If
                 Me.tbxSellPrice.Focus()
             Else
