@@ -76,7 +76,7 @@ Public Class frmApplicationError_Viewer
             ' If the filter includes a wildcard *(#1), then remove the *(#1))
             If (VJErrorsPath.IndexOf("(") >= 0) Then VJErrorsPath = VJErrorsPath.Substring(0, VJErrorsPath.IndexOf("("))
 
-            Dim MyPath As New DirectoryInfo("C:\Program Files\Video Junky\Error Logs")
+            Dim MyPath As New DirectoryInfo(GetConSet(1) & "\Error Logs")
             For Each fileOnDisk As System.IO.FileInfo In MyPath.GetFiles(VJErrorsPath)
                 lstViewErrors.Items.Add(fileOnDisk.Name.ToString)
                 ' The list is cleared first, so intCount always equals the index of the item just
@@ -119,7 +119,7 @@ Public Class frmApplicationError_Viewer
             If lstViewErrors.SelectedItems.Count > 0 Then
                 ' This folder must match the one read in LoadErrorList, since items hold only the
                 ' bare file name; only the first selected item is opened.
-                LoadError("C:\Program Files\Video Junky\Error Logs\" & lstViewErrors.SelectedItems.Item(0).Text)
+                LoadError(GetConSet(1) & "\Error Logs\" & lstViewErrors.SelectedItems.Item(0).Text)
             End If
         Catch ex As Exception
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Loading Error Report", Me.Name.ToString)

@@ -1244,6 +1244,7 @@ Partial Public Class frmMain
         'cmdbarSideBar
         '
         Me.cmdbarSideBar.BackColor = System.Drawing.Color.Transparent
+        Me.cmdbarSideBar.ContextMenu = Me.ContextMainMenu_Toolbar
         Me.cmdbarSideBar.CustomizeText = "&Customize Toolbar..."
         Me.cmdbarSideBar.Dock = System.Windows.Forms.DockStyle.Left
         Me.cmdbarSideBar.Enabled = False
