@@ -34,7 +34,7 @@ Public Class frmProd_Add_Products
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load the new file's contents into a Bitmap.
-        Dim temp As New Bitmap(file_name)
+        Dim temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make an unlocked copy of the bitmap.
         m_Bitmap = New Bitmap(temp.Width, temp.Height)
@@ -205,7 +205,9 @@ Public Class frmProd_Add_Products
                             Exit Sub
                         End If
                     End If
-                    CoverBitmap.Save(DirRoot & "\Photos\Covers\" & tbxProdName.Text & ".jpg", Imaging.ImageFormat.Jpeg)
+                    Using cover As IO.Stream = IO.File.Create(DirRoot & "\Photos\Covers\" & tbxProdName.Text & ".jpg")
+                        CoverBitmap.Save(cover, Imaging.ImageFormat.Jpeg)
+                    End Using
 
                     'Display the result.
                     LoadUnlockedPhoto(DirRoot & "\Photos\Covers\" & tbxProdName.Text & ".jpg")

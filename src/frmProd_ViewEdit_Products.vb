@@ -45,7 +45,7 @@ Public Class frmProd_ViewEdit_Products
         ' Dispose of the old bitmap if there is one.
         If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
         ' Load the file into a temporary bitmap.
-        Dim tmp As New Bitmap(file_name)
+        Dim tmp As New Bitmap(New MemoryStream(File.ReadAllBytes(file_name)))
         ' Copy the temporary bitmap into m_Bitmap.
         m_Bitmap = New Bitmap(tmp.Width, tmp.Height)
         ' Drawing the file's image into a fresh bitmap and disposing tmp releases the lock GDI+
@@ -214,7 +214,9 @@ Public Class frmProd_ViewEdit_Products
                 ' even when the user picked the very file being overwritten. The cover is always
                 ' written as JPEG under the product name, so products with the same name share one
                 ' file.
-                bmpCover.Save(WaveFilePath & "\Photos\Covers\" & tbxProdName.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Using cover As Stream = File.Create(WaveFilePath & "\Photos\Covers\" & tbxProdName.Text & ".jpg")
+                    bmpCover.Save(cover, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
 
                 ' Set the product photo
                 LoadUnlockedPhoto(WaveFilePath & "\Photos\Covers\" & tbxProdName.Text & ".jpg")

@@ -324,8 +324,8 @@ Public Class frmPromotions_EditCrossRentalPromo
                         tbxNoOfItems.Text = lstviewPromoViewer.SelectedItems(0).SubItems(2).Text
                         ' SelectedValue is matched against CATEGORY_ID, so grid columns 3 and 4
                         ' hold category IDs, not category names.
-                        cmdRentalCat1.SelectedValue = lstviewPromoViewer.SelectedItems(0).SubItems(3).Text
-                        cmdRentalCat2.SelectedValue = lstviewPromoViewer.SelectedItems(0).SubItems(4).Text
+                        cmdRentalCat1.SelectedValue = CLng(lstviewPromoViewer.SelectedItems(0).SubItems(3).Text)
+                        cmdRentalCat2.SelectedValue = CLng(lstviewPromoViewer.SelectedItems(0).SubItems(4).Text)
                         cmbApply_To.Text = lstviewPromoViewer.SelectedItems(0).SubItems(7).Text
                         chbMon.Checked = CheckActiveBoolen(lstviewPromoViewer.SelectedItems(0).SubItems(8).Text)
                         chbTue.Checked = CheckActiveBoolen(lstviewPromoViewer.SelectedItems(0).SubItems(9).Text)

@@ -295,8 +295,8 @@ Public Class frmPromotions_EditCrossRentalPromo_Halfprice
                         tbxNoOfItems.Text = lstviewPromoViewer.SelectedItems.Item(0).SubItems(2).Text
                         ' The category columns hold CATEGORY_ID values, so these select by value,
                         ' not by display text.
-                        cmdRentalCat1.SelectedValue = lstviewPromoViewer.SelectedItems.Item(0).SubItems(3).Text
-                        cmdRentalCat2.SelectedValue = lstviewPromoViewer.SelectedItems.Item(0).SubItems(4).Text
+                        cmdRentalCat1.SelectedValue = CLng(lstviewPromoViewer.SelectedItems.Item(0).SubItems(3).Text)
+                        cmdRentalCat2.SelectedValue = CLng(lstviewPromoViewer.SelectedItems.Item(0).SubItems(4).Text)
                         cmbApply_To.Text = lstviewPromoViewer.SelectedItems.Item(0).SubItems(7).Text
                         chbMon.Checked = CheckActiveBoolen(lstviewPromoViewer.SelectedItems.Item(0).SubItems(8).Text)
                         chbTue.Checked = CheckActiveBoolen(lstviewPromoViewer.SelectedItems.Item(0).SubItems(9).Text)

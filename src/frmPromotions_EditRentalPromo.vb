@@ -406,7 +406,7 @@ Public Class frmPromotions_EditRentalPromo
                         Me.tbxNoOfItems.Text = Me.lstviewPromoViewer.SelectedItems(0).SubItems(2).Text
                         ' Selects the category by its ID, matching what
                         ' cmdRentalCat1_SelectedIndexChanged writes back.
-                        Me.cmdRentalCat1.SelectedValue = Me.lstviewPromoViewer.SelectedItems(0).SubItems(3).Text
+                        Me.cmdRentalCat1.SelectedValue = CLng(Me.lstviewPromoViewer.SelectedItems(0).SubItems(3).Text)
 
                         Me.tbxDays.Text = Me.lstviewPromoViewer.SelectedItems(0).SubItems(5).Text
                         Me.tbxPrice.Text = Me.lstviewPromoViewer.SelectedItems(0).SubItems(6).Text
