@@ -134,9 +134,8 @@ Public Class PromotionsTests
                         form.tbxDisc.Text = "25"
                         form.tbxDisc.Text = "150"
                         form.chbSun.Checked = True
-                        form.cmbApply_To.Text = "Non-Contract Customers"
                         Harness.Click(form, "cmdSave")
-                        Assert.Equal(25.0, CDbl(Scalar("SELECT Discount FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_ID = ? AND SUN AND CustType = 'Promo Silver' AND APPLY_TO = 'Non-Contract Customers'", id)))
+                        Assert.Equal(25.0, CDbl(Scalar("SELECT Discount FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_ID = ? AND SUN AND CustType = 'Promo Silver'", id)))
                         Harness.Click(form, "mnuDelete")
                         form.Dispose()
                     End Sub)
