@@ -166,14 +166,16 @@ Public Class frmDB_ChangeDBPassword
                     If chbMainDB.Checked = True Then
                         ' The verify text is passed as the new password; the checks above
                         ' guarantee it equals tbxNewPS.
-                        ChangeDatabasePassword(GetConSet(1) & "\Database\VideoJunky_Database.mdb", tbxVerifyPS.Text, tbxOldPS.Text, "VJ_MainDB_Password")
+                        ChangeDatabasePassword(GetConSet(1) & "\Database\VideoJunky_Database.mdb", tbxVerifyPS.Text, tbxOldPS.Text, "3")
+                        ' The fingerprint file opens with key 3 as well (OpenConnections).
+                        ChangeDatabasePassword(GetConSet(1) & "\Database\VideoJunky_Fingerprints.mdb", tbxVerifyPS.Text, tbxOldPS.Text, "3")
                         tbxOldPS.Text = ""
                         tbxNewPS.Text = ""
                         tbxVerifyPS.Text = ""
                     End If
 
                     If chbSecDB.Checked = True Then
-                        ChangeDatabasePassword(GetConSet(1) & "\Database\VideoJunky_Security.mdb", tbxVerifysecPS.Text, tbxOldsecPS.Text, "VJ_SecDB_Password")
+                        ChangeDatabasePassword(GetConSet(1) & "\Database\VideoJunky_Security.mdb", tbxVerifysecPS.Text, tbxOldsecPS.Text, "2")
                         tbxOldsecPS.Text = ""
                         tbxNewsecPS.Text = ""
                         tbxVerifysecPS.Text = ""

@@ -79,12 +79,12 @@ Public Class frmDB_CompactRepair
 
             'Do the Compact & Repair for the Main database
             Me.lblComment.Text = "Compacting & Repairing Main database..."
-            CompactFile(GetConSet(1) & "\Database\VideoJunky_Database.mdb")
+            CompactFile(GetConSet(1) & "\Database\VideoJunky_Database.mdb", GetConSet(3))
             Me.pgProgress.Value = 55
 
             'Do the Compact & Repair for the Security database
             Me.lblComment.Text = "Compacting & Repairing Security Database..."
-            CompactFile(GetConSet(1) & "\Database\VideoJunky_Security.mdb")
+            CompactFile(GetConSet(1) & "\Database\VideoJunky_Security.mdb", GetConSet(2))
             Me.pgProgress.Value = 70
 
             Me.lblComment.Text = "Opening connections..."
@@ -146,16 +146,16 @@ Public Class frmDB_CompactRepair
     ''' CompactDatabase will not write over an existing destination, so the temp file must not
     ''' already exist. The database must not be open elsewhere.
     ''' </summary>
-    Private Sub CompactFile(ByVal DatabasePath As String)
+    Private Sub CompactFile(ByVal DatabasePath As String, ByVal Password As String)
         Dim DBEngine As New DAO.DBEngine
 
         'Compact/Repair the Database
-        DBEngine.CompactDatabase(DatabasePath, "C:\temp000001.mdb")
+        DBEngine.CompactDatabase(DatabasePath, Application.StartupPath & "\temp000001.mdb", , , ";pwd=" & Password)
 
         'Overwrite Old Database
-        File.Copy("c:\temp000001.mdb", DatabasePath, True)
+        File.Copy(Application.StartupPath & "\temp000001.mdb", DatabasePath, True)
         'Delete TEMP Database
-        File.Delete("c:\temp000001.mdb")
+        File.Delete(Application.StartupPath & "\temp000001.mdb")
     End Sub
 #End Region
 #Region "Cancel"

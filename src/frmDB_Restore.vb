@@ -331,6 +331,7 @@ Public Class frmDB_Restore
                         'Error message
                         MessageBox.Show("The Database does not exist", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
+                    OpenConnections()
 
 #End Region
 

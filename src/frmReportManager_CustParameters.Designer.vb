@@ -427,10 +427,9 @@ Partial Public Class frmReportManager_CustParameters
             "ID = VJ_RENTAL_TRANS_ITEMS.RENTAL_TRANS_ID) WHERE (VJ_RENTAL_TRANS_FINES.LAST_UP" & _
             "D_DTE >= ?) AND (VJ_RENTAL_TRANS_FINES.LAST_UPD_DTE <= ?) AND (VJ_RENTAL_TRANS_F" & _
             "INES.CUST_REF = ?)"
-        Me.OleDbSelectCommand1.Connection = Me.OleDbConnection1
+        Me.OleDbSelectCommand1.Connection = VJDBConn
         Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("LAST_UPD_DTE", System.Data.OleDb.OleDbType.DBDate, 0, "LAST_UPD_DTE"))
         Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("LAST_UPD_DTE1", System.Data.OleDb.OleDbType.DBDate, 0, "LAST_UPD_DTE"))
-        Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("CUST_REF", System.Data.OleDb.OleDbType.Integer, 0, "CUST_REF"))
         '
         'DS_ITEMS_RENTED_BY_CUST1
         '

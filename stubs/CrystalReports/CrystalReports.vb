@@ -13,13 +13,14 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Me.TableNames = tableNames
         End Sub
 
-        ' The report shows the tables it names, or with none named every table but the store's.
+        ' The report shows the tables it names, in that order, or with none named every table but the store's.
         Public Sub SetDataSource(ByVal dataSet As DataSet)
             Store = dataSet.Tables("VJ_STORE_INFO")
             Tables.Clear()
             For Each table As DataTable In dataSet.Tables
                 If table IsNot Store AndAlso (TableNames.Length = 0 OrElse TableNames.Contains(table.TableName, StringComparer.OrdinalIgnoreCase)) Then Tables.Add(table)
             Next
+            Tables.Sort(Function(a, b) Array.IndexOf(TableNames, a.TableName).CompareTo(Array.IndexOf(TableNames, b.TableName)))
         End Sub
 
         ' The title and the store's details, one line per store row.

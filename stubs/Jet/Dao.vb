@@ -10,13 +10,17 @@ Namespace Global.DAO
     Public Class DBEngine
         ' Connect is ";pwd=PASSWORD".
         Public Function OpenDatabase(ByVal Name As String, ByVal Options As Object, ByVal [ReadOnly] As Object, ByVal Connect As String) As Database
-            Return New Database(OleDbConnection.OpenFile(Name, Regex.Match(Connect, "pwd=(.*)", RegexOptions.IgnoreCase).Groups(1).Value))
+            Return New Database(OleDbConnection.OpenFile(Name, Pwd(Connect)))
         End Function
 
-        ' No password is given here, so a database that has one is refused, as DAO does; the copy
-        ' keeps the source's password.
-        Public Sub CompactDatabase(ByVal SrcName As String, ByVal DstName As String)
-            Using c As SqliteConnection = OleDbConnection.OpenFile(SrcName, "")
+        Private Shared Function Pwd(ByVal Connect As String) As String
+            Return Regex.Match(Connect, "pwd=(.*)", RegexOptions.IgnoreCase).Groups(1).Value
+        End Function
+
+        ' The source's password comes in SrcLocale (";pwd=PASSWORD"), as in DAO; without it a
+        ' database that has one is refused. The copy keeps the source's password.
+        Public Sub CompactDatabase(ByVal SrcName As String, ByVal DstName As String, Optional ByVal DstLocale As Object = Nothing, Optional ByVal Options As Object = Nothing, Optional ByVal SrcLocale As String = "")
+            Using c As SqliteConnection = OleDbConnection.OpenFile(SrcName, Pwd(SrcLocale))
                 If IO.File.Exists(OleDbConnection.LocalPath(DstName)) Then Throw New COMException("Database already exists.")
                 OleDbConnection.Exec(c, "VACUUM INTO ?", OleDbConnection.LocalPath(DstName))
             End Using

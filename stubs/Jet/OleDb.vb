@@ -5,7 +5,8 @@
 ' Jet SQL is handed on with these rewrites (text in '...' aside): ";" dropped (one statement per
 ' command), @@IDENTITY -> last_insert_rowid(), [t.col] -> [t].[col], UPDATE t SET t.col -> SET col,
 ' TOP n -> LIMIT n, Date()[-n] and Now() -> datetime(), Day/Month/Year -> strftime, DateValue,
-' DateSerial, IsNull(x) -> (x IS NULL), Right -> substr, and date text in quotes (Jet reads it by the
+' DateSerial, IsNull(x) -> (x IS NULL), Right -> substr, Sum -> a REAL sum (SQLite types a column by its
+' first value, so a sum starting whole lost later fractions), and date text in quotes (Jet reads it by the
 ' locale) -> 'yyyy-MM-dd HH:mm:ss'. Left as they are: "?" parameters (bound by position), [names],
 ' True/False, IIf, LIKE with %.
 Imports System.Data.Common
@@ -415,7 +416,7 @@ Namespace Global.System.Data.OleDb
             {"Day", "CAST(strftime('%d',{0}) AS INTEGER)"}, {"Month", "CAST(strftime('%m',{0}) AS INTEGER)"},
             {"Year", "CAST(strftime('%Y',{0}) AS INTEGER)"}, {"DateValue", "datetime({0},'start of day')"},
             {"DateSerial", "printf('%04d-%02d-%02d 00:00:00',{0},{1},{2})"}, {"IsNull", "({0} IS NULL)"},
-            {"Right", "substr({0},-({1}))"}}
+            {"Right", "substr({0},-({1}))"}, {"Sum", "CAST(""sum""({0}) AS REAL)"}}
         Private Shared ReadOnly FuncCall As New Regex("\b(" & String.Join("|", Funcs.Keys) & ")\s*\(", RegexOptions.IgnoreCase Or RegexOptions.RightToLeft)
 
         Friend Shared Function IsDateText(ByVal s As String) As Boolean

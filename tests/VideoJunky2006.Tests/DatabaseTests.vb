@@ -1,0 +1,180 @@
+<Collection("Program")>
+Public Class DatabaseTests
+
+    ''' <summary>Runs SQL on one of the program's connections with ? parameters; returns the first value.</summary>
+    Private Shared Function Sql(ByVal conn As Common.DbConnection, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Dim result As Object = Nothing
+        Harness.Run(Sub()
+                        Dim cmd As Common.DbCommand = conn.CreateCommand()
+                        cmd.CommandText = text
+                        For Each v As Object In values
+                            Dim p As Common.DbParameter = cmd.CreateParameter()
+                            p.Value = v
+                            cmd.Parameters.Add(p)
+                        Next
+                        result = cmd.ExecuteScalar()
+                    End Sub)
+        Return result
+    End Function
+
+    Private Shared Function Setting(ByVal key As Integer) As String
+        Return CStr(Sql(SubMain.ConfigDBConn, "SELECT KeyValue FROM CONFIG_SETTINGS WHERE KeyID = ?", key))
+    End Function
+
+    Private Shared Function Customers(ByVal surname As String) As Long
+        Return CLng(Sql(SubMain.VJDBConn, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname))
+    End Function
+
+    ''' <summary>Opens a data file with a password through the program's Jet connection; returns the failure, or Nothing.</summary>
+    Private Shared Function OpenWith(ByVal file As String, ByVal password As String) As String
+        Try
+            Harness.Run(Sub()
+                            Using c As Common.DbConnection = Activator.CreateInstance(SubMain.VJDBConn.GetType)
+                                c.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & file & ";Jet OLEDB:Database Password=" & password & ";"
+                                c.Open()
+                            End Using
+                        End Sub)
+            Return Nothing
+        Catch ex As Exception
+            Return ex.Message
+        End Try
+    End Function
+
+    ''' <summary>Database > Backup, Backup Now; returns the names of the files it made in the backup folder.</summary>
+    Private Shared Function BackUp() As String()
+        Dim folder As String = Setting(6), before As String() = IO.Directory.GetFiles(folder)
+        Threading.Thread.Sleep(1000 - Now.Millisecond) ' the names hold the second, and a later backup in the same second replaces them
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
+                        Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
+                        Harness.Click(form, "cmdBackupNow")
+                        form.Dispose()
+                    End Sub)
+        Return IO.Directory.GetFiles(folder).Except(before).Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray
+    End Function
+
+    ''' <summary>Database > Change Database Passwords on the main and security files; returns the dialogs seen.</summary>
+    Private Shared Function ChangePasswords(ByVal oldPassword As String, ByVal newPassword As String) As List(Of String)
+        Harness.Dialogs.Clear()
+        Harness.OnDialog =
+            Function(f)
+                Dim form As frmDB_ChangeDBPassword = TryCast(f, frmDB_ChangeDBPassword)
+                If form Is Nothing OrElse form.Tag IsNot Nothing Then Return form IsNot Nothing
+                form.Tag = True
+                form.BeginInvoke(New MethodInvoker(Sub()
+                                                       form.chbMainDB.Checked = True
+                                                       form.chbSecDB.Checked = True
+                                                       For Each box As TextBox In {form.tbxOldPS, form.tbxOldsecPS}
+                                                           box.Text = oldPassword
+                                                       Next
+                                                       For Each box As TextBox In {form.tbxNewPS, form.tbxVerifyPS, form.tbxNewsecPS, form.tbxVerifysecPS}
+                                                           box.Text = newPassword
+                                                       Next
+                                                       Harness.Click(form, "cmdChangePS")
+                                                       form.Close()
+                                                   End Sub))
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_Passwords"))
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        Return New List(Of String)(Harness.Dialogs)
+    End Function
+
+    <Fact>
+    Public Sub BackupNowCopiesBothFilesAndRecordsTheirPasswords()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim made As String() = BackUp()
+        Assert.Equal(2, made.Length)
+        Assert.Matches("^\d\d-\d\d-\d{4} \d\d-\d\d-\d\d Main Storage\.mdb$", made(0))
+        Assert.Matches("^\d\d-\d\d-\d{4} \d\d-\d\d-\d\d Security Storage\.mdb$", made(1))
+        Assert.Equal(Setting(3), Sql(SubMain.ConfigDBConn, "SELECT DBPassword FROM BACKUP_PASSWORDS WHERE DBFileName = ?", made(0)))
+        Assert.Equal(Setting(2), Sql(SubMain.ConfigDBConn, "SELECT DBPassword FROM BACKUP_PASSWORDS WHERE DBFileName = ?", made(1)))
+        Assert.Null(OpenWith(IO.Path.Combine(Setting(6), made(0)), Setting(3)))
+    End Sub
+
+    <Fact>
+    Public Sub RestoreBringsBackTheBackedUpDataAndKeepsTheCurrentFile()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME) VALUES ('Test', 'BackedUp1')")
+        Dim saved As String = BackUp()(0)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME) VALUES ('Test', 'NotBackedUp1')")
+        Dim old As String = IO.Path.Combine(Setting(1), "Old Databases"), kept As Integer = IO.Directory.GetFiles(old).Length
+        Harness.Dialogs.Clear()
+        Harness.OnDialog =
+            Function(f)
+                Dim form As frmDB_Restore = TryCast(f, frmDB_Restore)
+                If form Is Nothing OrElse form.Tag IsNot Nothing Then Return form IsNot Nothing
+                form.Tag = True
+                form.BeginInvoke(New MethodInvoker(Sub()
+                                                       form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = saved).Selected = True
+                                                       Harness.Click(form, "cmdRestore")
+                                                       form.Close()
+                                                   End Sub))
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_RestoreDB"))
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        Assert.Contains("Main database restored to selected date and time", Harness.Dialogs)
+        Assert.Equal(1L, Customers("BackedUp1"))
+        Assert.Equal(0L, Customers("NotBackedUp1"))
+        Assert.Equal(kept + 1, IO.Directory.GetFiles(old).Length)
+    End Sub
+
+    <Fact>
+    Public Sub CompactAndRepairKeepsTheDataAndReopensTheConnections()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME) VALUES ('Test', 'Compacted1')")
+        Dim title As String = Nothing
+        Harness.Dialogs.Clear()
+        Harness.OnDialog =
+            Function(f)
+                If Not TypeOf f Is frmDB_CompactRepair Then Return False
+                title = f.Text
+                f.Close()
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair"))
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        Assert.Equal("Completed", title)
+        Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
+        Assert.Equal(1L, Customers("Compacted1"))
+        Assert.NotNull(OpenWith(Setting(10), ""))
+    End Sub
+
+    <Fact>
+    Public Sub ChangedPasswordsOpenTheFilesAndTheOldOnesAreRefused()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim old As String = Setting(3)
+        Try
+            Assert.DoesNotContain(ChangePasswords(old, "Changed1"), Function(d) d.StartsWith("Error:"))
+            Assert.Equal("Changed1", Setting(3))
+            Assert.Equal("Changed1", Setting(2))
+            For Each file As String In {Setting(10), Setting(11)}
+                Assert.Null(OpenWith(file, "Changed1"))
+                Assert.StartsWith("Not a valid password.", OpenWith(file, old))
+            Next
+            Assert.Equal(0L, Customers("Nobody"))
+        Finally
+            ChangePasswords("Changed1", old)
+        End Try
+        Assert.Null(OpenWith(Setting(10), old))
+    End Sub
+
+    <Fact>
+    Public Sub AWrongOldPasswordChangesNothing()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim old As String = Setting(3)
+        Assert.Contains("Error: ChangeDBPassword: Not a valid password.", ChangePasswords("wrong", "Changed2"))
+        Assert.Equal(old, Setting(3))
+        Assert.Null(OpenWith(Setting(10), old))
+    End Sub
+End Class
