@@ -155,6 +155,7 @@ Module SubMain
             ' Any exception from the shutdown form is swallowed.
             Dim Form As New frmshutdown
             Form.ShowDialog()
+            Form.Dispose()
         Catch
         End Try
     End Sub

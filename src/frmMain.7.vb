@@ -61,6 +61,7 @@ Partial Public Class frmMain
                 ' window closes.
                 .ShowInTaskbar = False
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Loading Lock VJ Interface", Me.Name.ToString)
@@ -74,6 +75,7 @@ Partial Public Class frmMain
             ' Modal as well: the switch user window must close before the main window responds
             ' again.
             SwitchUser.ShowDialog()
+            SwitchUser.Dispose()
         Catch ex As Exception
         End Try
     End Sub

@@ -235,6 +235,7 @@ Partial Public Class frmMain
                 .ShowInTaskbar = False
                 'Since the dialog is used only once (a single instance in Windows Forms), we use .showdialog 
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
 
@@ -264,6 +265,7 @@ Partial Public Class frmMain
             ' The user selection dialog is modal, so nothing else in the main window can be used
             ' until it closes.
             SubMain.SwitchUser.ShowDialog()
+            SubMain.SwitchUser.Dispose()
         Catch ex As Exception
 
         Finally

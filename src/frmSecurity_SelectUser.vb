@@ -198,7 +198,7 @@ Public Class frmSecurity_SelectUser
                     End If
 
                     SubMain.USName = Me.lstviewUsers.SelectedItems.Item(0).SubItems(1).Text
-                    SubMain.PSword = Me.lstviewUsers.SelectedItems.Item(0).SubItems(2).Text
+                    SubMain.PSword = If(Me.chbChangePassword.Checked, Me.tbxNewPassword.Text, Me.tbxPassWord.Text)
                     Call RecordLogin(Me.lstviewUsers.SelectedItems.Item(0).SubItems(1).Text, Me.lstviewUsers.SelectedItems.Item(0).Text, SystemInformation.ComputerName)
                     Me.Login = True
                     SubMain.MainPage.WindowState = FormWindowState.Normal
