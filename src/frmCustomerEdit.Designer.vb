@@ -508,6 +508,7 @@ Partial Class frmCustomerEdit
         Me.tbxDOB.ContainingControl = Me
         Me.tbxDOB.Location = New System.Drawing.Point(336, 48)
         Me.tbxDOB.Name = "tbxDOB"
+        Me.tbxDOB.Mask = "##/##/####"
         Me.tbxDOB.OcxState = CType(resources.GetObject("tbxDOB.OcxState"), System.Windows.Forms.AxHost.State)
         Me.tbxDOB.Size = New System.Drawing.Size(120, 23)
         Me.tbxDOB.TabIndex = 3

@@ -190,6 +190,7 @@ Public Class frmCustomer_CapPhoto
     '
     '------------------------------------------------------------------------------------------------
     Private Sub ClosePreviewWindow()
+        If hHwnd = 0 Then Exit Sub ' no preview window was ever opened (avicap32 missing)
 
         'Disconnect from device 
         SendMessage(hHwnd, WM_CAP_DRIVER_DISCONNECT, iDevice, 0)
