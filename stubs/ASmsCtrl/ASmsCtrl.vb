@@ -2,7 +2,8 @@
 ' folder: Device names one in the SMS folder beside the program (the data folder), or is a full path.
 ' Send writes each message as a text file (number on the first line, then the text) to the device's
 ' Outbox; Receive reads the *.txt files of its Inbox the same way. The licence check stays: Activate
-' accepts no key, and until a test calls MarkActivatedForTests, Send and Receive fail (error 30001).
+' accepts no key, and until a test calls MarkActivatedForTests (False undoes it), Send and Receive fail
+' (error 30001).
 Imports System.IO
 Namespace ASmsCtrl
     Public MustInherit Class GsmModem
@@ -10,8 +11,8 @@ Namespace ASmsCtrl
         Public Device, LogFile, MessageData As String
         Public DeviceSpeed, LastError As Integer
 
-        Public Shared Sub MarkActivatedForTests()
-            Activated = True
+        Public Shared Sub MarkActivatedForTests(Optional ByVal state As Boolean = True)
+            Activated = state
         End Sub
 
         Public Sub Activate(ByVal key As String)

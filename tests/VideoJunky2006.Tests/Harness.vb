@@ -129,6 +129,10 @@ Public Module Steps
         Harness.Start()
         Dim window As frmSecurity_SelectUser = Nothing
         Harness.Run(Sub()
+                        If SubMain.VJDBConn.State = ConnectionState.Open Then ' as at a new start: the start page opens them
+                            SubMain.CloseConnections()
+                            SubMain.OpenConfigDBConnection()
+                        End If
                         Dim page As New frmOpenPage
                         page.MdiParent = SubMain.MainForm
                         page.Show()
