@@ -3,18 +3,6 @@ Imports System.Reflection
 <Collection("Program")>
 Public Class CustomersTests
 
-    ''' <summary>Runs SQL on the program's main connection with ? parameters (inside Harness.Run); returns the first value.</summary>
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim cmd As Common.DbCommand = SubMain.VJDBConn.CreateCommand()
-        cmd.CommandText = text
-        For Each v As Object In values
-            Dim p As Common.DbParameter = cmd.CreateParameter()
-            p.Value = v
-            cmd.Parameters.Add(p)
-        Next
-        Return cmd.ExecuteScalar()
-    End Function
-
     Private Shared Function Num(ByVal text As String, ByVal ParamArray values() As Object) As Decimal
         Return CDec(Sql(text, values))
     End Function

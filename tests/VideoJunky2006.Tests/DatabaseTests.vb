@@ -1,22 +1,6 @@
 <Collection("Program")>
 Public Class DatabaseTests
 
-    ''' <summary>Runs SQL on one of the program's connections with ? parameters; returns the first value.</summary>
-    Private Shared Function Sql(ByVal conn As Common.DbConnection, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = conn.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
     Private Shared Function Setting(ByVal key As Integer) As String
         Return CStr(Sql(SubMain.ConfigDBConn, "SELECT KeyValue FROM CONFIG_SETTINGS WHERE KeyID = ?", key))
     End Function

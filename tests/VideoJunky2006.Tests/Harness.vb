@@ -79,6 +79,27 @@ Public Module Harness
         Next
     End Sub
 
+    ''' <summary>Runs SQL with ? parameters on one of the program's connections; returns the first value.</summary>
+    Public Function Sql(ByVal connection As Common.DbConnection, ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Dim result As Object = Nothing
+        Run(Sub()
+                Dim command As Common.DbCommand = connection.CreateCommand()
+                command.CommandText = text
+                For Each value As Object In values
+                    Dim parameter As Common.DbParameter = command.CreateParameter()
+                    parameter.Value = value
+                    command.Parameters.Add(parameter)
+                Next
+                result = command.ExecuteScalar()
+            End Sub)
+        Return result
+    End Function
+
+    ''' <summary>Runs SQL with ? parameters on the program's main connection; returns the first value.</summary>
+    Public Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Return Sql(SubMain.VJDBConn, text, values)
+    End Function
+
     ''' <summary>A form's control, component or field, by its name in the code.</summary>
     Public Function Part(ByVal owner As Object, ByVal name As String) As Object
         Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase

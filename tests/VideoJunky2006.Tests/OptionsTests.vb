@@ -49,19 +49,8 @@ Public Module DialogChain
         config.MyPut(key, value)
     End Sub
 
-    Public Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim command As Common.DbCommand = SubMain.VJDBConn.CreateCommand()
-                        command.CommandText = sql
-                        For Each value As Object In values
-                            Dim parameter As Common.DbParameter = command.CreateParameter()
-                            parameter.Value = value
-                            command.Parameters.Add(parameter)
-                        Next
-                        result = command.ExecuteScalar()
-                    End Sub)
-        Return result
+    Public Function Scalar(ByVal text As String, ByVal ParamArray values() As Object) As Object
+        Return Sql(text, values)
     End Function
 
     ''' <summary>Saves the store's details through Tools > Options > Store information (a picked logo too).</summary>

@@ -1,22 +1,6 @@
 <Collection("Program")>
 Public Class RentalItemsTests
 
-    ''' <summary>Runs SQL on the program's main connection with ? parameters; returns the first value.</summary>
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = SubMain.VJDBConn.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
     ''' <summary>A title with one copy per tag in category 1; returns its RENTL_ID.</summary>
     Private Shared Function NewTitle(ByVal title As String, ByVal ParamArray tags() As String) As Integer
         Sql("INSERT INTO VJ_RENTAL_ITEM_HEADER (TITLE, CATEGORY_ID) VALUES (?, 1)", title)

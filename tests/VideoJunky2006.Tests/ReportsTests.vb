@@ -3,22 +3,6 @@ Imports System.Reflection
 <Collection("Program")>
 Public Class ReportsTests
 
-    ''' <summary>Runs SQL on the program's main connection with ? parameters; returns the first value.</summary>
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = SubMain.VJDBConn.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
     ''' <summary>An active customer with a unique surname; returns its CUST_REF.</summary>
     Private Shared Function NewCustomer(ByVal surname As String) As Integer
         Sql("INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_ID_NO, ACC_BAL, ACC_STATUS, CUST_TYPE) VALUES ('Test', ?, ?, 0, 1, 'Standard')", surname, surname)

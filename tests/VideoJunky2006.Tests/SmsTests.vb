@@ -3,26 +3,6 @@ Imports System.IO
 <Collection("Program")>
 Public Class SmsTests
 
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Return Query(SubMain.VJDBConn, text, values)
-    End Function
-
-    ''' <summary>Runs SQL with ? parameters on one of the program's connections; returns the first value.</summary>
-    Private Shared Function Query(ByVal db As Common.DbConnection, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = db.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
     Private Shared Sub NewCustomer(ByVal surname As String, ByVal cell As String)
         Sql("INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_CELL_TEL, ACC_STATUS) VALUES ('Sam', ?, ?, 1)", surname, cell)
     End Sub
@@ -344,7 +324,7 @@ Public Class SmsTests
 
     Private Shared Function Prints(ByVal surname As String) As Integer
         Dim cust As Object = Sql("SELECT CUST_REF FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname)
-        Return CInt(Query(SubMain.FPDBconn, "SELECT COUNT(*) FROM REG_CUST_INDEX r JOIN REG_FINGERPRINTS f ON r.FP_ID = f.FP_ID WHERE CUST_REF = ?", cust))
+        Return CInt(Sql(SubMain.FPDBconn, "SELECT COUNT(*) FROM REG_CUST_INDEX r JOIN REG_FINGERPRINTS f ON r.FP_ID = f.FP_ID WHERE CUST_REF = ?", cust))
     End Function
 
     <Fact>

@@ -3,22 +3,6 @@ Imports System.IO
 <Collection("Program")>
 Public Class UsersTests
 
-    ''' <summary>Runs SQL on one of the program's connections with ? parameters; returns the first value.</summary>
-    Private Shared Function Sql(ByVal conn As Common.DbConnection, ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = conn.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
     ''' <summary>Tools > Create User: a user named name (surname Tester) with the general and customer permissions only.</summary>
     Private Shared Sub NewUser(ByVal name As String, ByVal password As String)
         Harness.Run(Sub()
