@@ -263,7 +263,7 @@ Public Class frmRental_Trans_FastReturns
                     Dim PrepaidAmount As Double = oRs1_MyDS.Tables(0).Rows(0)("RENTL_COST")
                     Dim ContractCust As Boolean = oRs1_MyDS.Tables(0).Rows(0)("CONTRCT_CUST")
                     Dim TotalIncome As Double = oRs1_MyDS.Tables(0).Rows(0)("TOTAL_INCOME")
-                    Dim AccBal As Integer = oRs1_MyDS.Tables(0).Rows(0)("ACC_BAL")
+                    Dim AccBal As Double = oRs1_MyDS.Tables(0).Rows(0)("ACC_BAL")
                     iLateFee = LateFeeAmount(ContractCust, CategoryID, PrepaidAmount, LateFee, LateTime, CutOffTime, DateRented, DueDate, CustRef)
                     If NullHelper(oRs1_MyDS.Tables(0).Rows(0)("RETURN_REMARKS")) <> "" Then
                         MessageBox.Show("A return Comment has been logged." & vbCrLf & vbCrLf & "Comment :" & NullHelper(oRs1_MyDS.Tables(0).Rows(0)("RETURN_REMARKS")) & vbCrLf & vbCrLf, "Video Junky: Return Comment", MessageBoxButtons.OK, MessageBoxIcon.Information)

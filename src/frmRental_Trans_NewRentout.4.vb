@@ -340,7 +340,7 @@ Partial Public Class frmRental_Trans_NewRentout
             Dim ItemTitle As String
             Dim Cost As Double
             Dim ContractCust As Boolean
-            Dim CustAccBal As Integer
+            Dim CustAccBal As Double
             Dim ItemIncomeTotal As Double
 
 
@@ -358,7 +358,7 @@ Partial Public Class frmRental_Trans_NewRentout
             CategoryID = CInt(RentOutItem.Tables(0).Rows(0)("CATEGORY_ID"))
             Cost = CDbl(RentOutItem.Tables(0).Rows(0)("RENTL_COST")) 'associated cost bound to rentl_id
             ContractCust = CBool(RentOutItem.Tables(0).Rows(0)("CONTRCT_CUST"))
-            CustAccBal = CInt(RentOutItem.Tables(0).Rows(0)("ACC_BAL"))
+            CustAccBal = CDbl(RentOutItem.Tables(0).Rows(0)("ACC_BAL"))
             ItemIncomeTotal = CDbl(RentOutItem.Tables(0).Rows(0)("TOTAL_INCOME"))
 
 

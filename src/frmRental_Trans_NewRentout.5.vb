@@ -271,7 +271,7 @@ Partial Public Class frmRental_Trans_NewRentout
         ' References to the old image are now invalid.
         ' (We hope.)
         ' Load the new image to get its size.
-        Dim deleteme As New Bitmap(file_name)
+        Dim deleteme As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make a new bitmap the right size.
         m_Bitmap = New Bitmap(deleteme.Width, deleteme.Height)

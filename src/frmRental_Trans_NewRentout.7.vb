@@ -329,7 +329,7 @@ SendToNext:
                         tPhotoLoc = GetConSet("13")
                         tmpImg = Image.FromFile(tPhotoLoc)
                     Else
-                        tmpImg = Image.FromFile(strCps_Path & tPhotoLoc)
+                        tmpImg = Image.FromStream(New MemoryStream(File.ReadAllBytes(strCps_Path & tPhotoLoc)))
                     End If
                     Me.imgList_Customers.Images.Add(tmpImg)
                     Me.lstviewAuth_Renters.Items.Add(tAuthFName & " " & tAuthSName)

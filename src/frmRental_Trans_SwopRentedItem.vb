@@ -71,7 +71,7 @@ Public Class frmRental_Trans_SwopRentedItem
 
             ' check for tag
             Dim cmd As New OleDbCommand("SELECT ITEM_ID FROM VJ_RENTAL_ITEMS WHERE (ITEM_REF = ?) ", VJDBConn)
-            cmd.Parameters.AddWithValue("@ItemRef", tbxOldTag.Text & " ")
+            cmd.Parameters.AddWithValue("@ItemRef", tbxOldTag.Text)
             ' ExecuteScalar returns the first ITEM_ID, or Nothing when no row matches. Nothing
             ' converts to 0, so zero here means the old tag was not found.
             Dim Count As Integer = cmd.ExecuteScalar

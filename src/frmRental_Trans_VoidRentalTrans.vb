@@ -209,7 +209,7 @@ Public Class frmRental_Trans_VoidRentalTrans
         If (m_Bitmap IsNot Nothing) Then
             m_Bitmap.Dispose() ' free any previously loaded bitmap
         End If
-        Dim bm_from_file As New Bitmap(file_name)
+        Dim bm_from_file As New Bitmap(New MemoryStream(File.ReadAllBytes(file_name)))
 
         ' Make a copy of the bitmap.
         m_Bitmap = New Bitmap( _

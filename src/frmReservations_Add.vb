@@ -89,7 +89,7 @@ Public Class frmReservations_Add
         If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
         ' Copying into a fresh bitmap and disposing the loaded one releases the file, so the photo
         ' file is not held locked while shown.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)

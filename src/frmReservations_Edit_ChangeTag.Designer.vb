@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmReservations_Edit_ChangeTag
     Inherits System.Windows.Forms.Form
 
