@@ -4,7 +4,7 @@
 ' database, one TEXT table [Sheet$] per sheet named by its first row.
 ' Jet SQL is handed on with these rewrites (text in '...' aside): ";" dropped (one statement per
 ' command), @@IDENTITY -> last_insert_rowid(), [t.col] -> [t].[col], UPDATE t SET t.col -> SET col,
-' TOP n -> LIMIT n, Date()[-n] and Now() -> datetime(), Day/Month/Year -> strftime, DateValue,
+' TOP n -> LIMIT n, SELECT t.col -> t.col AS col (SQLite names it col:1 after a parenthesised join), Date()[-n] and Now() -> datetime(), Day/Month/Year -> strftime, DateValue,
 ' DateSerial, IsNull(x) -> (x IS NULL), Right -> substr, Sum -> a REAL sum (SQLite types a column by its
 ' first value, so a sum starting whole lost later fractions), and date text in quotes (Jet reads it by the
 ' locale) -> 'yyyy-MM-dd HH:mm:ss'. Left as they are: "?" parameters (bound by position), [names],
@@ -447,6 +447,8 @@ Namespace Global.System.Data.OleDb
             If Regex.IsMatch(s, "^\s*UPDATE\b", RegexOptions.IgnoreCase) Then s = Regex.Replace(s, "(\bSET\s+|,\s*)[\w\[\]]+\.(?=[\w\[\]]+\s*=)", "$1", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(s, "\bTOP\s+(\d+)\b", RegexOptions.IgnoreCase)
             If top.Success Then s = s.Remove(top.Index, top.Length) & " LIMIT " & top.Groups(1).Value
+            Dim sel As Match = Regex.Match(s, "^\s*SELECT\b(.*?)\bFROM\b", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
+            If sel.Success Then s = s.Substring(0, sel.Groups(1).Index) & Regex.Replace(sel.Groups(1).Value, "(?<=^|,)(\s*\w+\.(\w+))\s*(?=,|$)", "$1 AS $2 ") & s.Substring(sel.Groups(1).Index + sel.Groups(1).Length)
             s = Regex.Replace(s, "\bDate\(\)\s*([-+])\s*(\d+)", "datetime('now','localtime','start of day','$1$2 days')", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bDate\(\)", "datetime('now','localtime','start of day')", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bNow\(\)", "datetime('now','localtime')", RegexOptions.IgnoreCase)

@@ -74,7 +74,7 @@ Public Class CustomersTests
         For i As Integer = 0 To fines.Length - 1
             Dim tag As String = surname & (i + 1)
             Title(tag, tag)
-            Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, PAYMENT_TYPE, TOTAL_AMOUNT, RENTED_DTE) VALUES (?, 'Cash', 20, ?)", cust, Today.AddDays(-3))
+            Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, PAYMENT_TYPE, TOTAL_AMOUNT, RENTED_DTE, LAST_UPD_PSN) VALUES (?, 'Cash', 20, ?, 'VJ User')", cust, Today.AddDays(-3))
             Sql("INSERT INTO VJ_RENTAL_TRANS_FINES (CUST_REF, RENTL_TRANS_ID, ITEM_ID, FINE_AMNT, REASON, LAST_UPD_PSN, PAID) VALUES (?, (SELECT MAX(RENTL_TRANS_ID) FROM VJ_RENTAL_TRANS_HEADER), (SELECT ITEM_ID FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = ?), ?, ?, 'VJ User', FALSE)", cust, tag, fines(i), tag & " returned late")
             Sql("UPDATE VJ_CUSTOMERS SET ACC_BAL = ACC_BAL - ? WHERE CUST_REF = ?", fines(i), cust)
         Next

@@ -44,9 +44,12 @@ Public Class RentalTransactionsTests
 
     ''' <summary>A category costing 20 a day (late fee 10, late from 00:00) with the given return cut-off hour and minute.</summary>
     Private Shared Function NewCategory(ByVal name As String, Optional ByVal cutoffHour As Integer = 23, Optional ByVal cutoffMinute As Integer = 59) As Integer
-        Sql("INSERT INTO VJ_RENTAL_CATEGORIES (RENTL_CATEGORY, RENTL_COST, LATE_FEE, LATE_TIME, RETURN_CUTOFF_TIME) VALUES (?, 20, 10, ?, ?)",
+        Sql("INSERT INTO VJ_RENTAL_CATEGORIES (RENTL_CATEGORY, RENTL_COST, LATE_FEE, LATE_TIME, RETURN_CUTOFF_TIME, CATEGORY_DESC) VALUES (?, 20, 10, ?, ?, 'Rentals')",
             name, New Date(1899, 12, 30), New Date(1899, 12, 30, cutoffHour, cutoffMinute, 0))
-        Return CInt(Sql("SELECT CATEGORY_ID FROM VJ_RENTAL_CATEGORIES WHERE RENTL_CATEGORY = ?", name))
+        Dim id As Integer = CInt(Sql("SELECT CATEGORY_ID FROM VJ_RENTAL_CATEGORIES WHERE RENTL_CATEGORY = ?", name))
+        ' The rental form finds a cash customer's copy only when its category is in a contract plan (its query joins the plan items).
+        Sql("INSERT INTO VJ_CONTRACT_PLAN_ITEMS (PLAN_ID, CATEGORY_ID, RENTL_PRICE) VALUES (0, ?, 20)", id)
+        Return id
     End Function
 
     ''' <summary>A copy tagged tag of the title (made when new) in the category; returns its ITEM_ID.</summary>

@@ -18,7 +18,7 @@ Public Class ReportsTests
 
     ''' <summary>A cash rental of the copy, still out, with its dates as the rental form writes them.</summary>
     Private Shared Sub NewRental(ByVal cust As Integer, ByVal item As Integer, ByVal rented As Date, ByVal due As Date, Optional ByVal price As Double = 10)
-        Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, PAYMENT_TYPE, TOTAL_AMOUNT, RENTED_DTE) VALUES (?, 'Cash', ?, ?)", cust, price, Format(rented, "dd MMMM yyyy"))
+        Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, PAYMENT_TYPE, TOTAL_AMOUNT, RENTED_DTE, LAST_UPD_PSN) VALUES (?, 'Cash', ?, ?, 'VJ User')", cust, price, Format(rented, "dd MMMM yyyy"))
         Sql("INSERT INTO VJ_RENTAL_TRANS_ITEMS (RENTAL_TRANS_ID, ITEM_ID, RENTL_DUE_DTE, RENTL_PRICE, RENTL_STATUS) VALUES (last_insert_rowid(), ?, ?, ?, 'OUT')", item, Format(due, "dd MMMM yyyy"), price)
     End Sub
 

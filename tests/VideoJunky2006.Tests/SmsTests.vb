@@ -100,7 +100,7 @@ Public Class SmsTests
         NewCustomer("SmsTagged", "0821110053")
         Dim ref As Func(Of String, Object) = Function(surname) Sql("SELECT CUST_REF FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname)
         Sql("UPDATE VJ_CUSTOMERS SET CUST_DOB = ? WHERE CUST_SURNAME = 'SmsBirthday'", Today.AddYears(-30))
-        Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, RENTED_DTE) VALUES (?, ?)", ref("SmsOverdue"), Today.AddDays(-3))
+        Sql("INSERT INTO VJ_RENTAL_TRANS_HEADER (CUST_REF, PAYMENT_TYPE, RENTED_DTE, LAST_UPD_PSN) VALUES (?, 'Cash', ?, 'VJ User')", ref("SmsOverdue"), Today.AddDays(-3))
         Sql("INSERT INTO VJ_RENTAL_TRANS_ITEMS (RENTAL_TRANS_ID, ITEM_ID, RENTL_DUE_DTE, RENTL_STATUS) VALUES (?, 0, ?, 'OUT')", Sql("SELECT MAX(RENTL_TRANS_ID) FROM VJ_RENTAL_TRANS_HEADER"), Today.AddDays(-1))
         Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (0, ?, ?, 'RESERVED', ?)", ref("SmsTagged"), Today, True)
         Harness.Dialogs.Clear()
