@@ -184,7 +184,7 @@ Public Class frmCustomers_Add
         If m_Bitmap Is Nothing = False Then
             m_Bitmap.Dispose()
         End If
-        Dim original_bm As New Bitmap(file_name)
+        Dim original_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(original_bm.Width, original_bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(original_bm, 0, 0)
@@ -470,7 +470,9 @@ Public Class frmCustomers_Add
                 ' The photo is always stored as JPEG named from name and surname. For example
                 ' "Ann" and "Lee" give "\Photos\Customers\AnnLee.jpg" under the base path. The
                 ' relative path kept in lblPhotoPath is what is saved in CUST_PHOTO.
-                new_bm.Save(basepath & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg", Imaging.ImageFormat.Jpeg)
+                Using photo As IO.Stream = IO.File.Create(basepath & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
+                    new_bm.Save(photo, Imaging.ImageFormat.Jpeg)
+                End Using
                 Me.LoadUnlockedPhoto(basepath & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
                 lblPhotoPath.Text = "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg"
                 Me.Refresh()

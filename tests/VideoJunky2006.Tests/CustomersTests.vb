@@ -21,7 +21,7 @@ Public Class CustomersTests
     End Sub
 
     ''' <summary>Customers > Add: fills the required fields (and the date of birth) and saves; returns the form.</summary>
-    Private Shared Function AddCustomer(ByVal surname As String, Optional ByVal dob As String = "") As frmCustomers_Add
+    Private Shared Function AddCustomer(ByVal surname As String, Optional ByVal dob As String = "", Optional ByVal photo As String = "") As frmCustomers_Add
         Harness.Click(SubMain.MainForm, "mnuAddCustomer")
         Dim form As frmCustomers_Add = Harness.OpenForm(Of frmCustomers_Add)()
         form.tbxName.Text = "Cust"
@@ -29,6 +29,11 @@ Public Class CustomersTests
         form.tbxIDNo.Text = "ID" & surname
         form.tbxCustAddress.Text = "1 Road"
         form.tbxDOB.Text = dob
+        If photo <> "" Then
+            Harness.AnswerFileDialog(form.OpenFileDialog1, photo)
+            Harness.Click(form, "cmdAddPhotoFromFile")
+            Harness.OnDialog = Nothing
+        End If
         Harness.Click(form, "cmdOK")
         Return form
     End Function
@@ -86,8 +91,15 @@ Public Class CustomersTests
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
                         Harness.Dialogs.Clear()
-                        Dim form As frmCustomers_Add = AddCustomer("CuAdded", "12/03/1985")
+                        Dim photo As String = IO.Path.Combine(IO.Path.GetTempPath, "customer-photo.jpg")
+                        Using bmp As New Bitmap(4, 4)
+                            bmp.Save(photo, Imaging.ImageFormat.Jpeg)
+                        End Using
+                        IO.File.Delete(CStr(SubMain.GetConSet(1)) & "/Photos/Customers/CustCuAdded.jpg") ' no overwrite prompt
+                        Dim form As frmCustomers_Add = AddCustomer("CuAdded", "12/03/1985", photo)
                         Assert.Empty(Harness.Dialogs)
+                        Assert.Equal("\Photos\Customers\CustCuAdded.jpg", Sql("SELECT CUST_PHOTO FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'CuAdded'"))
+                        Assert.True(IO.File.Exists(CStr(SubMain.GetConSet(1)) & "/Photos/Customers/CustCuAdded.jpg"), "photo file")
                         Assert.Equal(#3/12/1985#, CDate(Sql("SELECT CUST_DOB FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'CuAdded'")))
                         Assert.True(CBool(Sql("SELECT ACC_STATUS FROM VJ_CUSTOMERS WHERE CUST_ID_NO = 'IDCuAdded'")))
                         Assert.True(form.cmdAddRenters.Enabled)

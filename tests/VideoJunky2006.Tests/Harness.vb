@@ -100,6 +100,15 @@ Public Module Harness
         Return Sql(SubMain.VJDBConn, text, values)
     End Function
 
+    ''' <summary>Answers the next file dialog with a path: types it into the file name box and clicks Open.</summary>
+    Public Sub AnswerFileDialog(ByVal dialog As FileDialog, ByVal path As String)
+        OnDialog = Function(f)
+                       If f.GetType.Name <> "DialogForm" Then Return False
+                       PickFile(dialog, path)
+                       Return True
+                   End Function
+    End Sub
+
     ''' <summary>A form's control, component or field, by its name in the code.</summary>
     Public Function Part(ByVal owner As Object, ByVal name As String) As Object
         Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.IgnoreCase

@@ -11,17 +11,6 @@ Public Class RentalItemsTests
         Return rentlId
     End Function
 
-    ''' <summary>Answers the next file dialog by typing the path into its file name box and clicking Open.</summary>
-    Private Shared Sub PickFile(ByVal dialog As FileDialog, ByVal path As String)
-        Dim field As Func(Of String, Object) = Function(name) GetType(FileDialog).GetField(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialog)
-        Harness.OnDialog = Function(f)
-                               If f.GetType.Name <> "DialogForm" Then Return False
-                               CType(field("fileNameComboBox"), ComboBox).Text = path
-                               CType(field("openSaveButton"), Button).PerformClick()
-                               Return True
-                           End Function
-    End Sub
-
     ''' <summary>A 4x4 picture to pick as a cover; deletes the cover the program would save for title, so no overwrite prompt shows.</summary>
     Private Shared Function NewCover(ByVal title As String) As String
         Dim cover As String = IO.Path.Combine(IO.Path.GetTempPath, "rentals-cover.jpg")
@@ -50,9 +39,9 @@ Public Class RentalItemsTests
                         Next
                         form.tbxActor.Text = "Actor One"
                         Harness.Click(form, "cmdAddActor")
-                        PickFile(form.OpenFileDialog1, cover)
+                        Harness.AnswerFileDialog(form.OpenFileDialog1, cover)
                         Harness.Click(form, "cmdMapCover")
-                        PickFile(form.OpenFileTrailer, trailer)
+                        Harness.AnswerFileDialog(form.OpenFileTrailer, trailer)
                         Harness.Click(form, "cmdMapTrailer")
                         Harness.OnDialog = Nothing
                         Harness.Click(form, "cmdSave")
@@ -87,7 +76,7 @@ Public Class RentalItemsTests
                         Assert.Equal("ED1", form.lstviewRentalItems.Items(0).SubItems(4).Text)
                         Harness.Click(form, "cmdEdit")
                         form.tbxDirector.Text = "New Director"
-                        PickFile(form.OpenFileDialog1, cover)
+                        Harness.AnswerFileDialog(form.OpenFileDialog1, cover)
                         Harness.Click(form, "cmdMapCover")
                         Assert.Equal(4, form.picCustPhoto.Image.Width)
                         form.tbxActor.Text = "New Actor"
