@@ -170,7 +170,7 @@ Partial Public Class frmContractPayment
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load the new image.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make a copy compatible with this form.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)

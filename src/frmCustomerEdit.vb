@@ -280,7 +280,7 @@ Partial Public Class frmCustomerEdit
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load the new bitmap.
-        bm_temp = New Bitmap(file_name)
+        bm_temp = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make sure the bitmap uses the correct pixel format.
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
@@ -450,9 +450,9 @@ Partial Public Class frmCustomerEdit
                     If Not System.IO.File.Exists(VJPhotoSet & AuthPhoto) Then
                         'Just get the standard photo
                         AuthPhoto = GetConSet("13")
-                        imgCust = Bitmap.FromFile(AuthPhoto)
+                        imgCust = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(AuthPhoto)))
                     Else
-                        imgCust = Bitmap.FromFile(VJPhotoSet & AuthPhoto)
+                        imgCust = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(VJPhotoSet & AuthPhoto)))
                     End If
                     imgList_Customers.Images.Add(imgCust) 'Add item to the image list
 
@@ -507,7 +507,9 @@ Partial Public Class frmCustomerEdit
                 End If
 
                 ' Save and display the bitmap.
-                m_Bitmap.Save(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Using photo As IO.Stream = IO.File.Create(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
+                    m_Bitmap.Save(photo, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
                 ' Reloaded through LoadUnlockedPhoto so the file just written is not left locked.
                 Me.LoadUnlockedPhoto(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
                 ' Stores the path relative to GetConSet(1). Save writes it to CUST_PHOTO.

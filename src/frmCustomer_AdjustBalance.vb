@@ -107,7 +107,7 @@ Public Class frmCustomer_AdjustBalance
         If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
 
         ' Load the image from the file.
-        Dim bm_temp As New Bitmap(file_name)
+        Dim bm_temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make a new bitmap at the same resolution.
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)

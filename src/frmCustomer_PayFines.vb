@@ -73,7 +73,7 @@ Public Class frmCustomer_PayFines
         If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
 
         ' Load the Bitmap from the file.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Copy the file into a new Bitmap.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)

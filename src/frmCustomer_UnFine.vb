@@ -193,7 +193,7 @@ Public Class frmCustomer_UnFine
         If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
 
         ' Load the raw bitmap.
-        Dim temp_bm As Bitmap = New Bitmap(file_name)
+        Dim temp_bm As Bitmap = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Create the real bitmap.
         m_Bitmap = New Bitmap(temp_bm.Width, temp_bm.Height)

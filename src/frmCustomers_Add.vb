@@ -414,9 +414,9 @@ Public Class frmCustomers_Add
                     ' image instead.
                     If System.IO.File.Exists(BasePath & saAuthPhoto) = False Then
                         PhotoFound = GetConSet("13")
-                        bm = Image.FromFile(PhotoFound)
+                        bm = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(PhotoFound)))
                     Else
-                        bm = Image.FromFile(BasePath & saAuthPhoto)
+                        bm = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(BasePath & saAuthPhoto)))
                     End If
                     imgList_Customers.Images.Add(bm)
 

@@ -124,7 +124,7 @@ Public Class frmCustomers_AddAuthRenters
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-        Dim bm_temp As New Bitmap(file_name)
+        Dim bm_temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm_temp, 0, 0)
@@ -181,7 +181,7 @@ Public Class frmCustomers_AddAuthRenters
                     If File.Exists(PhotoRoot & Photo) = False Then
                         image = imgNoCustPhoto.Image
                     Else
-                        image = Bitmap.FromFile(PhotoRoot & Photo)
+                        image = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(PhotoRoot & Photo)))
                     End If
                     imgList_Customers.Images.Add(image)
                     lstviewAuth_Renters.Items.Add(Name & " " & Surname)
@@ -250,8 +250,10 @@ Public Class frmCustomers_AddAuthRenters
                     End If
                 End If
                 ' Always written as JPEG, whatever the format of the chosen BMP, JPG or GIF file.
-                m_Bitmap.Save(ImagePath & "\Photos\" & "Customers" & "\" & tbxName.Text & tbxSurname.Text _
-                & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                Using photo As IO.Stream = IO.File.Create(ImagePath & "\Photos\" & "Customers" & "\" & tbxName.Text & tbxSurname.Text _
+                & ".jpg")
+                    m_Bitmap.Save(photo, System.Drawing.Imaging.ImageFormat.Jpeg)
+                End Using
                 LoadUnlockedPhoto(ImagePath & "\Photos\" & "Customers" & "\" & tbxName.Text & tbxSurname.Text & ".jpg")
                 ' lblPhotoPath holds the path relative to the photo root. Save stores this text in
                 ' AUTH_PHOTO.

@@ -105,7 +105,7 @@ Public Class frmCustomers_Wishlist_Add
         If m_Bitmap Is Nothing = False Then m_Bitmap.Dispose()
 
         ' Load the regular image.
-        Dim src_bm As New Bitmap(file_name)
+        Dim src_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Create the bitmap.
         m_Bitmap = New Bitmap(src_bm.Width, src_bm.Height)

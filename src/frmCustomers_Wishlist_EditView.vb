@@ -69,7 +69,7 @@ Public Class frmCustomers_Wishlist_EditView
         End If
 
         ' Load the file into a temporary Bitmap.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Copy the picture onto a new Bitmap
         ' to avoid locking the file.

@@ -140,7 +140,7 @@ Public Class frmFP_IdentifyCustomer
                                 ' If the photo file is missing, the image at GetConSet("13") is
                                 ' shown instead.
                                 If Not IO.File.Exists(ConSet & PhotoFileName) Then
-                                    .picCustPhoto.Image = System.Drawing.Image.FromFile(GetConSet("13"))
+                                    .picCustPhoto.Image = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(GetConSet("13"))))
                                 Else
                                     .LoadUnlockedPhoto(ConSet & PhotoFileName)
                                 End If

@@ -237,7 +237,7 @@ Public Class frmFindCustomer
                             ' as long as the image exists.
                             If System.IO.File.Exists(VJPath & lstviewCustomers.Items(X).SubItems(7).Text) Then
                                 tempName = lstviewCustomers.Items(X).SubItems(7).Text
-                                temp_CustPhoto = Bitmap.FromFile(VJPath & tempName)
+                                temp_CustPhoto = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(VJPath & tempName)))
                             Else
                                 ' The placeholder keeps one image per row even when the photo file
                                 ' is absent, so the index stays aligned.
@@ -878,7 +878,7 @@ Public Class frmFindCustomer
                 For X = 0 To lstviewCustomers.Items.Count - 1
                     If System.IO.File.Exists(VJPath & lstviewCustomers.Items(X).SubItems(7).Text) Then
                         tempName = lstviewCustomers.Items(X).SubItems(7).Text
-                        temp_CustPhoto = Bitmap.FromFile(VJPath & tempName)
+                        temp_CustPhoto = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(VJPath & tempName)))
                     Else
                         temp_CustPhoto = ImgNoCustPhoto.Image
                     End If
@@ -903,7 +903,7 @@ Public Class frmFindCustomer
                     For X = 0 To lstviewCustomers.Items.Count - 1
                         If System.IO.File.Exists(VJPath & lstviewCustomers.Items(X).SubItems(7).Text) Then
                             tempName = lstviewCustomers.Items(X).SubItems(7).Text
-                            temp_CustPhoto = Bitmap.FromFile(VJPath & tempName)
+                            temp_CustPhoto = Bitmap.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(VJPath & tempName)))
                         Else
                             temp_CustPhoto = ImgNoCustPhoto.Image
                         End If

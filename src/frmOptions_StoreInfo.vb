@@ -121,7 +121,7 @@ Public Class frmOptions_StoreInfo
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' The previous copy is disposed before picLogo.Image is pointed at the new one.
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)

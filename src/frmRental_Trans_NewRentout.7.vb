@@ -327,7 +327,7 @@ SendToNext:
                     ' GetConSet("13").
                     If Not File.Exists(strCps_Path & tPhotoLoc) Then
                         tPhotoLoc = GetConSet("13")
-                        tmpImg = Image.FromFile(tPhotoLoc)
+                        tmpImg = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(tPhotoLoc)))
                     Else
                         tmpImg = Image.FromStream(New MemoryStream(File.ReadAllBytes(strCps_Path & tPhotoLoc)))
                     End If

@@ -92,7 +92,7 @@ Public Class frmReportManager_CustParameters
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' Load the image.
         If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
-        Dim bm_from_file As New Bitmap(file_name)
+        Dim bm_from_file As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Copy the Bitmap.
         m_Bitmap = New Bitmap(bm_from_file.Width, bm_from_file.Height)

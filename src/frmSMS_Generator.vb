@@ -94,7 +94,7 @@ Public Class frmSMS_Generator
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' The previous copy is disposed here because each call creates a new one.
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-        Dim pic_bm As New Bitmap(file_name)
+        Dim pic_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(pic_bm.Width, pic_bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(pic_bm, 0, 0)

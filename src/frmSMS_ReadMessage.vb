@@ -71,7 +71,7 @@ Public Class frmSMS_ReadMessage
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
-        Dim bm_from_file As New Bitmap(file_name)
+        Dim bm_from_file As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm_from_file.Width, bm_from_file.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
 

@@ -58,7 +58,7 @@ Public Class frmSecurity_SelectUser
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load and store the image with the control.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)
@@ -114,7 +114,7 @@ Public Class frmSecurity_SelectUser
                     Picture = SubMain.NullHelper(dt.Tables(0).Rows(txtCol).Item("Pic_Path"))
 
                     If System.IO.File.Exists(StartUpPath & Picture) Then
-                        myImage = Image.FromFile(StartUpPath & Picture)
+                        myImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(StartUpPath & Picture)))
                     Else
                         If UCase(dt.Tables(0).Rows(txtCol).Item("UserName")) = "VJ USER" Then
                             myImage = Me.ImgVJUser.Image

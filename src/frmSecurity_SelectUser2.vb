@@ -68,7 +68,7 @@ Partial Public Class frmSecurity_SelectUser2
                     If System.IO.File.Exists(wpath & photopath) Then
                         ' The image from FromFile keeps its file open while it is in use, so the
                         ' photo file may stay locked while this screen is open.
-                        imgUser = System.Drawing.Image.FromFile(wpath & photopath)
+                        imgUser = System.Drawing.Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(wpath & photopath)))
                     ElseIf NullHelper(ds.Tables(0).Rows(counter).Item("UserName")) = "VJ USER" Then
                         imgUser = Me.ImgVJUser.Image
                     Else

@@ -154,7 +154,7 @@ Private Sub LoadUnlockedPhoto(ByVal file_name As String)
     If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
     ' Make a new bitmap without a lock.
-    Dim bm As New Bitmap(file_name)
+    Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
     ' The copy has the same pixel size as the source.
     m_Bitmap = New Bitmap(bm.Width, bm.Height)
     Dim gr As Graphics = Graphics.FromImage(m_Bitmap)

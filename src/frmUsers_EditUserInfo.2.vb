@@ -144,7 +144,7 @@ Partial Public Class frmUsers_EditUserInfo
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Load the picture into a temporary variable.
-        Dim bm As New Bitmap(file_name)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Make a new bitmap.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)

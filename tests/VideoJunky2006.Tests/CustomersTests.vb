@@ -38,6 +38,16 @@ Public Class CustomersTests
         Return form
     End Function
 
+    ''' <summary>A 4x4 picture to pick as the photo of customer "Cust" & surname; removes the copy the program would overwrite.</summary>
+    Private Shared Function NewPhoto(ByVal surname As String) As String
+        Dim photo As String = IO.Path.Combine(IO.Path.GetTempPath, "customer-photo.jpg")
+        Using bmp As New Bitmap(4, 4)
+            bmp.Save(photo, Imaging.ImageFormat.Jpeg)
+        End Using
+        IO.File.Delete(CStr(SubMain.GetConSet(1)) & "/Photos/Customers/Cust" & surname & ".jpg")
+        Return photo
+    End Function
+
     Private Shared Function Ref(ByVal surname As String) As Integer
         Return CInt(Sql("SELECT CUST_REF FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname))
     End Function
@@ -91,12 +101,7 @@ Public Class CustomersTests
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
                         Harness.Dialogs.Clear()
-                        Dim photo As String = IO.Path.Combine(IO.Path.GetTempPath, "customer-photo.jpg")
-                        Using bmp As New Bitmap(4, 4)
-                            bmp.Save(photo, Imaging.ImageFormat.Jpeg)
-                        End Using
-                        IO.File.Delete(CStr(SubMain.GetConSet(1)) & "/Photos/Customers/CustCuAdded.jpg") ' no overwrite prompt
-                        Dim form As frmCustomers_Add = AddCustomer("CuAdded", "12/03/1985", photo)
+                        Dim form As frmCustomers_Add = AddCustomer("CuAdded", "12/03/1985", NewPhoto("CuAdded"))
                         Assert.Empty(Harness.Dialogs)
                         Assert.Equal("\Photos\Customers\CustCuAdded.jpg", Sql("SELECT CUST_PHOTO FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'CuAdded'"))
                         Assert.True(IO.File.Exists(CStr(SubMain.GetConSet(1)) & "/Photos/Customers/CustCuAdded.jpg"), "photo file")
@@ -130,7 +135,7 @@ Public Class CustomersTests
     Public Sub FindCustomerBySurnameAndEditTheAddressAndDateOfBirth()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
-                        AddCustomer("CuFindme").Close()
+                        AddCustomer("CuFindme", , NewPhoto("CuFindme")).Close()
                         Harness.Click(SubMain.MainForm, "mnuEditCustomer")
                         Dim search As frmFindCustomer = Harness.OpenForm(Of frmFindCustomer)()
                         search.cmbSearchBy.Text = "Surname"
@@ -145,6 +150,7 @@ Public Class CustomersTests
                         Harness.Click(search, "cmdOK")
                         Dim edit As frmCustomerEdit = Harness.OpenForm(Of frmCustomerEdit)()
                         Assert.Equal("1 Road", edit.tbxCustAddress.Text)
+                        Assert.Equal(4, edit.picCustPhoto.Image.Width)
                         Harness.Click(edit, "cmdEdit")
                         edit.tbxCustAddress.Text = "9 New Road"
                         edit.tbxDOB.Text = "01/02/1990"
