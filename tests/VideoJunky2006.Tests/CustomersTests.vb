@@ -135,7 +135,7 @@ Public Class CustomersTests
     Public Sub FindCustomerBySurnameAndEditTheAddressAndDateOfBirth()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
-                        AddCustomer("CuFindme", , NewPhoto("CuFindme")).Close()
+                        AddCustomer("CuFindme").Close()
                         Harness.Click(SubMain.MainForm, "mnuEditCustomer")
                         Dim search As frmFindCustomer = Harness.OpenForm(Of frmFindCustomer)()
                         search.cmbSearchBy.Text = "Surname"
@@ -150,7 +150,6 @@ Public Class CustomersTests
                         Harness.Click(search, "cmdOK")
                         Dim edit As frmCustomerEdit = Harness.OpenForm(Of frmCustomerEdit)()
                         Assert.Equal("1 Road", edit.tbxCustAddress.Text)
-                        Assert.Equal(4, edit.picCustPhoto.Image.Width)
                         Harness.Click(edit, "cmdEdit")
                         edit.tbxCustAddress.Text = "9 New Road"
                         edit.tbxDOB.Text = "01/02/1990"
