@@ -47,8 +47,8 @@ Public Class RentalTransactionsTests
         Sql("INSERT INTO VJ_RENTAL_CATEGORIES (RENTL_CATEGORY, RENTL_COST, LATE_FEE, LATE_TIME, RETURN_CUTOFF_TIME, CATEGORY_DESC) VALUES (?, 20, 10, ?, ?, 'Rentals')",
             name, New Date(1899, 12, 30), New Date(1899, 12, 30, cutoffHour, cutoffMinute, 0))
         Dim id As Integer = CInt(Sql("SELECT CATEGORY_ID FROM VJ_RENTAL_CATEGORIES WHERE RENTL_CATEGORY = ?", name))
-        ' The rental form finds a cash customer's copy only when its category is in a contract plan (its query joins the plan items).
-        Sql("INSERT INTO VJ_CONTRACT_PLAN_ITEMS (PLAN_ID, CATEGORY_ID, RENTL_PRICE) VALUES (0, ?, 20)", id)
+        ' The rental form finds a cash customer's copy only when its category is in a contract plan: the seeded plan (1) at 20.
+        Sql("INSERT INTO VJ_CONTRACT_PLAN_ITEMS (PLAN_ID, CATEGORY_ID, RENTL_PRICE) VALUES (1, ?, 20)", id)
         Return id
     End Function
 
@@ -169,10 +169,8 @@ Public Class RentalTransactionsTests
     <Fact>
     Public Sub ContractRentalIsPricedByThePlanAndTakenFromTheBalance()
         Dim cat As Integer = NewCategory("RT Contract")
-        Sql("INSERT INTO VJ_CONTRACT_PLANS (PLAN_NAME) VALUES ('RT Plan')")
-        Dim plan As Integer = CInt(Sql("SELECT PLAN_ID FROM VJ_CONTRACT_PLANS WHERE PLAN_NAME = 'RT Plan'"))
-        Sql("INSERT INTO VJ_CONTRACT_PLAN_ITEMS VALUES (?, ?, 7)", plan, cat)
-        Dim cust As Integer = NewCustomer("RentContract", 50, plan)
+        Sql("UPDATE VJ_CONTRACT_PLAN_ITEMS SET RENTL_PRICE = 7 WHERE CATEGORY_ID = ?", cat)
+        Dim cust As Integer = NewCustomer("RentContract", 50, 1)
         NewCopy("Rent Contract A", "RCA1", cat)
         Harness.Dialogs.Clear()
         Dim form As frmRental_Trans_NewRentout = OpenRental("RentContract")
