@@ -169,9 +169,7 @@ Partial Public Class frmMain
                 If CBool(.MyGet("UseFPIdentification")) = True Then
 
 
-                    ' Only the fingerprint path refuses a second window. This class reads the flag
-                    ' but never sets it, so whatever opens and closes frmFP_IdentifyCustomer must
-                    ' keep it current, or every later rental click stops here.
+                    ' Only the fingerprint path refuses a second window.
                     If IdentifyCustDialogisOpen = True Then 'TEST IF THE FINGERPRINT DIALOG IS ALREADY OPEN
 
                         MessageBox.Show("The fingerprint identity dialog is already open", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -189,6 +187,7 @@ Partial Public Class frmMain
                         .Show()
 
                     End With
+                    IdentifyCustDialogisOpen = True
 
 
                     'SHOW NORMAL CUSTOMER SEARCH
