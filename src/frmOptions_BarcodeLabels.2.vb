@@ -153,7 +153,7 @@ Partial Public Class frmOptions_BarcodeLabels
 
             Dim SQLcnsb As String
             cnsb2.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & SubMain.GetConSet(10) & _
-                                ";Jet OLEDB:Database Password=" & SubMain.GetConSet(2) & ";"
+                                ";Jet OLEDB:Database Password=" & SubMain.GetConSet(3) & ";"
             cnsb2.Open()
 
             SQLcnsb = "SELECT * FROM VJ_STORE_INFO"

@@ -350,7 +350,7 @@ Public Class frmOptions_RentalReceipt
 
 
             'get all the NECESSARY store info
-            oleConPrintPage.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(2) & ";"
+            oleConPrintPage.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(3) & ";"
             oleConPrintPage.Open()
 
             Dim strsql As String = "SELECT * FROM VJ_STORE_INFO"

@@ -73,7 +73,7 @@ Public Class frmOptions_StoreInfo
             = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" _
             & SubMain.GetConSet(10) _
             & ";Jet OLEDB:Database Password=" _
-            & SubMain.GetConSet(2) & ";"
+            & SubMain.GetConSet(3) & ";"
 
             DB_CNX.Open()
 
@@ -151,7 +151,7 @@ Public Class frmOptions_StoreInfo
             = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" _
             & SubMain.GetConSet(10) _
             & ";Jet OLEDB:Database Password=" _
-            & SubMain.GetConSet(2) & ";"
+            & SubMain.GetConSet(3) & ";"
 
             DB_CNX.Open()
             DB_tran = DB_CNX.BeginTransaction()

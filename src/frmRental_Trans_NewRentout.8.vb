@@ -69,7 +69,7 @@ Partial Public Class frmRental_Trans_NewRentout
                 ' Jet provider for an Access database; the file and password come from connection
                 ' settings.
                 myConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & _
-                ";Jet OLEDB:Database Password=" & GetConSet(2) & ";"
+                ";Jet OLEDB:Database Password=" & GetConSet(3) & ";"
                 myConn.Open()
 
                 strsql = "SELECT * FROM VJ_STORE_INFO"

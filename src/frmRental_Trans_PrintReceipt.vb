@@ -269,7 +269,7 @@ Public Class frmRental_Trans_PrintReceipt
             End If
 
             'Load Store Info
-            dbConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(2) & ";" 'Start new connection
+            dbConnection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & GetConSet(10) & ";Jet OLEDB:Database Password=" & GetConSet(3) & ";" 'Start new connection
             dbConnection.Open()
 
             'Grab Header & Footer info

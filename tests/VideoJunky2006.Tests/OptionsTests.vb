@@ -352,4 +352,29 @@ Public Class OptionsTests
         Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM VJ_TAX_OPTIONS WHERE TAX_NAME = ?", "Levy")))
         Assert.Equal({"Only 1 tax option can be active at any given time. Please make the tax option thats active inactive."}, Harness.Dialogs)
     End Sub
+
+    <Fact>
+    Public Sub StoreInformationOpensAfterOnlyTheSecurityPasswordIsChanged()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim old As String = CStr(SubMain.GetConSet(2))
+        Dim change As Action(Of String, String) =
+            Sub(from, [to]) Through(SubMain.MainForm, "mnuDB_Passwords", Sub(page)
+                                                                           Dim form As frmDB_ChangeDBPassword = page
+                                                                           form.chbMainDB.Checked = False
+                                                                           form.chbSecDB.Checked = True
+                                                                           form.tbxOldsecPS.Text = from
+                                                                           form.tbxNewsecPS.Text = [to]
+                                                                           form.tbxVerifysecPS.Text = [to]
+                                                                           Harness.Click(form, "cmdChangePS")
+                                                                       End Sub)
+        change(old, "Changed3")
+        Try
+            Assert.Equal("Changed3", SubMain.GetConSet(2))
+            Harness.Dialogs.Clear()
+            Options("cmdStoreInformation", Sub(page) Assert.IsType(Of frmOptions_StoreInfo)(page))
+            Assert.Empty(Harness.Dialogs)
+        Finally
+            change("Changed3", old)
+        End Try
+    End Sub
 End Class
