@@ -348,7 +348,7 @@ Partial Public Class frmMain
         Dim FindCustomer As frmFindCustomer
         Try
             ' Fingerprint registration is refused while the customer identification dialog is
-            ' open. Nothing in this class sets the flag.
+            ' open.
             If IdentifyCustDialogisOpen = True Then
                 MessageBox.Show("You cannot register fingerprints while the Customer Identification dialog is open." & vbCrLf & vbCrLf & "Please close it and try this option again.", "Video Junky: Fingerprint Registration", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
