@@ -20,6 +20,8 @@ Public Class frmProd_Add_Products
     Private Sub frmProd_Add_Products_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StyleXP(Me)
         SetColourScheme()
+        Me.tbxCostPerItem.Text = FormatCurrency(0, 2)
+        Me.tbxCostPerOrderUnit.Text = FormatCurrency(0, 2)
     End Sub
 
     Private Sub frmProd_Add_Products_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -352,7 +354,7 @@ Public Class frmProd_Add_Products
     'Format SELLING PRICE (Text)Box
     Private Sub tbxSellPrice_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbxSellPrice.Validating
         ' FormatCurrency uses two decimals and the current culture. Under a culture whose currency
-        ' symbol is R, an entry of 12.5 becomes "R 12.50", matching the "R 0.00" shown at startup.
+        ' symbol is R, an entry of 12.5 becomes "R 12.50", as the cost boxes show zero at startup.
         Try
             If IsNumeric(Me.tbxSellPrice.Text) Then Me.tbxSellPrice.Text = FormatCurrency(Me.tbxSellPrice.Text, 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)
         Catch ex As Exception

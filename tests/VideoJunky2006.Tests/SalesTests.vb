@@ -137,8 +137,6 @@ Public Class SalesTests
                         form.cmbProdType.Text = "Snacks"
                         form.cmbSuppName.SelectedValue = CLng(supplier)
                         form.tbxSellPrice.Text = "12.50"
-                        form.tbxCostPerItem.Text = "6"
-                        form.tbxCostPerOrderUnit.Text = "60"
                         form.numCurrStock.Value = 20
                         Harness.Click(form, "cmdSave")
                         Assert.Equal("Your reference number alreay exists. Please enter a unique reference number.", Balloon())
@@ -155,7 +153,7 @@ Public Class SalesTests
                         Assert.False(form.cmdSave.Enabled)
                         form.Dispose()
                     End Sub)
-        Assert.Equal(20L, Scalar("SELECT CURRENT_STOCK FROM VJ_PRODUCTS WHERE PROD_REF = 'SALESCOLA' AND SELLING_PRICE = 12.5 AND PROD_TYPE = 'Snacks'"))
+        Assert.Equal(20L, Scalar("SELECT CURRENT_STOCK FROM VJ_PRODUCTS WHERE PROD_REF = 'SALESCOLA' AND SELLING_PRICE = 12.5 AND PROD_TYPE = 'Snacks' AND COST_PER_ORDER_ITEM = 0 AND ORDER_UNIT_COST = 0"))
         Assert.Equal("\Photos\Covers\Sales Cola.jpg", Scalar("SELECT PHOTO_PATH FROM VJ_PRODUCTS WHERE PROD_REF = 'SALESCOLA'"))
         Assert.True(IO.File.Exists(cover))
     End Sub
