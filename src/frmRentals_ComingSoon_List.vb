@@ -329,6 +329,9 @@ Public Class frmRentals_ComingSoon_List
                     .cmbItemCategory.SelectedValue = CLng(Me.lstviewRentals.SelectedItems(0).SubItems(4).Text)
 
                     .CS_ID = Me.lstviewRentals.SelectedItems(0).SubItems(5).Text
+                    .tbxCostPrice.Text = FormatCurrency(0, 2)
+                    .tbxTotalIncome.Text = FormatCurrency(0, 2)
+                    .MdiParent = SubMain.MainForm
                     .Show()
 
                 End With

@@ -357,9 +357,9 @@ Public Class RentalItemsTests
                         Harness.Click(list, "cmdCreateRental")
                         Dim add As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
                         Assert.Equal("Soon Arrived", add.tbxTitle.Text)
+                        Assert.Same(SubMain.MainForm, add.MdiParent)
                         add.cmbType.SelectedIndex = 0
                         add.tbxCostPrice.Text = "9"
-                        add.tbxTotalIncome.Text = "0"
                         add.tbxTagNo.Text = "SOON1"
                         Harness.Click(add, "cmdAdd")
                         Harness.Click(add, "cmdSave")
@@ -367,7 +367,7 @@ Public Class RentalItemsTests
                         list.Dispose()
                     End Sub)
         Assert.Empty(Harness.Dialogs)
-        Assert.Equal("Soon Arrived", Sql("SELECT TITLE FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'SOON1'"))
+        Assert.Equal("Soon Arrived", Sql("SELECT TITLE FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'SOON1' AND ITEM_COST = 9 AND TOTAL_INCOME = 0"))
         Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM VJ_RENTAL_COMMING_SOON WHERE TITLE = 'Soon Arrived'")))
     End Sub
 
