@@ -206,7 +206,7 @@ Public Class frmReservations_Add
 
 #Region "Control Events"
 
-    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click
+    Private Sub cmdCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCancel.Click, cmdCancel2.Click
         Closeform()
     End Sub
 
