@@ -443,6 +443,7 @@ Partial Public Class frmReservations_Edit
 #End Region
 
 #Region "Printing"
+    Private CurrItem As Integer
     Private Sub PrintDoc_Reservations_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc_Reservations.PrintPage
         Try
             Dim PrintFont_Title As Font
@@ -517,7 +518,8 @@ Partial Public Class frmReservations_Edit
             Dim i As Integer
             ' Rows start at y 180 and move down 20 each, so 12 rows end at 180 + 20 × 12 = 420.
             CurY = 180
-            For i = 0 To lstviewReservations.Items.Count - 1
+            For i = CurrItem To lstviewReservations.Items.Count - 1
+                If CurY >= 400 Then Exit For
                 e.Graphics.DrawImage(Me.imgList_Icons.Images.Item(0), 30, CurY)
                 e.Graphics.DrawString(lstviewReservations.Items(i).Text, PrintFont_Details, Brushes.Black, 50, CurY)
                 e.Graphics.DrawString(lstviewReservations.Items(i).SubItems(1).Text, PrintFont_Details, Brushes.Black, 110, CurY)
@@ -529,12 +531,15 @@ Partial Public Class frmReservations_Edit
                 e.Graphics.DrawString(lstviewReservations.Items(i).SubItems(7).Text, PrintFont_Details, Brushes.Black, 740, CurY)
                 CurY = CurY + 20
             Next
+            CurrItem = i
 
-            ' More than 11 rows (180 + 20 × 11 = 400) sets HasMorePages.
-            If CurY > 400 Then
+            ' A page holds 11 rows (180 + 20 × 11 = 400); the next page goes on from CurrItem, which
+            ' goes back to 0 after the last page.
+            If CurrItem < lstviewReservations.Items.Count Then
                 e.HasMorePages = True
             Else
                 e.HasMorePages = False
+                CurrItem = 0
             End If
         Catch ex As Exception
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Loading Reservations PrintPreview", Me.Name.ToString)

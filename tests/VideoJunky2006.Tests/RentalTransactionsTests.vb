@@ -476,6 +476,30 @@ Public Class RentalTransactionsTests
     End Sub
 
     <Fact>
+    Public Sub PrintedReservationListGoesOnFromTheRowReached()
+        Dim cust As Integer = NewCustomer("RentPrintList")
+        Dim cat As Integer = NewCategory("RT Print List")
+        Dim day As Date = Today.AddDays(13)
+        For n As Integer = 1 To 12
+            Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Print List", "RPL" & n, cat), cust, day)
+        Next
+        Harness.Dialogs.Clear()
+        Dim form As frmReservations_Edit = ManageReservations(day)
+        Dim pages As Integer = 0
+        Harness.Run(Sub()
+                        Assert.Equal(12, form.lstviewReservations.Items.Count)
+                        AddHandler form.PrintDoc_Reservations.PrintPage, Sub(s, e)
+                                                                            pages += 1
+                                                                            e.HasMorePages = e.HasMorePages AndAlso pages < 5 ' a list that never ends stops here
+                                                                        End Sub
+                        Harness.Click(form, "cmdPrint")
+                        form.Dispose()
+                    End Sub)
+        AssertNoErrors()
+        Assert.Equal(2, pages)
+    End Sub
+
+    <Fact>
     Public Sub SwapTagMovesTheReservationToAnotherCopy()
         Dim cust As Integer = NewCustomer("RentChangeTag")
         Dim cat As Integer = NewCategory("RT Change Tag")
