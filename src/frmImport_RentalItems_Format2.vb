@@ -284,6 +284,11 @@ Public Class frmImport_RentalItems_Format2
                                 sBuilder.Append(CStr(ErrCount) & ">Title: " & strTitle & " - The tag number is missing.")
                                 sBuilder.Append(vbCrLf)
                             End If
+                            If IsTagNoTaken(strTagNo) Then
+                                ErrCount += 1
+                                sBuilder.Append(CStr(ErrCount) & ">Title: " & strTitle & " - Tag number (" & strTagNo & ") is already in use.")
+                                sBuilder.Append(vbCrLf)
+                            End If
 
                             strRentalType = CStr(NullHelper((ds.Tables(0).Rows(I).Item("RENTAL_TYPES"))))
 

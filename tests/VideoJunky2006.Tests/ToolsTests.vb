@@ -45,7 +45,7 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Public Sub ImportRentalsFormat2AddsOneTitleOncePerRowAndRefusesFormat1Rows()
+    Public Sub ImportRentalsFormat2AddsOneTitleOncePerRowAndRefusesFormat1RowsAndTakenTags()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Dialogs.Clear()
         Dim wrong() As String = Import("cmdRentalsF2_Import", "RENTAL_ITEMS_FORMAT_1.xls", "RENTAL_ITEMS_FORMAT_2.xls")
@@ -55,6 +55,10 @@ Public Class ToolsTests
         Dim id As Object = Scalar("SELECT RENTL_ID FROM VJ_RENTAL_ITEM_HEADER WHERE TITLE = ?", "Imported Voyage")
         Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM VJ_RENTAL_ITEM_HEADER WHERE TITLE = ?", "Imported Voyage")))
         Assert.Equal("IMP-201,IMP-202", Scalar("SELECT group_concat(ITEM_REF) FROM (SELECT ITEM_REF FROM VJ_RENTAL_ITEMS WHERE RENTL_ID = ? ORDER BY ITEM_REF)", id))
+        Dim again() As String = Import("cmdRentalsF2_Import", "RENTAL_ITEMS_FORMAT_2.xls")
+        Assert.Equal("Cannot Import!", again(0))
+        Assert.Contains("1>Title: Imported Voyage - Tag number (IMP-201) is already in use.", again(1))
+        Assert.Equal(1L, CLng(Scalar("SELECT COUNT(*) FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = ?", "IMP-201")))
         Assert.Empty(Harness.Dialogs)
     End Sub
 
