@@ -108,6 +108,8 @@ Namespace NETXP.Controls.Bars
             MyBase.New(New ToolStripMenuItem)
             Part.Overflow = ToolStripItemOverflow.AsNeeded
             Items = New CommandBarItemCollection(Menu.DropDownItems)
+            ' The form images here are blank: an item without text shows as a frame.
+            AddHandler Part.Paint, Sub(s, e) If Part.Text = "" Then e.Graphics.DrawRectangle(SystemPens.ControlDark, 1, 1, Part.Width - 3, Part.Height - 3)
         End Sub
 
         Private ReadOnly Property Menu() As ToolStripMenuItem

@@ -1,5 +1,6 @@
 ' Stand-in for VbPowerPack's ImageButton: shows the image for its state (normal, hover, pressed, disabled)
-' and its text, and raises Click. Its DialogResult closes no form.
+' and its text, and raises Click. Its DialogResult closes no form. The form images here are blank, so it
+' shows them on a plain button face, its text in a colour readable there.
 Namespace VbPowerPack
     Public Enum ImageButtonSizeMode
         Normal
@@ -108,12 +109,13 @@ Namespace VbPowerPack
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             Dim img As Image = If(Not Enabled, DisabledImage, If(mPressed, PressedImage, If(mHover, HoverImage, Nothing)))
             If img Is Nothing Then img = NormalImage
+            ControlPaint.DrawButton(e.Graphics, ClientRectangle, If(Not Enabled, ButtonState.Inactive, If(mPressed, ButtonState.Pushed, ButtonState.Normal)))
             If img IsNot Nothing Then e.Graphics.DrawImage(img, ImageBounds(img))
             Dim a As Integer = TextAlign
             Using sf As New StringFormat With {.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Show, _
                 .Alignment = If((a And &H444) <> 0, StringAlignment.Far, If((a And &H222) <> 0, StringAlignment.Center, StringAlignment.Near)), _
                 .LineAlignment = If(a >= &H100, StringAlignment.Far, If(a >= &H10, StringAlignment.Center, StringAlignment.Near))}
-                Using b As New SolidBrush(If(Enabled, ForeColor, SystemColors.GrayText))
+                Using b As New SolidBrush(If(Not Enabled, SystemColors.GrayText, If(Math.Abs(ForeColor.GetBrightness - SystemColors.Control.GetBrightness) < 0.4, SystemColors.ControlText, ForeColor)))
                     e.Graphics.DrawString(Text, Font, b, ClientRectangle, sf)
                 End Using
             End Using

@@ -1,5 +1,5 @@
-' Stand-in for VbPowerPack's TaskPane and TaskFrame: a scrolling pane holding frames, each a panel under
-' a caption strip (blend, image, text).
+' Stand-in for VbPowerPack's TaskPane and TaskFrame: a scrolling pane stacking its visible frames from the
+' top in their order, as wide as the pane, each a panel under a caption strip (blend, image, text).
 Namespace VbPowerPack
     Public Enum TaskFrameCornerStyle
         Square
@@ -8,6 +8,19 @@ Namespace VbPowerPack
     Public Class TaskPane
         Inherits Panel
         Public Property CornerStyle As TaskFrameCornerStyle
+
+        ' Lays out again when a frame is added, shown, hidden or resized.
+        Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
+            MyBase.OnLayout(e)
+            ' Mono counts a shown scroll bar in the client area.
+            Dim y As Integer = 12, w As Integer = ClientSize.Width - 24 - If(VerticalScroll.Visible, SystemInformation.VerticalScrollBarWidth, 0)
+            For Each c As Control In Controls
+                If c.Visible Then
+                    c.SetBounds(12 + AutoScrollPosition.X, y + AutoScrollPosition.Y, w, c.Height)
+                    y += c.Height + 12
+                End If
+            Next
+        End Sub
     End Class
 
     Public Class TaskFrame
