@@ -390,6 +390,7 @@ Partial Public Class frmOptions_BarcodeLabels
         Try
             ' Prints whichever document the preview holds. That is the one last set by ViewPage
             ' for the tab selected at that time, which is not necessarily the current tab.
+            Me.PrintPrev_Labels.Document.PrintController = New Printing.StandardPrintController ' not the preview's own
             Me.PrintPrev_Labels.Document.Print()
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Printing test page", Me.Name.ToString)

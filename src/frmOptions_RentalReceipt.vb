@@ -269,6 +269,7 @@ Public Class frmOptions_RentalReceipt
         Try
             ' Uses the same PrintPage handler as the preview and prints on PrintDoc_Receipt's
             ' default printer settings.
+            PrintPrev_Receipt.Document.PrintController = New Printing.StandardPrintController ' not the preview's own
             PrintPrev_Receipt.Document.Print()
 
         Catch ex As Exception

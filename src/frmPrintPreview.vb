@@ -48,6 +48,8 @@ Public Class frmPrintPreview
             ' Print then uses.
             PrintDialog.Document = PrintPreviewControl1.Document
             If PrintDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                ' The preview may leave its own print controller on the document; this one prints.
+                PrintPreviewControl1.Document.PrintController = New Printing.StandardPrintController
                 PrintPreviewControl1.Document.Print()
             End If
         Catch ex As Exception

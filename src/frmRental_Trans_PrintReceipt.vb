@@ -206,6 +206,8 @@ Public Class frmRental_Trans_PrintReceipt
         Try
             If lstviewRentalTrans.SelectedItems.Count > 0 Then
                 Dim i As Integer
+                ' A preview may have left its own print controller on the document; this one prints.
+                printDoc_Receipt.PrintController = New Printing.StandardPrintController
                 For i = 0 To (lstviewRentalTrans.SelectedItems.Count - 1)
                     ' PrintPage reads RentalTransId, so the field must be set before each Print().
                     ' Every selected transaction becomes its own print job.

@@ -379,8 +379,17 @@ Public Class RentalTransactionsTests
         Assert.Equal("IN", Sql("SELECT ITEM_RENTL_STATUS FROM VJ_RENTAL_ITEMS WHERE ITEM_ID = ?", item))
     End Sub
 
+    ''' <summary>How many jobs the test run's print queue (made by tests/run) has had, finished ones included.</summary>
+    Private Shared Function PrintJobs() As Integer
+        Dim lpstat As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim jobs As String = lpstat.StandardOutput.ReadToEnd()
+        lpstat.WaitForExit()
+        Return jobs.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Length
+    End Function
+
     <Fact>
-    Public Sub ReprintReceiptPreviewsTheChosenTransaction()
+    Public Sub ReprintReceiptPreviewsAndPrintsTheChosenTransaction()
+        SaveStoreDetails()
         Dim trans As Integer = Rent(NewCustomer("RentReprint"), NewCopy("Rent Reprint A", "RPA1", NewCategory("RT Reprint")), 1)
         Harness.Dialogs.Clear()
         Dim form As frmRental_Trans_PrintReceipt = Nothing
@@ -389,10 +398,25 @@ Public Class RentalTransactionsTests
                         form = Harness.OpenForm(Of frmRental_Trans_PrintReceipt)()
                         Row(form.lstviewRentalTrans, 0, CStr(trans)).Selected = True
                     End Sub)
+        Dim jobs As Integer = PrintJobs()
+        ' Previewed (drawn, as the user sees it) and closed, then printed from the form.
+        WithModal(Of frmPrintPreview)(Sub(f) f.PrintPreviewControl1.Refresh(), Sub() Harness.Click(form, "cmdPrintPreview"))
+        Harness.Run(Sub() Harness.Click(form, "cmdPrint"))
+        Assert.Equal(jobs + 1, PrintJobs())
         Dim shown As Object = Nothing
-        WithModal(Of frmPrintPreview)(Sub(f) shown = f.PrintPreviewControl1.Document, Sub() Harness.Click(form, "cmdPrintPreview"))
+        WithModal(Of frmPrintPreview)(Sub(f)
+                                          shown = f.PrintPreviewControl1.Document
+                                          f.PrintPreviewControl1.Refresh()
+                                          Harness.OnDialog = Function(d)
+                                                                 If d.GetType.Name <> "DialogForm" Then Return False
+                                                                 CType(d.AcceptButton, Button).PerformClick() ' the print dialog's OK
+                                                                 Return True
+                                                             End Function
+                                          Harness.Click(f, "cmdPrint")
+                                      End Sub, Sub() Harness.Click(form, "cmdPrintPreview"))
         Assert.Same(form.printDoc_Receipt, shown)
-        AssertNoErrors()
+        Assert.Equal({"1 reciept(s) have been printed."}, Harness.Dialogs)
+        Assert.Equal(jobs + 2, PrintJobs())
     End Sub
 
     ''' <summary>Transactions > New Reservation for the customer; adds the title's copy for the date through the item search.</summary>
