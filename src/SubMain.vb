@@ -26,6 +26,7 @@ Module SubMain
     Public CurrUser As String
     Public SecurityDBConn As New OleDbConnection
     Public PS_Exit As Boolean
+    Public AppExiting As Boolean
     Public Import_Customers As Boolean
     Public Import_Rentals As Boolean
     Public USName As String
@@ -156,6 +157,9 @@ Module SubMain
             Dim Form As New frmshutdown
             Form.ShowDialog()
             Form.Dispose()
+            ' The main window's message loop runs the exit once the windows it was chosen from have
+            ' closed: Application.Exit inside a dialog ends only that dialog's loop under Mono.
+            If AppExiting Then MainForm.BeginInvoke(New MethodInvoker(AddressOf Application.Exit))
         Catch
         End Try
     End Sub

@@ -1,6 +1,7 @@
 Public Class frmLockVJ
     Private Sub cmdClose_Click() Handles cmdClose.Click
         SubMain.ExitApp()
+        If AppExiting Then Me.Close()
     End Sub
 
     Private Sub frmBlanket_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -650,7 +650,9 @@ Partial Public Class frmMain
     ''' Every attempt to close the main window comes here, including the title bar close button.
     ''' </summary>
     Private Sub frmMain_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
-        ' Cancelling keeps the window open whatever asked it to close, so shutdown always goes
+        ' Once the shutdown window or the licence check has chosen to end the program, the window closes.
+        If AppExiting Then Exit Sub
+        ' Cancelling keeps the window open whatever else asked it to close, so shutdown always goes
         ' through ExitApp, the same routine the File > Exit menu calls. Without this line the form
         ' would also close by itself once ExitApp returns.
         e.Cancel = True

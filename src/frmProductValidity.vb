@@ -23,10 +23,11 @@ Public Class frmProductValidity
     Private Sub frmProductValidity_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Try
             ' Any close while SoftwareValid is still False, including the close button, warns the
-            ' user and exits the whole application, not just this form.
-            If SoftwareValid = False Then
+            ' user once and exits the whole application, not just this form.
+            If SoftwareValid = False And Not AppExiting Then
                 e.Cancel = False
                 MessageBox.Show("This product is not registered." & vbCrLf & "Please contact the developer to register this product.", "Video Junky Version Invalid", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                AppExiting = True
                 Application.Exit()
                 Exit Sub
             End If

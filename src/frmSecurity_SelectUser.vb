@@ -44,9 +44,9 @@ Public Class frmSecurity_SelectUser
     End Sub
 
     Private Sub frmSecurity_SelectUser_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        If Me.Login = False Then
-            e.Cancel = True
+        If Me.Login = False And Not AppExiting Then
             Call ExitApp()
+            e.Cancel = Not AppExiting
         End If
     End Sub
 
@@ -337,6 +337,7 @@ Public Class frmSecurity_SelectUser
         WaitCursor()
         If Me.cmdCancel.Text = "&Exit" Then
             Call ExitApp()
+            If AppExiting Then Me.Close()
         ElseIf Me.cmdCancel.Text = "&Back" Then
             Me.cmdCancel.Text = "&Exit"
             Me.cmdCancel.Image = Me.ImgLst_ToolBar.Images.Item(0)

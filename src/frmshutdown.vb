@@ -118,12 +118,14 @@ Partial Public Class frmshutdown
                     ' All three exit paths run the same sequence, so keep them in step.
                     SubMain.MerlinExit()
                     SubMain.CloseConnections()
-                    Application.Exit()
+                    AppExiting = True
+                    Me.Close()
                 ElseIf myDialog = DialogResult.No Then
                     SubMain.WaitCursor()
                     SubMain.MerlinExit()
                     SubMain.CloseConnections()
-                    Application.Exit()
+                    AppExiting = True
+                    Me.Close()
                 ElseIf myDialog = DialogResult.Cancel Then
                     SubMain.WaitCursor()
                     Me.Close()
@@ -132,7 +134,8 @@ Partial Public Class frmshutdown
                 SubMain.WaitCursor()
                 SubMain.MerlinExit()
                 SubMain.CloseConnections()
-                Application.Exit()
+                AppExiting = True
+                Me.Close()
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Exiting Application", Me.Name.ToString)

@@ -9,12 +9,15 @@ Imports System.Threading
 ''' </summary>
 Public Module Harness
     Private Host As Form
+    Public UIThread As Thread ' ends when the program exits; Start then starts the program again
+    Private Program As ApplicationContext
     Public Dialogs As New List(Of String)
     Public Answer As DialogResult = DialogResult.Yes
     Public OnDialog As Func(Of Form, Boolean)
 
     Public Sub Start()
-        If Host IsNot Nothing Then Return
+        If UIThread IsNot Nothing AndAlso UIThread.IsAlive Then Return
+        SubMain.AppExiting = False ' as in a new process
         Dim ready As New ManualResetEvent(False)
         Dim ui As New Thread(Sub()
                                  Host = New Form
@@ -22,12 +25,14 @@ Public Module Harness
                                  Dim timer As New Windows.Forms.Timer With {.Interval = 100}
                                  AddHandler timer.Tick, AddressOf AnswerDialogs
                                  timer.Start()
+                                 Program = New ApplicationContext
                                  ready.Set()
-                                 Application.Run()
+                                 Application.Run(Program)
                              End Sub)
         ui.SetApartmentState(ApartmentState.STA)
         ui.IsBackground = True
         ui.Start()
+        UIThread = ui
         ready.WaitOne()
         Run(Sub()
                 Dim splash As New frmSplash
@@ -36,13 +41,14 @@ Public Module Harness
                 SubMain.MainForm = New frmMain
                 SubMain.MainPage = New frmMainPage
                 SubMain.MainPage.MdiParent = SubMain.MainForm
+                Program.MainForm = SubMain.MainForm ' the loop ends with the main window, as Application.Run(MainForm)
                 SubMain.MainForm.Show()
             End Sub)
     End Sub
 
     ''' <summary>Closes the windows without the shutdown dialog and ends the UI thread, so the test run can end.</summary>
     Public Sub [Stop]()
-        If Host Is Nothing Then Return
+        If UIThread Is Nothing OrElse Not UIThread.IsAlive Then Return
         Host.Invoke(New MethodInvoker(Sub()
                                           For Each window As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
                                               window.Dispose()

@@ -209,34 +209,39 @@ Public Class UsersTests
         Dim settings As New clsConfigSettingClass With {.DocumentName = Application.StartupPath & "\Video_Junky.config"}
         Dim folder As String = CStr(Sql(SubMain.ConfigDBConn, "SELECT KeyValue FROM CONFIG_SETTINGS WHERE KeyID = 6"))
         Dim before As String() = Directory.GetFiles(folder)
-        Dim shaped As Boolean?
+        Dim first As Form = Nothing
+        Dim shaped As Boolean
         Harness.Dialogs.Clear()
-        Harness.Answer = DialogResult.Cancel
         Harness.OnDialog = Function(f)
                                If Not TypeOf f Is frmshutdown Then Return False
-                               If shaped Is Nothing Then
+                               If first Is Nothing Then
+                                   first = f
                                    shaped = f.Region IsNot Nothing AndAlso f.BackgroundImage IsNot Nothing
                                    f.BeginInvoke(New MethodInvoker(Sub()
                                                                        Harness.Click(f, "cmdExit")
-                                                                       CType(f, frmshutdown).BackupDBNow()
+                                                                       f.Close() ' still open only if the program did not end
                                                                    End Sub))
+                               ElseIf f IsNot first Then
+                                   f.Close() ' a second shutdown window: the program did not end
                                End If
                                Return True
                            End Function
         settings.MyPut("BackupOnExit", "True")
         Try
             Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuExitApp"))
+            Assert.True(Harness.UIThread.Join(10000)) ' the program's message loop ended
         Finally
             Harness.OnDialog = Nothing
-            Harness.Answer = DialogResult.Yes
             settings.MyPut("BackupOnExit", "False")
         End Try
         Assert.True(shaped)
+        Assert.True(SubMain.MainForm.IsDisposed)
         Assert.Equal({"Would you like to backup your database?"}, Harness.Dialogs.ToArray)
         Dim copies As String() = Directory.GetFiles(folder).Except(before).Select(Function(p) Path.GetFileName(p)).ToArray
         Assert.Equal(2, copies.Length)
         Assert.Single(copies, Function(n) n.EndsWith(" Main Storage.mdb"))
         Assert.Single(copies, Function(n) n.EndsWith(" Security Storage.mdb"))
+        Harness.Start()
         For Each name As String In copies
             Assert.Equal("vjdata", Sql(SubMain.ConfigDBConn, "SELECT DBPassword FROM BACKUP_PASSWORDS WHERE DBFileName = ?", name))
         Next
