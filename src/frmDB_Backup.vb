@@ -221,12 +221,10 @@ Public Class frmDB_Backup
     End Sub
 
     Private Sub CompactFile(ByVal DatabasePath As String, ByVal FileName As String)
-        Call SubMain.ChangeDatabasePassword(FileName, "", SubMain.GetDBPassword(DatabasePath), "<DB_PASSWORD>")
-
         Dim eng As New DAO.DBEngine
-        eng.CompactDatabase(DatabasePath, "C:\temp000001.mdb")
-        System.IO.File.Copy("c:\temp000001.mdb", DatabasePath, True)
-        System.IO.File.Delete("c:\temp000001.mdb")
+        eng.CompactDatabase(DatabasePath, Application.StartupPath & "\temp000001.mdb", , , ";pwd=" & SubMain.GetDBPassword(FileName))
+        System.IO.File.Copy(Application.StartupPath & "\temp000001.mdb", DatabasePath, True)
+        System.IO.File.Delete(Application.StartupPath & "\temp000001.mdb")
     End Sub
 
     Private Sub CreateGridMenu()
@@ -282,6 +280,7 @@ Public Class frmDB_Backup
             If lstviewLastBackups.SelectedIndices.Count > 0 Then
                 Dim i As Integer
                 For i = 0 To (lstviewLastBackups.SelectedIndices.Count - 1)
+                    CompactFile(lstviewLastBackups.SelectedItems(i).SubItems(4).Text, lstviewLastBackups.SelectedItems(i).SubItems(2).Text)
                 Next
                 Call SubMain.BallonError("Video Junky", "Compacted Successfully!", lstviewLastBackups)
                 Call LoadPreviousBackups()

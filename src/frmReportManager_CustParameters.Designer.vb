@@ -430,6 +430,7 @@ Partial Public Class frmReportManager_CustParameters
         Me.OleDbSelectCommand1.Connection = VJDBConn
         Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("LAST_UPD_DTE", System.Data.OleDb.OleDbType.DBDate, 0, "LAST_UPD_DTE"))
         Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("LAST_UPD_DTE1", System.Data.OleDb.OleDbType.DBDate, 0, "LAST_UPD_DTE"))
+        Me.OleDbSelectCommand1.Parameters.Add(New System.Data.OleDb.OleDbParameter("CUST_REF", System.Data.OleDb.OleDbType.Integer, 0, "CUST_REF"))
         '
         'DS_ITEMS_RENTED_BY_CUST1
         '

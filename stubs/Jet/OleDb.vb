@@ -4,11 +4,14 @@
 ' database, one TEXT table [Sheet$] per sheet named by its first row.
 ' Jet SQL is handed on with these rewrites (text in '...' aside): ";" dropped (one statement per
 ' command), @@IDENTITY -> last_insert_rowid(), [t.col] -> [t].[col], UPDATE t SET t.col -> SET col,
-' TOP n -> LIMIT n, SELECT t.col -> t.col AS col (SQLite names it col:1 after a parenthesised join), Date()[-n] and Now() -> datetime(), Day/Month/Year -> strftime, DateValue,
-' DateSerial, IsNull(x) -> (x IS NULL), Right -> substr, Sum -> a REAL sum (SQLite types a column by its
-' first value, so a sum starting whole lost later fractions), and date text in quotes (Jet reads it by the
-' locale) -> 'yyyy-MM-dd HH:mm:ss'. Left as they are: "?" parameters (bound by position), [names],
-' True/False, IIf, LIKE with %.
+' TOP n -> LIMIT n, SELECT t.col -> t.col AS col (SQLite names it col:1 after a parenthesised join), Date()[-n] and Now() -> datetime(), Day/Month/Year -> strftime, DateValue
+' (a date: a select column of it is typed DATETIME by a leading "TYPES ...;"), DateSerial,
+' IsNull(x) -> (x IS NULL), Right -> substr, Sum -> a REAL sum (SQLite types a column by its first
+' value, so a sum starting whole lost later fractions), and text in quotes that goes to or is compared
+' with a date column (col = 'text', INSERT ... (cols) VALUES (...)) -> 'yyyy-MM-dd HH:mm:ss' as Jet
+' reads it by the locale, or to a number or currency column -> the number. Left as they are: [names],
+' True/False, IIf, LIKE with %, "?" parameters: bound by position to the "?" marks, further parameters
+' ignored, their text converted as quoted text is.
 Imports System.Data.Common
 Imports System.Globalization
 Imports System.Text.RegularExpressions
@@ -38,6 +41,7 @@ Namespace Global.System.Data.OleDb
     Public Class OleDbConnection
         Inherits DbConnection
         Friend Db As SqliteConnection, Tran As OleDbTransaction
+        Private Types As Dictionary(Of String, String)
         Public Overrides Property ConnectionString As String = ""
         Public Sub New()
         End Sub
@@ -113,7 +117,22 @@ Namespace Global.System.Data.OleDb
             If Db IsNot Nothing Then Db.Dispose()
             Db = Nothing
             Tran = Nothing
+            Types = Nothing
         End Sub
+
+        ' The declared type of the file's column of that name (tables before views), "" if none.
+        Friend Function ColumnType(ByVal name As String) As String
+            If Types Is Nothing Then
+                Types = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                Using cmd As New SqliteCommand("SELECT p.name, upper(p.type) FROM sqlite_master m, pragma_table_info(m.name) p WHERE m.type IN ('table', 'view') AND p.type <> '' ORDER BY m.type", Db), r As SqliteDataReader = cmd.ExecuteReader()
+                    While r.Read()
+                        If Not Types.ContainsKey(r.GetString(0)) Then Types(r.GetString(0)) = r.GetString(1)
+                    End While
+                End Using
+            End If
+            Dim t As String = ""
+            Return If(Types.TryGetValue(name, t), t, "")
+        End Function
 
         Public Overrides ReadOnly Property State As ConnectionState
             Get
@@ -227,9 +246,11 @@ Namespace Global.System.Data.OleDb
 
         Private Function Sqlite() As SqliteCommand
             If Conn.Tran IsNot Nothing AndAlso Transaction IsNot Conn.Tran Then Throw New InvalidOperationException("Execute requires the command to have a transaction when the connection assigned to the command is in a pending local transaction.  The Transaction property of the command has not been initialized.")
-            Dim c As New SqliteCommand(JetSql.ToSqlite(CommandText), Conn.Db)
-            For Each p As OleDbParameter In Params
-                c.Parameters.Add(New SqliteParameter With {.Value = p.SqliteValue()})
+            Dim marks As New List(Of String)
+            Dim c As New SqliteCommand(JetSql.ToSqlite(CommandText, AddressOf Conn.ColumnType, marks), Conn.Db)
+            If Params.Count < marks.Count Then Throw New OleDbException("No value given for one or more required parameters.")
+            For i As Integer = 0 To marks.Count - 1
+                c.Parameters.Add(New SqliteParameter With {.Value = Params(i).SqliteValue(marks(i))})
             Next
             Return c
         End Function
@@ -269,15 +290,13 @@ Namespace Global.System.Data.OleDb
             Me.Value = value
         End Sub
 
-        ' The value as Jet would store or compare it: date text read as a date, dates as text, DBDate
-        ' without its time, Yes/No as 1/0.
-        Friend Function SqliteValue() As Object
-            Dim v As Object = Value, d As DateTime
+        ' The value as Jet would store or compare it against a column of that declared type: text as
+        ' JetSql.ForColumn reads it (as a date when the parameter is one), dates as text, DBDate without
+        ' its time, Yes/No as 1/0.
+        Friend Function SqliteValue(ByVal type As String) As Object
+            Dim v As Object = Value
             If v Is Nothing Then Throw New OleDbException("No value given for one or more required parameters.")
-            If TypeOf v Is String AndAlso (OleDbType = OleDbType.Date OrElse OleDbType = OleDbType.DBDate OrElse JetSql.IsDateText(v)) Then
-                If Not JetSql.ToDate(v, d) Then Throw New OleDbException("Data type mismatch in criteria expression.")
-                v = d
-            End If
+            If TypeOf v Is String Then v = JetSql.ForColumn(v, If(OleDbType = OleDbType.Date OrElse OleDbType = OleDbType.DBDate, "DATE", type))
             If TypeOf v Is DateTime Then Return JetSql.Text(If(OleDbType = OleDbType.DBDate, CDate(v).Date, v))
             If TypeOf v Is Boolean OrElse OleDbType = OleDbType.Boolean AndAlso Not IsDBNull(v) Then Return If(CBool(v), 1, 0)
             Return v
@@ -409,19 +428,15 @@ Namespace Global.System.Data.OleDb
         End Property
     End Class
 
-    ' Jet SQL to SQLite SQL, and Jet's reading of date text.
+    ' Jet SQL to SQLite SQL, and Jet's reading of text as a date or number.
     Friend NotInheritable Class JetSql
-        Private Shared ReadOnly DateLike As New Regex("^(?=\d)(\d{1,4}[-/.]\d{1,2}[-/.]\d{2,4}|\d{1,2} [a-z]+ \d{4})? *(\d{1,2}:\d\d(:\d\d)? *([ap]m)?)?$", RegexOptions.IgnoreCase)
+        Private Const Value As String = "(?<v>\?|\x01(?<n>\d+)\x01)" ' a "?" mark or a quoted text (taken out)
         Private Shared ReadOnly Funcs As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
             {"Day", "CAST(strftime('%d',{0}) AS INTEGER)"}, {"Month", "CAST(strftime('%m',{0}) AS INTEGER)"},
             {"Year", "CAST(strftime('%Y',{0}) AS INTEGER)"}, {"DateValue", "datetime({0},'start of day')"},
             {"DateSerial", "printf('%04d-%02d-%02d 00:00:00',{0},{1},{2})"}, {"IsNull", "({0} IS NULL)"},
             {"Right", "substr({0},-({1}))"}, {"Sum", "CAST(""sum""({0}) AS REAL)"}}
         Private Shared ReadOnly FuncCall As New Regex("\b(" & String.Join("|", Funcs.Keys) & ")\s*\(", RegexOptions.IgnoreCase Or RegexOptions.RightToLeft)
-
-        Friend Shared Function IsDateText(ByVal s As String) As Boolean
-            Return DateLike.IsMatch(s)
-        End Function
 
         ' Parsed by the locale, or day first when that fails; a time alone falls on 30 Dec 1899.
         Friend Shared Function ToDate(ByVal s As String, ByRef d As DateTime) As Boolean
@@ -435,46 +450,103 @@ Namespace Global.System.Data.OleDb
             Return d.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         End Function
 
-        Friend Shared Function ToSqlite(ByVal sql As String) As String
-            Dim lits As New List(Of String), d As DateTime
+        ' Text as Jet stores it in, or compares it with, a column of that declared type: a date read by
+        ' the locale for a date column, a number read by the locale (currency sign, thousands) for a
+        ' number or currency column, else the text as typed.
+        Friend Shared Function ForColumn(ByVal s As String, ByVal type As String) As Object
+            Dim d As DateTime, n As Decimal
+            If Regex.IsMatch(type, "DATE|TIME") Then
+                If ToDate(s, d) Then Return d
+            ElseIf Regex.IsMatch(type, "INT|DOUBLE|CURRENCY") Then
+                If Decimal.TryParse(s, NumberStyles.Any, CultureInfo.CurrentCulture, n) Then Return If(type.Contains("INT"), Math.Round(n), n)
+            Else
+                Return s
+            End If
+            Throw New OleDbException("Data type mismatch in criteria expression.")
+        End Function
+
+        ' Where each comma-separated item of s starts, from start to the ")" closing the bracket open
+        ' before start (or the end); last, one past that ")".
+        Private Shared Function Items(ByVal s As String, ByVal start As Integer) As List(Of Integer)
+            Dim at As New List(Of Integer) From {start}, depth As Integer = 0, i As Integer = start
+            Do While i < s.Length
+                Select Case s(i)
+                    Case "("c
+                        depth += 1
+                    Case ")"c
+                        If depth = 0 Then Exit Do
+                        depth -= 1
+                    Case ","c
+                        If depth = 0 Then at.Add(i + 1)
+                End Select
+                i += 1
+            Loop
+            at.Add(i + 1)
+            Return at
+        End Function
+
+        ' The column each value goes to or is compared with, by the value's place: col = value (or <>,
+        ' <, >, <=, >=) and INSERT INTO t (cols) VALUES (values).
+        Private Shared Function Targets(ByVal s As String) As Dictionary(Of Integer, String)
+            Dim t As New Dictionary(Of Integer, String)
+            For Each m As Match In Regex.Matches(s, "(\w+)\]?[\s)]*(?:<>|[<>]=?|=)[\s(]*" & Value)
+                t(m.Groups("v").Index) = m.Groups(1).Value
+            Next
+            Dim ins As Match = Regex.Match(s, "^\s*INSERT\s+INTO\s+[^(]+\(([^)]*)\)\s*VALUES\s*\(", RegexOptions.IgnoreCase)
+            If Not ins.Success Then Return t
+            Dim cols() As String = ins.Groups(1).Value.Split(","c), at As List(Of Integer) = Items(s, ins.Index + ins.Length)
+            For i As Integer = 0 To Math.Min(cols.Length, at.Count - 1) - 1
+                Dim v As Match = Regex.Match(s.Substring(at(i), at(i + 1) - at(i) - 1), "^\s*" & Value & "\s*$")
+                If v.Success Then t(at(i) + v.Groups("v").Index) = Regex.Replace(cols(i), "[\s\[\]]", "")
+            Next
+            Return t
+        End Function
+
+        ' Also gives, in marks, the declared type of the column each "?" mark goes to ("" if none).
+        Friend Shared Function ToSqlite(ByVal sql As String, ByVal columnType As Func(Of String, String), ByVal marks As List(Of String)) As String
+            Dim lits As New List(Of String), typesOf As String = ""
             Dim s As String = Regex.Replace(sql, "'(?:[^']|'')*'", Function(m As Match)
-                                                                       Dim t As String = m.Value.Substring(1, m.Length - 2)
-                                                                       lits.Add(If(IsDateText(t) AndAlso ToDate(t, d), "'" & Text(d) & "'", m.Value))
+                                                                       lits.Add(m.Value)
                                                                        Return ChrW(1) & (lits.Count - 1) & ChrW(1)
                                                                    End Function)
+            Dim goesTo As Dictionary(Of Integer, String) = Targets(s)
+            For Each m As Match In Regex.Matches(s, Value)
+                Dim col As String = Nothing, type As String = If(goesTo.TryGetValue(m.Index, col), columnType(col), "")
+                If m.Value = "?" Then
+                    marks.Add(type)
+                    Continue For
+                End If
+                Dim n As Integer = CInt(m.Groups("n").Value), v As Object = ForColumn(lits(n).Substring(1, lits(n).Length - 2), type)
+                If TypeOf v Is DateTime Then lits(n) = "'" & Text(v) & "'"
+                If TypeOf v Is Decimal Then lits(n) = CDec(v).ToString(CultureInfo.InvariantCulture)
+            Next
             s = Regex.Replace(s.Replace(";", " "), "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\[(\w+)\.(\w+)\]", "[$1].[$2]")
             If Regex.IsMatch(s, "^\s*UPDATE\b", RegexOptions.IgnoreCase) Then s = Regex.Replace(s, "(\bSET\s+|,\s*)[\w\[\]]+\.(?=[\w\[\]]+\s*=)", "$1", RegexOptions.IgnoreCase)
             Dim top As Match = Regex.Match(s, "\bTOP\s+(\d+)\b", RegexOptions.IgnoreCase)
             If top.Success Then s = s.Remove(top.Index, top.Length) & " LIMIT " & top.Groups(1).Value
             Dim sel As Match = Regex.Match(s, "^\s*SELECT\b(.*?)\bFROM\b", RegexOptions.IgnoreCase Or RegexOptions.Singleline)
-            If sel.Success Then s = s.Substring(0, sel.Groups(1).Index) & Regex.Replace(sel.Groups(1).Value, "(?<=^|,)(\s*\w+\.(\w+))\s*(?=,|$)", "$1 AS $2 ") & s.Substring(sel.Groups(1).Index + sel.Groups(1).Length)
+            If sel.Success Then
+                Dim cols As String = sel.Groups(1).Value, at As List(Of Integer) = Items(cols & ")", 0), types(at.Count - 2) As String
+                For i As Integer = 0 To types.Length - 1
+                    types(i) = If(Regex.IsMatch(cols.Substring(at(i)), "^\s*DateValue\s*\(", RegexOptions.IgnoreCase), "DATETIME", "")
+                Next
+                If types.Contains("DATETIME") Then typesOf = "TYPES " & String.Join(",", types) & "; "
+                s = s.Substring(0, sel.Groups(1).Index) & Regex.Replace(cols, "(?<=^|,)(\s*\w+\.(\w+))\s*(?=,|$)", "$1 AS $2 ") & s.Substring(sel.Groups(1).Index + sel.Groups(1).Length)
+            End If
             s = Regex.Replace(s, "\bDate\(\)\s*([-+])\s*(\d+)", "datetime('now','localtime','start of day','$1$2 days')", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bDate\(\)", "datetime('now','localtime','start of day')", RegexOptions.IgnoreCase)
             s = Regex.Replace(s, "\bNow\(\)", "datetime('now','localtime')", RegexOptions.IgnoreCase)
             Dim f As Match = FuncCall.Match(s)
             While f.Success
-                Dim args As New List(Of String), depth As Integer = 0, start As Integer = f.Index + f.Length, i As Integer = start
-                Do
-                    Select Case s(i)
-                        Case "("c
-                            depth += 1
-                        Case ")"c
-                            If depth = 0 Then Exit Do
-                            depth -= 1
-                        Case ","c
-                            If depth = 0 Then
-                                args.Add(s.Substring(start, i - start))
-                                start = i + 1
-                            End If
-                    End Select
-                    i += 1
-                Loop
-                args.Add(s.Substring(start, i - start))
-                s = s.Substring(0, f.Index) & String.Format(Funcs(f.Groups(1).Value), args.ToArray()) & s.Substring(i + 1)
+                Dim at As List(Of Integer) = Items(s, f.Index + f.Length), args(at.Count - 2) As String
+                For i As Integer = 0 To args.Length - 1
+                    args(i) = s.Substring(at(i), at(i + 1) - at(i) - 1)
+                Next
+                s = s.Substring(0, f.Index) & String.Format(Funcs(f.Groups(1).Value), args) & s.Substring(at(at.Count - 1))
                 f = FuncCall.Match(s)
             End While
-            Return Regex.Replace(s, ChrW(1) & "(\d+)" & ChrW(1), Function(m As Match) lits(CInt(m.Groups(1).Value)))
+            Return typesOf & Regex.Replace(s, ChrW(1) & "(\d+)" & ChrW(1), Function(m As Match) lits(CInt(m.Groups(1).Value)))
         End Function
     End Class
 

@@ -214,6 +214,7 @@ Public Class CustomersTests
                         Harness.Click(SubMain.MainForm, "mnuCust_CheckCustomersBirthday")
                         Dim list As frmCustomer_BirthDays = Harness.OpenForm(Of frmCustomer_BirthDays)()
                         Assert.Contains("CuBirthday 28", born(list))
+                        Assert.Equal(Format(Today.AddYears(-28), "dd/MM/yyyy"), list.lstviewCustomers.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = "CuBirthday").SubItems(3).Text)
                         Assert.DoesNotContain(born(list), Function(s) s.StartsWith("CuTomorrow"))
                         list.Close()
                     End Sub)

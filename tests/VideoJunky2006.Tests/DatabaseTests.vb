@@ -135,6 +135,58 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub CompactingASelectedBackupShrinksItAndKeepsItsData()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', 'Compacted2', ?)", New String("x"c, 500000))
+        Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = 'Compacted2'")
+        Dim saved As String = BackUp()(0), file As String = IO.Path.Combine(Setting(6), saved), size As Long = New IO.FileInfo(file).Length
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
+                        Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
+                        form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = saved).Selected = True
+                        form.cntxtMnu_BackupGrid.MenuItems(1).PerformClick()
+                        form.Dispose()
+                    End Sub)
+        Assert.Equal("Compacted Successfully!", SalesSteps.Balloon())
+        Assert.True(New IO.FileInfo(file).Length < size, "the backup is smaller")
+        Using backup As Common.DbConnection = Activator.CreateInstance(SubMain.VJDBConn.GetType)
+            backup.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & file & ";Jet OLEDB:Database Password=" & Setting(3) & ";"
+            backup.Open()
+            Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'Compacted2'")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextIsStoredAsTypedAndALeftAmountBoxAsANumber()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_ADDRESS, CUST_ID_NO, ACC_BAL, ACC_STATUS) VALUES ('Test', 'Payer2', '1 Road', 'Payer2', 0, 1)")
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CONTRACT_PLANS (PLAN_NAME) VALUES ('Plan Typed')")
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuProd_AddSuppliers")
+                        Dim supplier As frmProd_Add_Supplier = Harness.OpenForm(Of frmProd_Add_Supplier)()
+                        supplier.tbxSuppName.Text = "Typed Supplier"
+                        supplier.tbxPhone.Text = "12-6-24"
+                        Harness.Click(supplier, "cmdSave")
+                        supplier.Dispose()
+                        Harness.Click(SubMain.MainForm, "mnuCust_NewContPayment")
+                        Dim find As frmFindCustomer = Harness.OpenForm(Of frmFindCustomer)()
+                        find.tbxSearchValue.Text = "Payer2"
+                        Harness.Click(find, "cmdSearch")
+                        find.lstviewCustomers.Items(0).Selected = True
+                        Harness.Click(find, "cmdOK")
+                        Dim payment As frmContractPayment = Harness.OpenForm(Of frmContractPayment)()
+                        payment.cmbPlanName.SelectedIndex = payment.cmbPlanName.FindStringExact("Plan Typed")
+                        payment.tbxAmount.Text = "150"
+                        SalesSteps.Raise(payment.tbxAmount, "Validating", New ComponentModel.CancelEventArgs) ' leaving the box
+                        Assert.Equal("£150.00", payment.tbxAmount.Text)
+                        Harness.Click(payment, "cmdSave")
+                        payment.Dispose()
+                    End Sub)
+        Assert.Equal("12-6-24", Sql(SubMain.VJDBConn, "SELECT PHONE FROM VJ_PROD_SUPPLIERS WHERE NAME = 'Typed Supplier'"))
+        Assert.Equal(150.0, CDbl(Sql(SubMain.VJDBConn, "SELECT Sum(AMOUNT_PAID) FROM VJ_CONTRACT_PAYMENT_TRANS WHERE PLAN_NAME = 'Plan Typed'")))
+    End Sub
+
+    <Fact>
     Public Sub ChangedPasswordsOpenTheFilesAndTheOldOnesAreRefused()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Dim old As String = Setting(3)

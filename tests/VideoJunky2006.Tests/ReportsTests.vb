@@ -174,6 +174,7 @@ Public Class ReportsTests
         Harness.Dialogs.Clear()
         Assert.Contains(Report("cmdCusReports", "All Fines By Customer", Sub() ForCustomer("Fined1", Nothing)), Function(row) row.Contains("|Late return|"))
         Assert.Contains(Report("cmdCusReports", "Items Rented By Customer", Sub() ForCustomer("Fined1", Today.AddDays(-10))), Function(row) row.StartsWith("Report Fined|"))
+        Assert.Contains(Report("cmdCusReports", "Items Rented By Customer", Sub() ForCustomer("Fined1", Nothing)), Function(row) row.StartsWith("Report Fined|"))
         Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
     End Sub
 
@@ -202,7 +203,7 @@ Public Class ReportsTests
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         StoreInfo()
         Sql("INSERT INTO VJ_CONTRACT_PAYMENT_TRANS (CUST_REF, PLAN_NAME, AMOUNT_PAID, LAST_UPD_DTE) VALUES (?, 'Gold', 123, ?)", NewCustomer("Payer1"), Today.AddDays(-20))
-        Dim points As New List(Of Single), colours As New HashSet(Of Integer)
+        Dim points As New List(Of Single), labels As New List(Of String), colours As New HashSet(Of Integer)
         Harness.Dialogs.Clear()
         Dim graphAndPreview As Func(Of Form, Boolean) =
             Function(f)
@@ -210,6 +211,7 @@ Public Class ReportsTests
                 If graph IsNot Nothing AndAlso f.Tag Is Nothing Then
                     f.Tag = True
                     points.AddRange(graph.GraphControl.GraphItems.Select(Function(i) i.Y))
+                    labels.AddRange(graph.GraphControl.GraphItems.Select(Function(i) i.AxisLabel))
                     f.BeginInvoke(New MethodInvoker(Sub()
                                                         Harness.Click(f, "cmdPrintPreview")
                                                         f.Close()
@@ -232,6 +234,7 @@ Public Class ReportsTests
             End Function
         Report("cmdRevenue", "Total Contract Payments By Date Paid - Last 30 Days", other:=graphAndPreview)
         Assert.Contains(123.0F, points)
+        Assert.Contains(Format(Today.AddDays(-20), "dd/MM/yyyy"), labels)
         Assert.True(colours.Count > 2, "the printed page shows the graph, not a blank capture")
         Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
     End Sub
