@@ -9,12 +9,17 @@ Public Class DatabaseTests
         Return CLng(Sql(SubMain.VJDBConn, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname))
     End Function
 
+    ''' <summary>A closed connection of the program's Jet kind to a data file with a password.</summary>
+    Private Shared Function Connection(ByVal file As String, ByVal password As String) As Common.DbConnection
+        Connection = Activator.CreateInstance(SubMain.VJDBConn.GetType)
+        Connection.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & file & ";Jet OLEDB:Database Password=" & password & ";"
+    End Function
+
     ''' <summary>Opens a data file with a password through the program's Jet connection; returns the failure, or Nothing.</summary>
     Private Shared Function OpenWith(ByVal file As String, ByVal password As String) As String
         Try
             Harness.Run(Sub()
-                            Using c As Common.DbConnection = Activator.CreateInstance(SubMain.VJDBConn.GetType)
-                                c.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & file & ";Jet OLEDB:Database Password=" & password & ";"
+                            Using c As Common.DbConnection = Connection(file, password)
                                 c.Open()
                             End Using
                         End Sub)
@@ -149,8 +154,7 @@ Public Class DatabaseTests
                     End Sub)
         Assert.Equal("Compacted Successfully!", SalesSteps.Balloon())
         Assert.True(New IO.FileInfo(file).Length < size, "the backup is smaller")
-        Using backup As Common.DbConnection = Activator.CreateInstance(SubMain.VJDBConn.GetType)
-            backup.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data source=" & file & ";Jet OLEDB:Database Password=" & Setting(3) & ";"
+        Using backup As Common.DbConnection = Connection(file, Setting(3))
             backup.Open()
             Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'Compacted2'")))
         End Using
