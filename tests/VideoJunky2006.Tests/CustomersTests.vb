@@ -3,10 +3,6 @@ Imports System.Reflection
 <Collection("Program")>
 Public Class CustomersTests
 
-    Private Shared Function Num(ByVal text As String, ByVal ParamArray values() As Object) As Decimal
-        Return CDec(Sql(text, values))
-    End Function
-
     ''' <summary>The text of the last balloon the program showed (SubMain.BallonError).</summary>
     Private Shared Function Balloon() As String
         Return CStr(GetType(SubMain).GetField("BalloonHelp", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing).Content)

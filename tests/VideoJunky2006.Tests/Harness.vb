@@ -106,6 +106,11 @@ Public Module Harness
         Return Sql(SubMain.VJDBConn, text, values)
     End Function
 
+    ''' <summary>Runs SQL with ? parameters on the program's main connection; returns the first value as a number.</summary>
+    Public Function Num(ByVal text As String, ByVal ParamArray values() As Object) As Decimal
+        Return CDec(Sql(text, values))
+    End Function
+
     ''' <summary>Answers the next file dialog with a path: types it into the file name box and clicks Open.</summary>
     Public Sub AnswerFileDialog(ByVal dialog As FileDialog, ByVal path As String)
         OnDialog = Function(f)

@@ -7,26 +7,6 @@ Public Class RentalTransactionsTests
         Harness.Answer = DialogResult.Yes
     End Sub
 
-    ''' <summary>Runs SQL on the program's main connection with ? parameters; returns the first value.</summary>
-    Private Shared Function Sql(ByVal text As String, ByVal ParamArray values() As Object) As Object
-        Dim result As Object = Nothing
-        Harness.Run(Sub()
-                        Dim cmd As Common.DbCommand = SubMain.VJDBConn.CreateCommand()
-                        cmd.CommandText = text
-                        For Each v As Object In values
-                            Dim p As Common.DbParameter = cmd.CreateParameter()
-                            p.Value = v
-                            cmd.Parameters.Add(p)
-                        Next
-                        result = cmd.ExecuteScalar()
-                    End Sub)
-        Return result
-    End Function
-
-    Private Shared Function Num(ByVal text As String, ByVal ParamArray values() As Object) As Decimal
-        Return CDec(Sql(text, values))
-    End Function
-
     Private Shared Function NewCustomer(ByVal surname As String, Optional ByVal balance As Decimal = 0, Optional ByVal planId As Integer = 0, Optional ByVal custType As String = "RentTest", Optional ByVal withPhoto As Boolean = False) As Integer
         Sql("INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_ID_NO, CUST_ADDRESS, CUST_PHOTO, ACC_BAL, ACC_STATUS, CUST_TYPE, CONTRCT_CUST, PLAN_ID) VALUES ('Test', ?, ?, '1 Test Road', ?, ?, 1, ?, ?, ?)",
             surname, surname, If(withPhoto, Photo(surname), ""), balance, custType, planId <> 0, planId)

@@ -243,11 +243,7 @@ Public Class ReportsTests
     Public Sub ReportGroupsFollowTheUsersReportRights()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Dim rights As Action(Of Boolean) =
-            Sub(allowed) Harness.Run(Sub()
-                                         Dim cmd As Common.DbCommand = SubMain.SecurityDBConn.CreateCommand()
-                                         cmd.CommandText = "UPDATE User_Permissions SET RptRevenue = " & If(allowed, 1, 0) & " WHERE UserID = 1"
-                                         cmd.ExecuteNonQuery()
-                                     End Sub)
+            Sub(allowed) Sql(SubMain.SecurityDBConn, "UPDATE User_Permissions SET RptRevenue = ? WHERE UserID = 1", allowed)
         Try
             rights(False)
             Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
