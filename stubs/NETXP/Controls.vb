@@ -155,7 +155,7 @@ Namespace NETXP.Controls
             Using hb As New SolidBrush(HeaderColor)
                 g.DrawString(Text, hf, hb, 10, 5)
             End Using
-            Dim p As Rectangle = Rectangle.FromLTRB(80, 15 + hf.Height * 2, Width - 30, Height - 15 - f.Height * 3)
+            Dim p As Rectangle = Rectangle.FromLTRB(80, 15 + hf.Height * 2, Width - 80, Height - 15 - f.Height * 3)
             Using xp As New Pen(XAxisColor), yp As New Pen(YAxisColor)
                 g.DrawLine(xp, p.Left, p.Bottom, p.Right, p.Bottom)
                 g.DrawLine(yp, p.Left, p.Top, p.Left, p.Bottom)
