@@ -222,7 +222,7 @@ Public Class frmDB_Backup
 
     Private Sub CompactFile(ByVal DatabasePath As String, ByVal FileName As String)
         Dim eng As New DAO.DBEngine
-        eng.CompactDatabase(DatabasePath, Application.StartupPath & "\temp000001.mdb", , , ";pwd=" & SubMain.GetDBPassword(FileName))
+        eng.CompactDatabase(DatabasePath, Application.StartupPath & "\temp000001.mdb", , , ";pwd=" & If(SubMain.GetDBPassword(FileName), SubMain.GetDBPassword(IO.Path.GetDirectoryName(DatabasePath) & "\" & FileName)))
         System.IO.File.Copy(Application.StartupPath & "\temp000001.mdb", DatabasePath, True)
         System.IO.File.Delete(Application.StartupPath & "\temp000001.mdb")
     End Sub

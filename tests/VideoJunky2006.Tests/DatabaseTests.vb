@@ -161,6 +161,41 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub CompactingABackupMadeByCompactAndRepairFindsItsPassword()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', 'Compacted3', ?)", New String("x"c, 500000))
+        Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = 'Compacted3'")
+        Dim before As String() = IO.Directory.GetFiles(Setting(6))
+        Threading.Thread.Sleep(1000 - Now.Millisecond) ' a backup in the same second would replace an earlier one
+        Harness.OnDialog =
+            Function(f)
+                If Not TypeOf f Is frmDB_CompactRepair Then Return False
+                f.Close()
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair")) ' backs up first, as set by default
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        Dim file As String = IO.Directory.GetFiles(Setting(6)).Except(before).Single(Function(f) f.EndsWith(" Main Storage.mdb"))
+        Dim saved As String = IO.Path.GetFileName(file), size As Long = New IO.FileInfo(file).Length
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
+                        Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
+                        form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = saved).Selected = True
+                        form.cntxtMnu_BackupGrid.MenuItems(1).PerformClick()
+                        form.Dispose()
+                    End Sub)
+        Assert.Equal("Compacted Successfully!", SalesSteps.Balloon())
+        Assert.True(New IO.FileInfo(file).Length < size, "the backup is smaller")
+        Using backup As Common.DbConnection = Connection(file, Setting(3))
+            backup.Open()
+            Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'Compacted3'")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TextIsStoredAsTypedAndALeftAmountBoxAsANumber()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_ADDRESS, CUST_ID_NO, ACC_BAL, ACC_STATUS) VALUES ('Test', 'Payer2', '1 Road', 'Payer2', 0, 1)")
