@@ -139,12 +139,35 @@ Public Class DatabaseTests
         Assert.NotNull(OpenWith(Setting(10), ""))
     End Sub
 
-    <Fact>
-    Public Sub CompactingASelectedBackupShrinksItAndKeepsItsData()
+    ''' <summary>A backup made by Backup Now records its password under its file name, one made by Compact &amp; Repair under its full path.</summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub CompactingASelectedBackupShrinksItAndKeepsItsData(ByVal madeByCompactAndRepair As Boolean)
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
-        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', 'Compacted2', ?)", New String("x"c, 500000))
-        Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = 'Compacted2'")
-        Dim saved As String = BackUp()(0), file As String = IO.Path.Combine(Setting(6), saved), size As Long = New IO.FileInfo(file).Length
+        Dim surname As String = "Compacted" & If(madeByCompactAndRepair, "3", "2")
+        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', ?, ?)", surname, New String("x"c, 500000))
+        Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = ?", surname)
+        Dim saved As String
+        If madeByCompactAndRepair Then
+            Dim before As String() = IO.Directory.GetFiles(Setting(6))
+            Threading.Thread.Sleep(1000 - Now.Millisecond) ' a backup in the same second would replace an earlier one
+            Harness.OnDialog =
+                Function(f)
+                    If Not TypeOf f Is frmDB_CompactRepair Then Return False
+                    f.Close()
+                    Return True
+                End Function
+            Try
+                Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair")) ' backs up first, as set by default
+            Finally
+                Harness.OnDialog = Nothing
+            End Try
+            saved = IO.Path.GetFileName(IO.Directory.GetFiles(Setting(6)).Except(before).Single(Function(f) f.EndsWith(" Main Storage.mdb")))
+        Else
+            saved = BackUp()(0)
+        End If
+        Dim file As String = IO.Path.Combine(Setting(6), saved), size As Long = New IO.FileInfo(file).Length
         Harness.Run(Sub()
                         Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
                         Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
@@ -156,42 +179,7 @@ Public Class DatabaseTests
         Assert.True(New IO.FileInfo(file).Length < size, "the backup is smaller")
         Using backup As Common.DbConnection = Connection(file, Setting(3))
             backup.Open()
-            Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'Compacted2'")))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub CompactingABackupMadeByCompactAndRepairFindsItsPassword()
-        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
-        Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', 'Compacted3', ?)", New String("x"c, 500000))
-        Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = 'Compacted3'")
-        Dim before As String() = IO.Directory.GetFiles(Setting(6))
-        Threading.Thread.Sleep(1000 - Now.Millisecond) ' a backup in the same second would replace an earlier one
-        Harness.OnDialog =
-            Function(f)
-                If Not TypeOf f Is frmDB_CompactRepair Then Return False
-                f.Close()
-                Return True
-            End Function
-        Try
-            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair")) ' backs up first, as set by default
-        Finally
-            Harness.OnDialog = Nothing
-        End Try
-        Dim file As String = IO.Directory.GetFiles(Setting(6)).Except(before).Single(Function(f) f.EndsWith(" Main Storage.mdb"))
-        Dim saved As String = IO.Path.GetFileName(file), size As Long = New IO.FileInfo(file).Length
-        Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
-                        Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
-                        form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = saved).Selected = True
-                        form.cntxtMnu_BackupGrid.MenuItems(1).PerformClick()
-                        form.Dispose()
-                    End Sub)
-        Assert.Equal("Compacted Successfully!", SalesSteps.Balloon())
-        Assert.True(New IO.FileInfo(file).Length < size, "the backup is smaller")
-        Using backup As Common.DbConnection = Connection(file, Setting(3))
-            backup.Open()
-            Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = 'Compacted3'")))
+            Assert.Equal(1L, CLng(Sql(backup, "SELECT COUNT(*) FROM VJ_CUSTOMERS WHERE CUST_SURNAME = ?", surname)))
         End Using
     End Sub
 
