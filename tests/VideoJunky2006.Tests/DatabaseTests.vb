@@ -29,17 +29,39 @@ Public Class DatabaseTests
         End Try
     End Function
 
-    ''' <summary>Database > Backup, Backup Now; returns the names of the files it made in the backup folder.</summary>
-    Private Shared Function BackUp() As String()
+    ''' <summary>Database > Backup, Backup Now (or Database > Compact &amp; Repair, which backs up first); returns the names of the files it made in the backup folder.</summary>
+    Private Shared Function BackUp(Optional ByVal byCompactAndRepair As Boolean = False) As String()
         Dim folder As String = Setting(6), before As String() = IO.Directory.GetFiles(folder)
         Threading.Thread.Sleep(1000 - Now.Millisecond) ' the names hold the second, and a later backup in the same second replaces them
-        Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
-                        Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
-                        Harness.Click(form, "cmdBackupNow")
-                        form.Dispose()
-                    End Sub)
+        If byCompactAndRepair Then
+            CompactAndRepair()
+        Else
+            Harness.Run(Sub()
+                            Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
+                            Dim form As frmDB_Backup = Harness.OpenForm(Of frmDB_Backup)()
+                            Harness.Click(form, "cmdBackupNow")
+                            form.Dispose()
+                        End Sub)
+        End If
         Return IO.Directory.GetFiles(folder).Except(before).Select(Function(f) IO.Path.GetFileName(f)).OrderBy(Function(f) f).ToArray
+    End Function
+
+    ''' <summary>Database > Compact &amp; Repair, closed when it is done; returns its window's title.</summary>
+    Private Shared Function CompactAndRepair() As String
+        Dim title As String = Nothing
+        Harness.OnDialog =
+            Function(f)
+                If Not TypeOf f Is frmDB_CompactRepair Then Return False
+                title = f.Text
+                f.Close()
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair"))
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        Return title
     End Function
 
     ''' <summary>Database > Change Database Passwords on the main and security files; returns the dialogs seen.</summary>
@@ -119,21 +141,8 @@ Public Class DatabaseTests
     Public Sub CompactAndRepairKeepsTheDataAndReopensTheConnections()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME) VALUES ('Test', 'Compacted1')")
-        Dim title As String = Nothing
         Harness.Dialogs.Clear()
-        Harness.OnDialog =
-            Function(f)
-                If Not TypeOf f Is frmDB_CompactRepair Then Return False
-                title = f.Text
-                f.Close()
-                Return True
-            End Function
-        Try
-            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair"))
-        Finally
-            Harness.OnDialog = Nothing
-        End Try
-        Assert.Equal("Completed", title)
+        Assert.Equal("Completed", CompactAndRepair())
         Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
         Assert.Equal(1L, Customers("Compacted1"))
         Assert.NotNull(OpenWith(Setting(10), ""))
@@ -148,25 +157,7 @@ Public Class DatabaseTests
         Dim surname As String = "Compacted" & If(madeByCompactAndRepair, "3", "2")
         Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME, CUST_COMMENTS) VALUES ('Test', ?, ?)", surname, New String("x"c, 500000))
         Sql(SubMain.VJDBConn, "UPDATE VJ_CUSTOMERS SET CUST_COMMENTS = NULL WHERE CUST_SURNAME = ?", surname)
-        Dim saved As String
-        If madeByCompactAndRepair Then
-            Dim before As String() = IO.Directory.GetFiles(Setting(6))
-            Threading.Thread.Sleep(1000 - Now.Millisecond) ' a backup in the same second would replace an earlier one
-            Harness.OnDialog =
-                Function(f)
-                    If Not TypeOf f Is frmDB_CompactRepair Then Return False
-                    f.Close()
-                    Return True
-                End Function
-            Try
-                Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_CompactRepair")) ' backs up first, as set by default
-            Finally
-                Harness.OnDialog = Nothing
-            End Try
-            saved = IO.Path.GetFileName(IO.Directory.GetFiles(Setting(6)).Except(before).Single(Function(f) f.EndsWith(" Main Storage.mdb")))
-        Else
-            saved = BackUp()(0)
-        End If
+        Dim saved As String = BackUp(madeByCompactAndRepair)(0) ' the main file's name sorts before the security file's
         Dim file As String = IO.Path.Combine(Setting(6), saved), size As Long = New IO.FileInfo(file).Length
         Harness.Run(Sub()
                         Harness.Click(SubMain.MainForm, "mnuDB_BackupNow")
