@@ -88,7 +88,7 @@ Module SubMain
 
 #Region "Main Program - Application Entry Point"
     ''' <summary>
-    ''' Main returns as soon as the thread starts. The process stays alive because a new Thread
+    ''' Main returns once the splash closes. The process stays alive because a new Thread
     ''' is a foreground thread by default.
     ''' </summary>
     <STAThread()> _
@@ -103,7 +103,9 @@ Module SubMain
 
         'Wait for the timeout 
         threadSplash = New System.Threading.Thread(AddressOf hideSplash)
+        threadSplash.SetApartmentState(System.Threading.ApartmentState.STA)
         threadSplash.Start()
+        If Splash.IsHandleCreated Then Application.Run(Splash)
     End Sub
     ''' <summary>
     ''' Runs on the thread started in Main. It closes the splash after 3500 ms and then starts
@@ -111,7 +113,7 @@ Module SubMain
     ''' </summary>
     Private Sub hideSplash()
         System.Threading.Thread.Sleep(3500)
-        Splash.Close()
+        If Splash.IsHandleCreated Then Splash.Invoke(New MethodInvoker(AddressOf Splash.Close))
         StartApplication()
     End Sub
 
@@ -472,7 +474,7 @@ Module SubMain
                 .Speak("The export completed Successfully")
             End With
         Else
-            MessageBox.Show("The export completed Successfully", "Export Complete", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("The export completed Successfully", "Export Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
 
     End Sub
@@ -492,7 +494,8 @@ Module SubMain
         ' Needs MainForm to exist, with at least one image in ImageList1.
         Dim img As Bitmap = MainForm.ImageList1.Images.Item(0)
         Dim imgx As Bitmap = img
-        Dim ico As Icon = Icon.FromHandle(imgx.GetHicon)
+        ' Made once: nothing frees the icon handle GetHicon returns.
+        Static ico As Icon = Icon.FromHandle(imgx.GetHicon)
 
         ' Each call replaces the previous balloon held in the module field.
         BalloonHelp = New NETXP.Controls.BalloonHelp()
