@@ -56,6 +56,8 @@ Public Class clsPrintForm
 
         frm_gr.ReleaseHdc(hdc2)
         bm_gr.ReleaseHdc(hdc1)
+        bm_gr.Dispose()
+        frm_gr.Dispose()
 
         Return bm
 
@@ -69,7 +71,7 @@ Public Class clsPrintForm
         Dim X As Integer = e.MarginBounds.X + (e.MarginBounds.Width \ 2)
         Dim Y As Integer = e.MarginBounds.Y + (e.MarginBounds.Height \ 2)
         ' The image is stretched to the margin size without keeping its aspect ratio.
-        e.Graphics.DrawImage(m_PrintBitmap, 100, 100, e.MarginBounds.Width, e.MarginBounds.Height)
+        e.Graphics.DrawImage(m_PrintBitmap, e.MarginBounds.X, e.MarginBounds.Y, e.MarginBounds.Width, e.MarginBounds.Height)
 
         'Tell the PrintPage Event to Stop requesting Pages from the PrintDocument
         e.HasMorePages = False
