@@ -157,6 +157,8 @@ Public Class clsSMSing_Receive
 
         Catch ex As Exception
             RaiseEvent GeneralError(ex.Message.ToString, ex.Source.ToString, "Tranfering Sim SMSs to Database")
+        Finally
+            SMSDBconn.Close()
         End Try
     End Sub
 
