@@ -79,13 +79,15 @@ Public Class clsSMSing_Send
                 RaiseEvent GeneralError(Ex.Message.ToString, Ex.Source.ToString, "Sending SMSs")
                 RaiseEvent ThreadAborted()
             End If
+        Finally
+            SMSDBconn.Close()
         End Try
     End Sub
     Private Function AnyGsmOutErrors() As Boolean
         ' Error 23140 counts like 0 and never raises SMSError; with no error the function returns
         ' False.
-        If (GsmOut.LastError <> 0 And GsmOut.LastError <> 23140) And GsmOut.GetErrorDescription(AnyGsmOutErrors) <> "Success" Then
-            RaiseEvent SMSError(GsmOut.LastError, GsmOut.GetErrorDescription(AnyGsmOutErrors))
+        If (GsmOut.LastError <> 0 And GsmOut.LastError <> 23140) And GsmOut.GetErrorDescription(GsmOut.LastError) <> "Success" Then
+            RaiseEvent SMSError(GsmOut.LastError, GsmOut.GetErrorDescription(GsmOut.LastError))
             Return True
         End If
     End Function
