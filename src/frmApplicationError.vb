@@ -137,17 +137,20 @@ Public Class frmApplicationError
     Private Sub cmdSaveToFile_Click() Handles cmdSaveToFile.Click
         Try
             ' The name follows dd-MMMM-yyyy HH-mm-ss.txt, with hyphens because Windows file names
-            ' cannot hold colons. Each Format reads Now again, so the parts can fall on either
-            ' side of a second boundary. A second save in the same second overwrites the earlier
+            ' cannot hold colons. The clock is read once, so every part comes from the same
+            ' moment. A second save in the same second overwrites the earlier
             ' file, and a missing Error Logs folder ends in the message box below.
-            Dim oFs As FileStream = File.Create(GetConSet("1") & "\Error Logs\" & Format(Now, "dd") & "-" & Format(Now, "MMMM") & "-" & Format(Now, "yyyy") & " " & Format(Now, "HH") & "-" & Format(Now, "mm") & "-" & Format(Now, "ss") & ".txt")
-            Dim oSw As New StreamWriter(oFs)
+            Dim dtNow As DateTime = Now
+            Using oFs As FileStream = File.Create(GetConSet("1") & "\Error Logs\" & Format(dtNow, "dd") & "-" & Format(dtNow, "MMMM") & "-" & Format(dtNow, "yyyy") & " " & Format(dtNow, "HH") & "-" & Format(dtNow, "mm") & "-" & Format(dtNow, "ss") & ".txt")
+                Using oSw As New StreamWriter(oFs)
 
-            oSw.WriteLine(ErrorReport())
+                    oSw.WriteLine(ErrorReport())
 
-            oSw.Flush()
-            ' Closing the writer also closes oFs.
-            oSw.Close()
+                    oSw.Flush()
+                    ' Closing the writer also closes oFs.
+                    oSw.Close()
+                End Using
+            End Using
 
             MessageBox.Show("Error Log Saved Successfully!", "Save Error Logs", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
