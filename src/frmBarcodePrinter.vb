@@ -462,7 +462,7 @@ Public Class frmBarcodePrinter
                 Select Case Me.LabelFormat
                     Case "Format1"
                         .PageSetup.Document = Me.printDoc_Format1
-                        .PrintDialog.Document = Me.printDoc_Format2
+                        .PrintDialog.Document = Me.printDoc_Format1
                         ' The page count comes from the same fmt1_MaxLabelsPerPage key the print
                         ' handler uses, so the number of preview rows matches the pages drawn.
                         .PrintPreviewControl1.Rows = CountPages(MaxLabelsPerPage1)
@@ -567,7 +567,7 @@ Public Class frmBarcodePrinter
         If Me.lstviewRentals.Items.Count Mod MaxItems > 0 Then
             Pages = Pages + 1
         End If
-        Return Pages
+        Return Math.Max(Pages, 1)
 
     End Function
 
@@ -702,7 +702,14 @@ Public Class frmBarcodePrinter
 
                 End If
 
+                BCFont.Dispose()
+                TagNoFont.Dispose()
+                TitleFont.Dispose()
+
             End With
+
+            aFont.Dispose()
+            LabelPen.Dispose()
 
             ' More pages are requested until every list row has been drawn. CurrItem goes back to
             ' 0 on the last page so the next preview or print starts from the first row.
@@ -796,6 +803,10 @@ Public Class frmBarcodePrinter
                                     MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' Leaving here skips the label loop. HasMorePages keeps its default False, so
                     ' the page ends with only the header.
+                    aFont.Dispose()
+                    BCFont.Dispose()
+                    TextFont.Dispose()
+                    LabelPen.Dispose()
                     Exit Sub
                 End If
 
@@ -891,6 +902,9 @@ Public Class frmBarcodePrinter
                         e.Graphics.DrawString(StoreAddress, TextFont, Brushes.Black, recAddress, sfTextAlign)
                         e.Graphics.DrawString("Contact Person: " & StoreCntctPsn, TextFont, Brushes.Black, recCtctPsn, sfTextAlign)
                         e.Graphics.DrawString("Contact Tel: " & StoreCntctTel, TextFont, Brushes.Black, recCtctTel, sfTextAlign)
+                        rect.Dispose()
+                        sfTextAlign.Dispose()
+                        sfBCAlign.Dispose()
 
                         ' After the third label in a row, the next label drops by RowSpacing. That
                         ' value is read from fmt2_RowSpacing_x but used here as a vertical step.
@@ -902,6 +916,11 @@ Public Class frmBarcodePrinter
                     End If
 
                 Next
+
+                aFont.Dispose()
+                BCFont.Dispose()
+                TextFont.Dispose()
+                LabelPen.Dispose()
 
             End With
 
