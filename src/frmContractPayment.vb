@@ -176,6 +176,7 @@ Partial Public Class frmContractPayment
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)
+        gr.Dispose()
         bm.Dispose()
 
         ' Display the result.
@@ -197,7 +198,7 @@ Partial Public Class frmContractPayment
                 Exit Sub
             ElseIf CType(tbxAmount.Text, Double) = 0 Then
                 tbxAmount.Focus()
-                BallonError("Video Junky: Contract Payments", "Please enter the payment amount", cmbPlanName)
+                BallonError("Video Junky: Contract Payments", "Please enter the payment amount", tbxAmount)
                 Exit Sub
             End If
 
@@ -239,6 +240,7 @@ Partial Public Class frmContractPayment
             Catch ex As Exception
                 vjTrans.Rollback()
                 AppErrors("Unable to process database transaction: " & ex.Message, ex.Source.ToString, "Saving Contract Payment", Me.Name.ToString)
+                Exit Sub
             End Try
 
             ' Reloading the customer shows the balance and plan as they are now stored.
@@ -323,7 +325,8 @@ Partial Public Class frmContractPayment
     Private Sub cmdSaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
         Call WaitCursor()
         Call SavePayment()
-        Call CloseForm()
+        ' SavePayment disables the save controls only after a successful save.
+        If Not cmdSaveAndClose.Enabled Then Call CloseForm()
     End Sub
 
 #End Region
@@ -342,7 +345,8 @@ Partial Public Class frmContractPayment
     Private Sub mnuSaveAndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveAndClose.Click
         Call WaitCursor()
         Call SavePayment()
-        Call CloseForm()
+        ' SavePayment disables the save controls only after a successful save.
+        If Not mnuSaveAndClose.Enabled Then Call CloseForm()
     End Sub
 
 #End Region
