@@ -26,6 +26,7 @@ Partial Public Class frmContractPlans_EditView
     Private MyDS As New DataSet
     Private TempVal As Double
     Private LineNo As Integer = -1
+    Private SaveOk As Boolean = False
 
     Private Sub frmConfig_ContractPlans_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         StyleXP(Me)
@@ -120,6 +121,7 @@ Partial Public Class frmContractPlans_EditView
         Dim sqlcmda As OleDbCommand
         Dim sqlcmdD As OleDbCommand
         Dim trans As OleDbTransaction
+        SaveOk = False
         WaitCursor()
         Try
             ' First Errormsg alerts
@@ -188,6 +190,7 @@ Partial Public Class frmContractPlans_EditView
 
                 Next
                 trans.Commit()
+                SaveOk = True
                 MessageBox.Show("Contract plan saved successfully!", "Video Junky: Contract Plans", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Catch ex1 As Exception
                 trans.Rollback()
@@ -208,7 +211,7 @@ Partial Public Class frmContractPlans_EditView
             Dim MyDataAdapter As OleDbDataAdapter = New OleDbDataAdapter(SQLStmt, VJDBConn)
             Dim myDS As New DataSet
             MyDataAdapter.Fill(myDS)
-            ' With no plans, the combobox and item list are left as they were.
+            ' With no plans, the combobox, description and item list are emptied.
             If myDS.Tables(0).Rows.Count > 0 Then
                 'Fill in the combobox list
                 cmbPlanName.DataSource = myDS.Tables(0)
@@ -217,6 +220,13 @@ Partial Public Class frmContractPlans_EditView
                 ' Need to load the first Plan
                 LoadPlanDetails()
                 lblPlanId.Text = cmbPlanName.SelectedValue
+            Else
+                cmbPlanName.ValueMember = ""
+                cmbPlanName.DataSource = Nothing
+                cmbPlanName.Text = ""
+                tbxDesc.Text = ""
+                lblPlanId.Text = ""
+                lstviewContractPlans.Items.Clear()
             End If
         Catch expc As Exception
             AppErrors(expc.Message, expc.Source.ToString, "Loading Plan Names", Me.Name.ToString())
@@ -361,7 +371,9 @@ Partial Public Class frmContractPlans_EditView
     Private Sub cmdSaveAndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
         WaitCursor()
         Save()
-        Me.Close()
+        If SaveOk Then
+            Me.Close()
+        End If
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
