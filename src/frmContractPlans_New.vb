@@ -225,6 +225,8 @@ Public Class frmContractPlans_New
 
         Catch r As Exception
             AppErrors(r.Message, r.Source.ToString, "Adding Category Items to Plan", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
     End Sub
     ''' <summary>
@@ -243,7 +245,7 @@ Public Class frmContractPlans_New
         'Calling validation...
         Call Save()
         'Closing Form...
-        Me.Close()
+        If Not cmdSave.Enabled Then Me.Close()
 
     End Sub
 
