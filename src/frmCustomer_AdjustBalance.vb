@@ -103,8 +103,8 @@ Public Class frmCustomer_AdjustBalance
     ''' held in m_Bitmap and shown in the picture box.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of the old m_Bitmap (if any) to free resources.
-        If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
+        ' Keep the old m_Bitmap (if any) so it can be disposed once it is no longer displayed.
+        Dim old_bitmap As Bitmap = m_Bitmap
 
         ' Load the image from the file.
         Dim bm_temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
@@ -117,12 +117,16 @@ Public Class frmCustomer_AdjustBalance
 
         ' Draw the image onto the m_Bitmap.
         gr_temp.DrawImage(bm_temp, 0, 0)
+        gr_temp.Dispose()
 
         ' Dispose of the image.
         bm_temp.Dispose()
 
         ' Display the result.
         picCustPhoto.Image = m_Bitmap
+
+        ' Dispose of the old m_Bitmap (if any) to free resources.
+        If Not (old_bitmap Is Nothing) Then old_bitmap.Dispose()
 
     End Sub
 
