@@ -215,8 +215,8 @@ Public Class frmCustomer_CapPhoto
             'Get Image From Clipboard and convert to regular format
             Dim oData As IDataObject = Clipboard.GetDataObject()
 
-            ' If no bitmap arrived, nothing is saved and the buttons stay as they were, but
-            ' Finally still stops the preview.
+            ' If no bitmap arrived, nothing is saved and the buttons and live preview stay as
+            ' they were.
             If oData.GetDataPresent(GetType(System.Drawing.Bitmap)) Then
 
                 'Save Picture To Picturebox
@@ -246,9 +246,8 @@ Public Class frmCustomer_CapPhoto
             AppErrors(ex.Message, _
                       ex.Source.ToString, "Capture And Saving Photo", Me.Name.ToString)
         Finally
-            ' This runs on every path, so the live preview is stopped after any capture attempt.
-            ' Re-Take reconnects.
-            ClosePreviewWindow()
+            ' Once Re-Take is available the live preview is stopped. Re-Take reconnects.
+            If cmdReTake.Enabled Then ClosePreviewWindow()
         End Try
 
     End Sub
@@ -294,7 +293,7 @@ Public Class frmCustomer_CapPhoto
             AppErrors(ex.Message, _
                       ex.Source.ToString, "Changing the Camera Device", Me.Name.ToString)
         Finally
-            ClosePreviewWindow()
+            If Not cmdCapture.Enabled Then ClosePreviewWindow()
         End Try
     End Sub
 
