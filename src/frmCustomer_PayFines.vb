@@ -81,6 +81,7 @@ Public Class frmCustomer_PayFines
         ' releases GDI+'s lock on the photo file.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)
+        gr.Dispose()
 
         ' Release the resources used by bm.
         bm.Dispose()
@@ -113,6 +114,8 @@ Public Class frmCustomer_PayFines
                 If CDbl(lblBalance.Text) < 0 Then
                     'Going into debt(arreas)
                     lblBalance.ForeColor = System.Drawing.Color.Red
+                Else
+                    lblBalance.ResetForeColor()
                 End If
 
                 lblIDNumber.Text = NullHelper(dsCustDetails.Tables(0).Rows(0).Item("CUST_ID_NO"))
@@ -203,12 +206,13 @@ Public Class frmCustomer_PayFines
             ' run it.
             sql.Transaction = Mytrans
             ' A missing item makes ExecuteScalar return Nothing, which CDbl turns into 0. A caught
-            ' error is reported, and the function then returns 0 as well.
+            ' error is reported and then passed on to the caller.
             Dim myValue As Double = CDbl(sql.ExecuteScalar)
 
             Return myValue
         Catch ex As Exception
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Getting Rental Total Income", Me.Name.ToString)
+            Throw
         End Try
     End Function
 
