@@ -97,6 +97,8 @@ Public Class frmCustomer_UnFine
                 ' culture. Negative balances show in red.
                 If CDbl(lblBalance.Text) < 0 Then
                     lblBalance.ForeColor = System.Drawing.Color.Red
+                Else
+                    lblBalance.ResetForeColor()
                 End If
 
                 lblIDNumber.Text = NullHelper(MyDataSource.Tables(0).Rows(0).Item("CUST_ID_NO"))
@@ -201,6 +203,7 @@ Public Class frmCustomer_UnFine
         ' Draw the raw bitmap onto the real bitmap.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(temp_bm, 0, 0)
+        gr.Dispose()
 
         ' Release the raw bitmap.
         temp_bm.Dispose()
@@ -225,6 +228,7 @@ Public Class frmCustomer_UnFine
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Getting Rental Total Income", Name.ToString)
+            Throw
         End Try
     End Function
 
@@ -243,6 +247,7 @@ Public Class frmCustomer_UnFine
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Getting Customer Balance", Name.ToString)
+            Throw
         End Try
     End Function
 
