@@ -595,7 +595,7 @@ Partial Class frmCustomers_Add
         'mnuClose
         '
         Me.mnuClose.Index = 5
-        Me.mnuClose.Shortcut = System.Windows.Forms.Shortcut.Alt4
+        Me.mnuClose.Shortcut = System.Windows.Forms.Shortcut.AltF4
         Me.mnuClose.Text = "Close"
         '
         'cmdCancel1
