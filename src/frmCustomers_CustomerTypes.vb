@@ -91,6 +91,7 @@ Public Class frmCustomers_CustomerTypes
 
     Private Sub Save()
         Call WaitCursor()
+        Dim Trans As OleDbTransaction = Nothing
         Try
             ' An empty list saves nothing, so the rows already stored stay as they are.
             If lstviewCustTypes.Items.Count > 0 Then
@@ -99,7 +100,9 @@ Public Class frmCustomers_CustomerTypes
                 ' Save replaces the whole set. Every CustType row is deleted, then each list entry
                 ' is inserted in list order.
                 strSQL = "DELETE FROM VJ_LIST_LOOKUPS WHERE Type = 'CustType'"
+                Trans = VJDBConn.BeginTransaction()
                 Dim DelCmd As New OleDbCommand(strSQL, VJDBConn)
+                DelCmd.Transaction = Trans
                 Dim RecsAffectedD As Short
                 RecsAffectedD = DelCmd.ExecuteNonQuery
                 'Now Insert a record
@@ -108,10 +111,13 @@ Public Class frmCustomers_CustomerTypes
                     ' binds "?" by position, so the "@ListItem" name is not used for matching.
                     strSQL = "INSERT INTO VJ_LIST_LOOKUPS (Type, ListItem) VALUES ('CustType', ?)"
                     Dim cmd As New OleDbCommand(strSQL, VJDBConn)
+                    cmd.Transaction = Trans
                     cmd.Parameters.AddWithValue("@ListItem", lstviewCustTypes.Items(i).Text)
                     Dim RecsAffectedI As Short
                     RecsAffectedI = cmd.ExecuteNonQuery
                 Next
+                Trans.Commit()
+                Trans = Nothing
                 ' Nothing in this form turns these back on, so after a save no further removals or
                 ' saves can be made here.
                 cmdDelete.Enabled = False
@@ -120,6 +126,7 @@ Public Class frmCustomers_CustomerTypes
                 lstviewCustTypes.Enabled = False
             End If
         Catch ex As Exception
+            If Trans IsNot Nothing Then Trans.Rollback()
             AppErrors(ex.Message, ex.Source.ToString, "Saving Rental Types", Me.Name.ToString)
         End Try
 
