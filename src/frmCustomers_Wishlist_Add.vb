@@ -115,7 +115,8 @@ Public Class frmCustomers_Wishlist_Add
 
 
         ' Draw the image unaltered with its regular opacity.
-        gr_dest.DrawImage(src_bm, 0, 0)
+        gr_dest.DrawImage(src_bm, 0, 0, src_bm.Width, src_bm.Height)
+        gr_dest.Dispose()
 
         ' Disposing the source releases the file handle. The copy in m_Bitmap stays in use.
         src_bm.Dispose()
