@@ -65,6 +65,7 @@ Public Class frmCustomers_Wishlist_EditView
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' Dispose of the old image.
         If Not (m_Bitmap Is Nothing) Then
+            picCustPhoto.Image = Nothing
             m_Bitmap.Dispose()
         End If
 
@@ -76,6 +77,7 @@ Public Class frmCustomers_Wishlist_EditView
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)
+        gr.Dispose()
 
         ' Dispose of the temporary Bitmap.
         bm.Dispose()
@@ -200,6 +202,7 @@ Public Class frmCustomers_Wishlist_EditView
                 .Show()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Adding Wishlist Items", Me.Name.ToString)
         End Try
     End Sub
 End Class
