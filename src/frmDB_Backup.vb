@@ -100,6 +100,13 @@ Public Class frmDB_Backup
             ' list stays empty.
             Dim diFile As New System.IO.DirectoryInfo(tbxBacktoFolder.Text)
             Dim files() As IO.FileInfo = diFile.GetFiles(strGrep)
+            Dim keys(files.Length - 1) As DateTime
+            Dim k As Integer
+            For k = 0 To files.Length - 1
+                keys(k) = files(k).CreationTime
+            Next
+            Array.Sort(keys, files)
+            Array.Reverse(files)
             For Each file As IO.FileInfo In files
                 ' Add the item to listview
                 lstviewLastBackups.Items.Add(file.CreationTime.ToUniversalTime)
@@ -114,9 +121,9 @@ Public Class frmDB_Backup
                 ' Increment the counter
                 idx = idx + 1
             Next file
-            ' Sorting is turned back on only after all rows exist, ordering them by the first
-            ' column's text (the creation time string), newest first.
-            lstviewLastBackups.Sorting = SortOrder.Descending
+            ' Sorting stays off after all rows exist, keeping them in the order added: by
+            ' creation time, newest first.
+            lstviewLastBackups.Sorting = SortOrder.None
         Catch ex As Exception
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Loading Previous Backups", Me.Name.ToString)
         End Try
