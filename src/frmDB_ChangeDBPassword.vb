@@ -130,7 +130,8 @@ Public Class frmDB_ChangeDBPassword
             ' backup is made even when validation fails or the user answers No.
             BackupDBNow()
             ' Connections stay closed through validation and the change; OpenConnections below
-            ' runs for every path through the If chain but is skipped if an exception is thrown.
+            ' runs for every path through the If chain, and the catch reopens them if an
+            ' exception is thrown.
             CloseConnections()
             OpenConfigDBConnection()
             ' Main database fields are checked before security ones, and only the first failing
@@ -192,6 +193,7 @@ Public Class frmDB_ChangeDBPassword
             OpenConnections()
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Changing Database Passwords", Me.Name.ToString)
+            OpenConnections()
             Exit Sub
         End Try
 
