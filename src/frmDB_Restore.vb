@@ -139,7 +139,7 @@ Public Class frmDB_Restore
 #Region "Loading Files"
 
                 'Add the first item
-                lstviewLastBackups.Items.Add(f_File.CreationTime.ToUniversalTime())
+                lstviewLastBackups.Items.Add(f_File.CreationTime.ToUniversalTime().ToString("yyyy-MM-dd HH:mm:ss"))
                 lstviewLastBackups.Items(int_Number).SubItems.Add(f_File.LastAccessTime.ToUniversalTime())
 
                 'Add the file name
@@ -299,7 +299,7 @@ Public Class frmDB_Restore
             'Check response
             If intResponse = DialogResult.Yes Then
                 'Get file name
-                str_DBName = Trim(Mid(FileName.ToString, 21, FileName.Length - 20))
+                str_DBName = Trim(Mid(FileName.ToString, 21))
 
                 'Start checking file name
                 If str_DBName = "Main Storage.mdb" Then
