@@ -153,9 +153,10 @@ Public Class frmFP_IdentifyCustomer
             End If
 
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source, "Loading Transaction", Me.Name)
 
         Finally
-            ' Any failure above ends without a message, but the cursor is still restored here.
+            ' Any failure above is reported, and the cursor is still restored here.
             Call RestoreCursor()
         End Try
 
