@@ -128,6 +128,7 @@ Public Class frmFP_RegisterFingerprints
         ' Copy and fix the image.
         Dim gr As Drawing.Graphics = Drawing.Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0)
+        gr.Dispose()
 
         ' Dispose of the old image.
         bm.Dispose()
@@ -317,7 +318,7 @@ Public Class frmFP_RegisterFingerprints
             command.Parameters.AddWithValue("?", buffer)
             ' Appending "" turns a Nothing CustType into an empty string.
             command.Parameters.AddWithValue("?", CustType & "")
-            RE = command.ExecuteNonQuery()
+            If buffer >= 0 Then RE = command.ExecuteNonQuery()
 
             ' The list reloads only when the insert wrote a row.
             If RE > 0 Then
