@@ -234,6 +234,8 @@ Public Class frmImport_Customers
                     'Set up an error catching system...
                     If NullHelper(dsData.Tables(0).Rows(count).Item("CUST_NAME")) <> "" Then
                         CustName = NullHelper(dsData.Tables(0).Rows(count).Item("CUST_NAME"))
+                        CustSurname = ""
+                        CustIDNum = ""
                         If NullHelper(dsData.Tables(0).Rows(count).Item("CUST_SURNAME")) = "" Then
                             ErrCount = ErrCount + 1
                             sb.Append(ErrCount & ">First Name: " & CustName & " - Surname missing")
@@ -375,6 +377,7 @@ Public Class frmImport_Customers
             sb = Nothing
 
         Catch Ex As Exception
+            ErrCount = ErrCount + 1
             AppErrors(Ex.Message, Ex.Source.ToString, "Performing Data Analysis", Me.Name.ToString)
         Finally
             ' Closes only the spreadsheet connection. VJDBConn stays open for the rest of the
@@ -514,7 +517,7 @@ Public Class frmImport_Customers
                             Dim PlanID As Integer
                             ' A blank plan name yields PLAN_ID 0. Analysis has already confirmed
                             ' that any non-blank name exists in VJ_CONTRACT_PLANS.
-                            PlanID = GetPlanID(NullHelper(dsData.Tables(0).Rows(count).Item("PLAN_NAME")), CustomerTrans)
+                            PlanID = GetPlanID(Trim(NullHelper(dsData.Tables(0).Rows(count).Item("PLAN_NAME"))), CustomerTrans)
                             ' This conversion is safe only because analysis rejected non-numeric
                             ' balances. If it throws here, the whole batch rolls back.
                             AccBal = CDbl(NullHelper(dsData.Tables(0).Rows(count).Item("ACC_BAL")))
