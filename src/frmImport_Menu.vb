@@ -104,7 +104,7 @@ Public Class frmImport_Menu
                 .ShowDialog()
             End With
         Catch ex As Exception
-
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Import Customers", Me.Name.ToString)
         End Try
     End Sub
 
@@ -115,7 +115,7 @@ Public Class frmImport_Menu
                 .ShowDialog()
             End With
         Catch ex As Exception
-
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Import Rentals Format 1", Me.Name.ToString)
         End Try
     End Sub
 
@@ -126,7 +126,6 @@ Public Class frmImport_Menu
                 .ShowDialog()
             End With
         Catch ex As Exception
-            ' Unlike the other import buttons, errors here are shown straight to the user.
             MessageBox.Show(ex.Message)
         End Try
     End Sub
