@@ -187,6 +187,7 @@ Public Class frmImport_RentalItems_Format1
             Dim strItemType() As String
             Dim strIncome() As String
             Dim j As Integer
+            Dim seenTags As New System.Collections.Generic.HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
             Dim strRentlTitle As String
             Dim strRentalCat As String
@@ -274,12 +275,17 @@ Public Class frmImport_RentalItems_Format1
                                     Errors.Append(CStr(ErrCount) & ">Title: " & strRentlTitle & " - Invalid Tag number")
                                     Errors.Append(vbNewLine)
                                 End If
-                                ' This compares each tag only with tags already in
-                                ' VJ_RENTAL_ITEMS. A blank tag is still looked up after being
-                                ' reported as invalid.
+                                ' This compares each tag with tags already in
+                                ' VJ_RENTAL_ITEMS and with earlier tags in the sheet. A blank tag
+                                ' is still looked up after being reported as invalid.
                                 If IsTagNoTaken(_tmp1) Then
                                     ErrCount += 1
                                     Errors.Append(CStr(ErrCount) & ">Title: " & strRentlTitle & " - Tag number (" & _tmp1 & ") is already in use.")
+                                    Errors.Append(vbNewLine)
+                                End If
+                                If _tmp1 <> "" AndAlso Not seenTags.Add(_tmp1) Then
+                                    ErrCount += 1
+                                    Errors.Append(CStr(ErrCount) & ">Title: " & strRentlTitle & " - Tag number (" & _tmp1 & ") appears more than once in the sheet.")
                                     Errors.Append(vbNewLine)
                                 End If
                                 _tmp2 = Trim(strItemType(j).ToString)
@@ -330,6 +336,7 @@ Public Class frmImport_RentalItems_Format1
                 cmdViewReport.NormalImage = Me.imgUp.Image
             End If
         Catch ex As Exception
+            ErrCount += 1
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Performaing Data Analysis", Me.Name.ToString)
         Finally
             cn.Close()
@@ -452,8 +459,8 @@ Public Class frmImport_RentalItems_Format1
                                       _rentalID & ", '" & _
                                       SubMain.strQuote(Trim(strItemTag(j).ToString)) & "', '" & _
                                       SubMain.strQuote(Trim(strItemType(j).ToString)) & "', " & _
-                                      CDbl(Trim(strCostPrice(j).ToString)) & " , " & _
-                                      CDbl(Trim(strIncome(j).ToString)) & ", TRUE,'IN')"
+                                      CDbl(Trim(strCostPrice(j).ToString)).ToString(System.Globalization.CultureInfo.InvariantCulture) & " , " & _
+                                      CDbl(Trim(strIncome(j).ToString)).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", TRUE,'IN')"
                                 strCmnd = New OleDbCommand(sSql, VJDBConn)
                                 strCmnd.Transaction = tran
                                 _RecordCount = strCmnd.ExecuteNonQuery
