@@ -342,6 +342,8 @@ Public Class frmImport_RentalItems_Format2
             End With
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Performaing Data Analysis", Me.Name.ToString)
+            '/// an analysis that did not finish must not let the import run
+            ErrCount += 1
         Finally
             ' Closes the spreadsheet connection even when the analysis throws.
             Xcon.Close()
