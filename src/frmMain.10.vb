@@ -31,6 +31,16 @@ Partial Public Class frmMain
         ' explicit Open is needed here.
         Da.Fill(Ds)
 
+        ' With no permission row, a row with every permission turned off is applied instead.
+        Dim HasPermissionRow As Boolean = Ds.Tables(0).Rows.Count > 0
+        If Not HasPermissionRow Then
+            Dim NoPermissions As DataRow = Ds.Tables(0).NewRow()
+            For Each col As DataColumn In Ds.Tables(0).Columns
+                If col.DataType Is GetType(Boolean) Then NoPermissions(col) = False
+            Next
+            Ds.Tables(0).Rows.Add(NoPermissions)
+        End If
+
         ' Only the first matching row is read; any further rows for the same USERID are ignored.
         If Ds.Tables(0).Rows.Count > 0 Then
             ' The dotted names below are controls on MainForm. The Import_ and Rpt flags are not
@@ -149,9 +159,9 @@ Partial Public Class frmMain
                 RptRevenue = CType(Ds.Tables(0).Rows(0).Item("RptRevenue"), Boolean)
 
             End With
-        Else
-            ' Nothing is changed on this path, so every control and flag keeps whatever state it
-            ' had before the call.
+        End If
+        If Not HasPermissionRow Then
+            ' Every control and flag above has been turned off for this user.
             MessageBox.Show("There are no permissions assigned to this user. Please assign permissions.", "Video Junky: Security", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
 
