@@ -211,6 +211,7 @@ Partial Public Class frmMain
                 .chbActivate_Acc.Checked = CBool(ConfigSettings.MyGet("AutoActivateAccount"))
             End With
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source.ToString, "Loading New Customer Interface", Me.Name.ToString)
         End Try
     End Sub
 
@@ -381,6 +382,7 @@ Partial Public Class frmMain
                 .Show()
             End With
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source.ToString, "Loading New Rental Item Interface", Me.Name.ToString)
         End Try
     End Sub
 
@@ -483,7 +485,7 @@ Partial Public Class frmMain
         Try
             ' Maximum is 100, so the values below read as percentages: 10 before the window is
             ' built, 30 before Show, 70 after categories, 100 after items, then back to 0. If a
-            ' step throws, the bar stays at the last value reached.
+            ' step throws, the bar is set back to 0 and the error is reported.
             MainForm.Progressbar.Maximum = 100
             MainForm.Progressbar.Value = 10
             ChangeCategories = New frmRentals_ChangeCategories
@@ -501,6 +503,8 @@ Partial Public Class frmMain
             End With
             MainForm.Progressbar.Value = 0
         Catch ex As Exception
+            MainForm.Progressbar.Value = 0
+            AppErrors(ex.Message, ex.Source.ToString, "Loading Change Rental Categories Interface", Me.Name.ToString)
         End Try
     End Sub
 
