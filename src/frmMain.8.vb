@@ -35,6 +35,7 @@ Partial Public Class frmMain
             End With
 
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source, "Loading Products", Me.Name.ToString)
         Finally
             ' Runs whether or not opening the list failed, so the wait cursor never stays after
             ' this click.
@@ -161,7 +162,7 @@ Partial Public Class frmMain
             mConfigSetting.DocumentName = Application.StartupPath & "\Video_Junky_FingerprintSettings.config"
 
 
-            ' When the setting cannot convert to Boolean, CBool throws. That ends in the empty
+            ' When the setting cannot convert to Boolean, CBool throws. That ends in the
             ' Catch below, and neither customer search opens.
             With mConfigSetting
 
@@ -208,6 +209,7 @@ Partial Public Class frmMain
             End With
 
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source, "New Rental", Me.Name.ToString)
         End Try
 
     End Sub
@@ -296,7 +298,7 @@ Partial Public Class frmMain
             End With
 
         Catch ex As Exception
-
+            AppErrors(ex.Message, ex.Source, "Print Receipts", Me.Name.ToString)
         End Try
 
     End Sub
@@ -441,6 +443,7 @@ Partial Public Class frmMain
             End With
 
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source, "Edit Rental Promotions", Me.Name.ToString)
         End Try
 
     End Sub
