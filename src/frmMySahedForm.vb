@@ -62,9 +62,9 @@ Public Class frmMySahedForm
         If myFormDragging Then
             Dim myPoint As Point = PointToScreen(New Point(e.X, e.Y))
             ' Keeps the clicked point under the pointer. For example, pointer at screen (500,
-            ' 300), clicked at (40, 60), caption 18 and border 1 gives location (460, 221).
+            ' 300), clicked at (40, 60) gives location (460, 240).
             myPoint.Offset(myPointClicked.X * -1, _
-                           (myPointClicked.Y + SystemInformation.CaptionHeight + SystemInformation.BorderSize.Height) * -1)
+                           myPointClicked.Y * -1)
             Location = myPoint
         End If
 
