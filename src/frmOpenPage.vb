@@ -42,7 +42,8 @@ Public Class frmOpenPage
                 .Speak("Please login")
                 .Play("listen")
             End With
-        Catch
+        Catch ex As Exception
+            AppErrors(ex.Message, ex.Source, "Logging in", Me.Name.ToString)
         End Try
     End Sub
 
@@ -67,8 +68,9 @@ Public Class frmOpenPage
         Try
             Dim MyOptionsForm As New frmOptions
             MyOptionsForm.ShowDialog()
+            MyOptionsForm.Dispose()
         Catch ex As Exception
-
+            AppErrors(ex.Message, ex.Source, "Opening Options", Me.Name.ToString)
 
         End Try
     End Sub
