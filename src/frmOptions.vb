@@ -88,8 +88,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_Appearance()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Appearance Dialog", Me.Name.ToString)
         Finally
             ' Runs whether or not the dialog opened, so the wait cursor is never left showing.
             Call RestoreCursor()
@@ -102,8 +104,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_StoreInfo()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Store Information Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -122,8 +126,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_Database()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Database Options Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -135,10 +141,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_SMSOptions()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
-            ' The SMS dialog is the only one whose load errors are reported. The other buttons
-            ' drop them.
+            ' Load errors from the SMS dialog are reported, as for the other buttons.
             Call AppErrors(ex.Message, ex.Source.ToString, "Loading SMS Settings Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
@@ -151,8 +157,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_BarcodeLabels()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Label Settings Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -164,8 +172,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_RentalReceipt()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Receipt Options Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -177,8 +187,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_FingerprintSetup()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Fingerprint Setup Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -190,8 +202,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_CustomerSettings()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Customer Settings Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -203,8 +217,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_NetworkSetup()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Network Setup Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
@@ -216,8 +232,10 @@ Public Class frmOptions
             Dim FormInstance3 = New frmOptions_TaxSettings()
             With FormInstance3
                 .ShowDialog()
+                .Dispose()
             End With
         Catch ex As Exception
+            Call AppErrors(ex.Message, ex.Source.ToString, "Loading Tax Settings Dialog", Me.Name.ToString)
         Finally
             Call RestoreCursor()
         End Try
