@@ -264,6 +264,8 @@ Public Class frmOptions_Appearance
 
         Catch ex As Exception
             Call SubMain.AppErrors(ex.Message, ex.Source.ToString, "View Colour Settings", Me.Name.ToString)
+        Finally
+            Call SubMain.RestoreCursor()
         End Try
     End Sub
 
@@ -348,6 +350,8 @@ Public Class frmOptions_Appearance
 
         Catch ex As Exception
             Call SubMain.AppErrors(ex.Message, ex.Source.ToString, "Browse for Startup Sound", Me.Name.ToString)
+        Finally
+            Call SubMain.RestoreCursor()
         End Try
     End Sub
 
@@ -358,6 +362,8 @@ Public Class frmOptions_Appearance
             System.Diagnostics.Process.Start(tbxStartupSound.Text)
         Catch ex As Exception
             Call SubMain.AppErrors(ex.Message, ex.Source.ToString, "Play Startup Sound", Me.Name.ToString)
+        Finally
+            Call SubMain.RestoreCursor()
         End Try
 
 
