@@ -17,13 +17,16 @@ Partial Public Class frmOptions_BarcodeLabels
     ''' </summary>
     Private Sub printDoc_Format1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDoc_Format1.PrintPage
 
+        Dim fontbc As Font = Nothing
+        Dim bcf1 As Font = Nothing
+        Dim titleF1 As Font = Nothing
         Try
-            Dim fontbc As New Font("James Fajardo", 24)
+            fontbc = New Font("James Fajardo", 24)
 
             'Selected Fonts 
-            Dim bcf1 As New Font(tbxF1BarcodeFont.Text, Convert.ToSingle(tbxF1BCSize.Value), _
+            bcf1 = New Font(tbxF1BarcodeFont.Text, Convert.ToSingle(tbxF1BCSize.Value), _
                             GetFontStyle(tbxF1BC_FontStyle.Text))
-            Dim titleF1 As New Font(tbxF1TitleFont.Text, Convert.ToSingle(tbxF1TitleSize.Value), _
+            titleF1 = New Font(tbxF1TitleFont.Text, Convert.ToSingle(tbxF1TitleSize.Value), _
                         GetFontStyle(tbxF1Title_FontStyle.Text))
 
             Dim DefaultSettings As PageSettings = Me.printDoc_Format1.DefaultPageSettings
@@ -96,6 +99,10 @@ Partial Public Class frmOptions_BarcodeLabels
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Drawing Barcode Label page", Me.Name.ToString)
+        Finally
+            If fontbc IsNot Nothing Then fontbc.Dispose()
+            If bcf1 IsNot Nothing Then bcf1.Dispose()
+            If titleF1 IsNot Nothing Then titleF1.Dispose()
         End Try
 
     End Sub
@@ -108,23 +115,26 @@ Partial Public Class frmOptions_BarcodeLabels
         ' Declared outside the Try so the Finally block can close it even when Open or Fill
         ' throws.
         Dim cnsb2 As New OleDbConnection
+        Dim fontbc As Font = Nothing
+        Dim bcf2 As Font = Nothing
+        Dim textF2 As Font = Nothing
         Try
-            Dim fontbc As New Font("James Fajardo", 24)
+            fontbc = New Font("James Fajardo", 24)
 
             'Selected Fonts 
-            Dim bcf2 As New Font(tbxF2BarcodeFont.Text, Convert.ToSingle(tbxF2BCSize.Value), _
+            bcf2 = New Font(tbxF2BarcodeFont.Text, Convert.ToSingle(tbxF2BCSize.Value), _
                             GetFontStyle(tbxF2BC_FontStyle.Text))
-            Dim textF2 As New Font(tbxF2TextFont.Text, Convert.ToSingle(tbxF2TextSize.Value), _
+            textF2 = New Font(tbxF2TextFont.Text, Convert.ToSingle(tbxF2TextSize.Value), _
                         GetFontStyle(tbxF2Text_FontStyle.Text))
 
-            Dim DefaultSettings As PageSettings = Me.printDoc_Format1.DefaultPageSettings
+            Dim DefaultSettings As PageSettings = Me.printDoc_Format2.DefaultPageSettings
             Dim iPageHeight As Integer = DefaultSettings.PaperSize.Height - DefaultSettings.Margins.Top - DefaultSettings.Margins.Bottom
             Dim iPageWidth As Integer = DefaultSettings.PaperSize.Width - DefaultSettings.Margins.Left - DefaultSettings.Margins.Right
             Dim iMarginLeft As Int32 = DefaultSettings.Margins.Left 'X position
             Dim iMarginTop As Int32 = DefaultSettings.Margins.Top 'Y Position
             DefaultSettings.Margins.Bottom = 900 'Prevent spill over of info to next page.
 
-            If printDoc_Format1.DefaultPageSettings.Landscape = True Then
+            If printDoc_Format2.DefaultPageSettings.Landscape = True Then
                 Dim tmp As Int32 = iPageHeight
                 iPageHeight = iPageWidth
                 iPageWidth = tmp
@@ -203,6 +213,7 @@ Partial Public Class frmOptions_BarcodeLabels
                 ' The outline uses the chosen label width and height. The text rectangles below
                 ' share that width, so alignment is measured across the label box.
                 e.Graphics.DrawRectangle(PenBoxLight, iStart_x, iStart_y, lblX, lblY)
+                PenBoxLight.Dispose()
 
 
                 ' A combo text other than these three leaves the default StringFormat alignment,
@@ -262,6 +273,9 @@ Partial Public Class frmOptions_BarcodeLabels
             AppErrors(ex.Message, ex.Source.ToString, "Drawing Barcode Label page", Me.Name.ToString)
         Finally
             cnsb2.Close()
+            If fontbc IsNot Nothing Then fontbc.Dispose()
+            If bcf2 IsNot Nothing Then bcf2.Dispose()
+            If textF2 IsNot Nothing Then textF2.Dispose()
         End Try
     End Sub
 
