@@ -17,9 +17,9 @@ Partial Public Class frmOptions_BarcodeLabels
     End Sub
 
     ''' <summary>
-    ''' Names are matched exactly and case-sensitively. Any other text, including a combined style
-    ''' such as "Bold, Italic" that the font buttons store from Font.Style.ToString, matches no case
-    ''' and returns the enum default, FontStyle.Regular.
+    ''' Names are matched exactly and case-sensitively. A combined style such as "Bold, Italic"
+    ''' that the font buttons store from Font.Style.ToString is read one name at a time. Any other
+    ''' text matches no case and returns the enum default, FontStyle.Regular.
     ''' </summary>
     Private Function GetFontStyle(ByVal Style As String) As FontStyle
         Select Case Style
@@ -33,6 +33,14 @@ Partial Public Class frmOptions_BarcodeLabels
                 Return FontStyle.Strikeout
             Case "Underline"
                 Return FontStyle.Underline
+            Case Else
+                If Style.Contains(",") Then
+                    Dim combined As FontStyle = FontStyle.Regular
+                    For Each part As String In Style.Split(","c)
+                        combined = combined Or GetFontStyle(part.Trim())
+                    Next
+                    Return combined
+                End If
         End Select
     End Function
     Friend Sub SetColourScheme()
@@ -263,7 +271,7 @@ Partial Public Class frmOptions_BarcodeLabels
                 ' rounded to a whole number; for example 8.25 is stored as 8.
                 Me.tbxF1BCSize.Value = CType(Me.FontDialog1.Font.Size.ToString, Integer)
                 ' Font.Style.ToString writes a combined style as a comma list such as "Bold,
-                ' Italic", which GetFontStyle reads back as Regular the next time the dialog
+                ' Italic", which GetFontStyle reads back name by name the next time the dialog
                 ' opens.
                 Me.tbxF1BC_FontStyle.Text = Me.FontDialog1.Font.Style.ToString
             End If
