@@ -106,6 +106,7 @@ Public Class frmOptions_CustomerSettings
         Finally
             ' This runs on success or failure, so the wait cursor never stays on.
             Call RestoreCursor()
+            cmdSave.Enabled = True
         End Try
     End Sub
 
