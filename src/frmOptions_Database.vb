@@ -142,7 +142,7 @@ Partial Public Class frmOptions_Database
         WaitCursor()
         Try
             OpenFileDialog1.Title = "Video Junky Database"
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
 
             ' An empty FileName leaves the box unchanged. OpenFileDialog1 is shared with the
             ' security database button, so FileName carries over between the two.
@@ -152,6 +152,8 @@ Partial Public Class frmOptions_Database
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Browse for DB", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
     End Sub
 
@@ -159,7 +161,7 @@ Partial Public Class frmOptions_Database
         WaitCursor()
         Try
             OpenFileDialog1.Title = "Video Junky Security Database"
-            OpenFileDialog1.ShowDialog()
+            If OpenFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return
 
             If OpenFileDialog1.FileName.ToString() = "" Then
             Else
@@ -167,6 +169,8 @@ Partial Public Class frmOptions_Database
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Browse for Security DB", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
     End Sub
 
@@ -216,6 +220,8 @@ Partial Public Class frmOptions_Database
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Browse Backup Directory", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
     End Sub
 
