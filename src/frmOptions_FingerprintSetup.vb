@@ -136,8 +136,8 @@ Public Class frmOptions_FingerprintSetup
         Call SubMain.WaitCursor()
 
         Try
-            ' This is re-enabled only when every write succeeds. After a failure Save stays
-            ' disabled until the form is opened again.
+            ' This is re-enabled in Finally whether or not the writes succeed, so Save can be
+            ' pressed again after a failure.
             cmdSave.Enabled = False 'so the user does not press save multiple times
 
             Dim config As New clsConfigSettingClass
@@ -165,11 +165,10 @@ Public Class frmOptions_FingerprintSetup
                 .MyPut("ShowDirectionsMatched", CBool(chbShowDirectionsMatched.Checked))
             End With
 
-            cmdSave.Enabled = True
-
         Catch myex As Exception
             SubMain.AppErrors(myex.Message, myex.Source.ToString, "Saving Colour Scheme", Me.Name.ToString)
         Finally
+            cmdSave.Enabled = True
             Call SubMain.RestoreCursor()
         End Try
     End Sub
