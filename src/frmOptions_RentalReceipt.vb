@@ -218,6 +218,9 @@ Public Class frmOptions_RentalReceipt
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Refreshing Receipt Setting", Me.Name.ToString)
 
+        Finally
+            RestoreCursor()
+
         End Try
 
     End Sub
@@ -308,13 +311,18 @@ Public Class frmOptions_RentalReceipt
         ' The connection is declared outside the Try so the Finally block can close it whether
         ' Open fails, the early Return is taken or drawing throws.
         Dim oleConPrintPage As New OleDbConnection    'store info
+        Dim printfont As Font = New Font("Trebuchet MS", 16, FontStyle.Bold)
+        Dim boldFont As New Font("Trebuchet MS", 8, FontStyle.Bold)
+        Dim headerfont As New Font("Trebuchet MS", 10, FontStyle.Bold)
+        Dim bodyfont As New Font("Trebuchet MS", 7, FontStyle.Regular)
+        Dim pen As Pen = Nothing
+        Dim boxPen As Pen = Nothing
+        Dim sf As StringFormat = Nothing
+        Dim sFMT_addr As StringFormat = Nothing
+        Dim sFMT_HdrLeft As StringFormat = Nothing
 
         Try
 
-            Dim printfont As Font = New Font("Trebuchet MS", 16, FontStyle.Bold)
-            Dim boldFont As New Font("Trebuchet MS", 8, FontStyle.Bold)
-            Dim headerfont As New Font("Trebuchet MS", 10, FontStyle.Bold)
-            Dim bodyfont As New Font("Trebuchet MS", 7, FontStyle.Regular)
 
             Dim strStoreName As String
             Dim strAddress As String
@@ -403,13 +411,13 @@ Public Class frmOptions_RentalReceipt
             '***HEADER
 
             'define pens and fonts which we will be using
-            Dim pen As New Pen(Drawing.Color.Black)
-            Dim boxPen As New Pen(Drawing.Color.LightGray, 1)
+            pen = New Pen(Drawing.Color.Black)
+            boxPen = New Pen(Drawing.Color.LightGray, 1)
             boxPen.DashStyle = Drawing.Drawing2D.DashStyle.Dash
 
 
             'draw vid junky
-            Dim sf As New StringFormat()
+            sf = New StringFormat()
             sf.Alignment = StringAlignment.Center
             ' The store name gets a 50-unit-high box with a rule 30 below its top. The five
             ' contact rows then start 40 down and sit 20 apart.
@@ -420,7 +428,7 @@ Public Class frmOptions_RentalReceipt
             e.Graphics.DrawLine(pen, intStartX, rect.Y + 30, intWidth + intStartX - 20, rect.Y + 30)
 
 
-            Dim sFMT_addr As New StringFormat()
+            sFMT_addr = New StringFormat()
             sFMT_addr.Alignment = StringAlignment.Center
 
 
@@ -450,7 +458,7 @@ Public Class frmOptions_RentalReceipt
 
             e.Graphics.DrawLine(pen, intStartX, rect_CostRefNo.Y + 25, intWidth + intStartX - 20, rect_CostRefNo.Y + 25)
 
-            Dim sFMT_HdrLeft As New StringFormat()
+            sFMT_HdrLeft = New StringFormat()
             sFMT_HdrLeft.Alignment = StringAlignment.Near
 
             ' Column positions are fixed offsets from intStartX and do not scale with numWidth.
@@ -545,6 +553,15 @@ Public Class frmOptions_RentalReceipt
 
         Finally
             oleConPrintPage.Close()
+            printfont.Dispose()
+            boldFont.Dispose()
+            headerfont.Dispose()
+            bodyfont.Dispose()
+            If Not pen Is Nothing Then pen.Dispose()
+            If Not boxPen Is Nothing Then boxPen.Dispose()
+            If Not sf Is Nothing Then sf.Dispose()
+            If Not sFMT_addr Is Nothing Then sFMT_addr.Dispose()
+            If Not sFMT_HdrLeft Is Nothing Then sFMT_HdrLeft.Dispose()
 
         End Try
 
