@@ -287,6 +287,7 @@ Public Class frmOptions_SMSOptions
             ' empty recipient that is still sent.
             Dim SMSNumbers As String() = tbxPhoneNumber.Text.Split(";"c)
             Dim X As Integer
+            Dim SendFailed As Boolean = False
             pgbarSendingStatus.Maximum = SMSNumbers.Length
             pgbarSendingStatus.Step = 1
             pgbarSendingStatus.Value = 0
@@ -301,17 +302,18 @@ Public Class frmOptions_SMSOptions
                 objGsmOut.Send()
                 ' Per-number failures are only reported here. The loop continues to the next
                 ' number either way.
-                If objGsmOut.GetErrorDescription(False) <> "Success" Then
+                If objGsmOut.GetErrorDescription(objGsmOut.LastError) <> "Success" Then
                     If objGsmOut.LastError <> 0 And objGsmOut.LastError <> 23140 Then
-                        MessageBox.Show("Error Code: " & CStr(objGsmOut.LastError) & vbCrLf & "Error Description: " & objGsmOut.GetErrorDescription(False))
+                        MessageBox.Show("Error Code: " & CStr(objGsmOut.LastError) & vbCrLf & "Error Description: " & objGsmOut.GetErrorDescription(objGsmOut.LastError))
+                        SendFailed = True
                     End If
                 End If
-                pgbarSendingStatus.Value = X
+                pgbarSendingStatus.Value = X + 1
             Next
             lblSending.Text = ""
             lblSending.Refresh()
-            ' Shown after the loop whatever the per-number results were.
-            MessageBox.Show("Messages sent successfully!", "Video Junky: SMS Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            ' Shown after the loop, only when no number failed.
+            If Not SendFailed Then MessageBox.Show("Messages sent successfully!", "Video Junky: SMS Setup", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
         Catch Ex As Exception
             AppErrors(Ex.Message, Ex.Source.ToString, "Sending SMS", Me.Name.ToString)
@@ -333,8 +335,7 @@ Public Class frmOptions_SMSOptions
         Try
             listView.Items.Clear()
             lblResult.Text = ""
-            ' The button is re-enabled only on the non-exception path. After an exception it stays
-            ' disabled.
+            ' The button is re-enabled in Finally, so it is enabled after an exception too.
             cmdRetrieveSMS.Enabled = False
 
             objGsmIn.Device = cmbGsmIn.SelectedItem.ToString()
@@ -349,10 +350,11 @@ Public Class frmOptions_SMSOptions
             If chbEnableInPin.Checked = True Then
                 objGsmIn.EnterPin(tbxInPin.Text.ToString)
             End If
-            ' Only ever set to 1. Unchecking later does not reset it on this object until it is
-            ' recreated.
+            ' Set to 1 when checked and back to 0 when unchecked, since this object is reused.
             If Me.chbInDeleteFromGSM.Checked = True Then
                 objGsmIn.DeleteAfterReceive = 1
+            Else
+                objGsmIn.DeleteAfterReceive = 0
             End If
 
             objGsmIn.Receive()
@@ -371,10 +373,10 @@ Public Class frmOptions_SMSOptions
             Else
                 lblResult.Text = "ERROR " & CStr(objGsmIn.LastError) & " (" & objGsmIn.GetErrorDescription(objGsmIn.LastError) & ")"
             End If
-            cmdRetrieveSMS.Enabled = True
         Catch Ex As Exception
             AppErrors(Ex.Message, Ex.Source.ToString, "Receiving SMS", Me.Name.ToString)
         Finally
+            cmdRetrieveSMS.Enabled = True
             RestoreCursor()
         End Try
     End Sub
