@@ -418,6 +418,7 @@ Partial Class frmOptions_eMailSettings
         '
         Me.tbxPassword.Location = New System.Drawing.Point(72, 56)
         Me.tbxPassword.Name = "tbxPassword"
+        Me.tbxPassword.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
         Me.tbxPassword.Size = New System.Drawing.Size(96, 20)
         Me.tbxPassword.TabIndex = 2
         Me.tbxPassword.Text = ""
