@@ -401,7 +401,7 @@ Public Class frmProdSales_NewTrans
     ''' The form's AcceptButton is cmdFindnAdd, so pressing Enter after a scan also adds the item.
     ''' </summary>
     Private Sub cmdFindnAdd_Click() Handles cmdFindnAdd.Click
-        AddItem(tbxRefNo.Text)
+        If Not IsItemAdded(tbxRefNo.Text) Then AddItem(tbxRefNo.Text)
     End Sub
 
     Private Sub cmdProcess_Click() Handles cmdProcess.Click
@@ -452,6 +452,7 @@ Public Class frmProdSales_NewTrans
                 .Show()
             End With
         Catch Excep As Exception
+            SubMain.AppErrors(Excep.Message, Excep.Source.ToString, "Opening Product List", Me.Name.ToString)
         Finally
             Call SubMain.RestoreCursor()
         End Try
@@ -529,12 +530,15 @@ Public Class frmProdSales_NewTrans
     End Sub
 
     ''' <summary>
-    ''' An empty or non-numeric quantity becomes 1. CInt rounds to even, so "2.6" becomes 3 and
+    ''' An empty quantity goes back to the value held before the box was entered, and a
+    ''' non-numeric quantity becomes 1. CInt rounds to even, so "2.6" becomes 3 and
     ''' "2.5" becomes 2. The new text fires TextChanged and updates the bound row.
     ''' </summary>
     Private Sub tbxPrice_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles tbxQty.Leave
         Try
-            If tbxQty.Text = "" Or Not IsNumeric(tbxQty.Text) Then
+            If tbxQty.Text = "" And tempval > 0 Then
+                tbxQty.Text = CStr(tempval)
+            ElseIf tbxQty.Text = "" Or Not IsNumeric(tbxQty.Text) Then
                 tbxQty.Text = CStr(1)
             Else
                 tbxQty.Text = CStr(CInt(tbxQty.Text))
