@@ -44,6 +44,7 @@ Public Class frmProd_Add_Products
         ' released when temp is disposed, which lets AddFromFile overwrite the same cover later.
         Dim g As Graphics = Graphics.FromImage(m_Bitmap)
         g.DrawImage(temp, 0, 0)
+        g.Dispose()
         temp.Dispose()
 
         ' Display the result.
@@ -195,6 +196,7 @@ Public Class frmProd_Add_Products
                     CoverBitmap = New Bitmap(temp.Width, temp.Height)
                     Dim g As Graphics = Graphics.FromImage(CoverBitmap)
                     g.DrawImage(temp, 0, 0)
+                    g.Dispose()
                     temp.Dispose()
 
                     'Save file
@@ -222,6 +224,9 @@ Public Class frmProd_Add_Products
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Browse For Picture", Me.Name.ToString)
+        Finally
+            If Not CoverBitmap Is Nothing Then CoverBitmap.Dispose()
+            RestoreCursor()
         End Try
     End Sub
 
@@ -343,7 +348,7 @@ Public Class frmProd_Add_Products
             End With
             Me.Close()
         Catch ex As Exception
-
+            AppErrors(ex.Message, ex.Source.ToString, "Opening New Product Form", Me.Name.ToString)
         Finally
             RestoreCursor()
         End Try
