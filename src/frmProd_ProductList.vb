@@ -92,7 +92,11 @@ Public Class frmProd_ProductList
                         .Items(i).SubItems.Add(NullHelper(objDs.Tables(0).Rows(i).Item("REORDER_LEVEL")))
                         ' Two decimals in the regional currency format, so 4.5 shows as "£4.50"
                         ' under en-GB.
-                        .Items(i).SubItems.Add(FormatCurrency(objDs.Tables(0).Rows(i).Item("SELLING_PRICE"), 2))
+                        If IsDBNull(objDs.Tables(0).Rows(i).Item("SELLING_PRICE")) Then
+                            .Items(i).SubItems.Add("")
+                        Else
+                            .Items(i).SubItems.Add(FormatCurrency(objDs.Tables(0).Rows(i).Item("SELLING_PRICE"), 2))
+                        End If
                     End With
                 Next
             Else
