@@ -152,6 +152,8 @@ Partial Public Class frmProd_ProductTypes
         ' Wqit Cursor
         Call WaitCursor()
 
+        Dim Trans As OleDbTransaction = Nothing
+
         Try
 
             If Me.lstviewProdTypes.Items.Count > 0 Then
@@ -162,11 +164,13 @@ Partial Public Class frmProd_ProductTypes
                 Dim SQL As String
 
                 ' All existing rows are deleted before the inserts. If an insert fails after this
-                ' point, the table keeps only the rows inserted so far.
+                ' point, the transaction is rolled back and the stored rows stay as they were.
                 SQL = "DELETE FROM VJ_LIST_LOOKUPS " & _
                           "WHERE Type = 'ProdType'"
 
+                Trans = VJDBConn.BeginTransaction()
                 Cmd = New OleDbCommand(SQL, VJDBConn)
+                Cmd.Transaction = Trans
                 Result = Cmd.ExecuteNonQuery
 
                 For i = 0 To Me.lstviewProdTypes.Items.Count - 1
@@ -181,10 +185,14 @@ Partial Public Class frmProd_ProductTypes
                                  "?)"
 
                     Cmd = New OleDbCommand(SQL, VJDBConn)
+                    Cmd.Transaction = Trans
                     Cmd.Parameters.AddWithValue("@ListItem", Me.lstviewProdTypes.Items.Item(i).Text)
                     Result = Cmd.ExecuteNonQuery
 
                 Next
+
+                Trans.Commit()
+                Trans = Nothing
 
                 'Reset the forms
                 Me.cmdDelete.Enabled = False
@@ -196,6 +204,8 @@ Partial Public Class frmProd_ProductTypes
             End If
 
         Catch ex As Exception
+
+            If Trans IsNot Nothing Then Trans.Rollback()
 
             'Set the Application Errors for the Appliaction
             Call AppErrors(ex.Message, ex.Source.ToString, "Saving Product Types", Me.Name.ToString)
