@@ -127,6 +127,7 @@ Public Class frmPromotions_EditCrossRentalPromo
         Try
             ' The list is cleared first, so Items(i) below is the item added in the same pass.
             lstviewPromoViewer.Items.Clear()
+            LineNo = -1
 
             Dim strSQLSelect As String = "SELECT * FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_NAME = 'CROSS CATEGORY'"
             Dim RateAdapter As New OleDb.OleDbDataAdapter(strSQLSelect, SubMain.VJDBConn)
