@@ -109,6 +109,7 @@ Public Class frmPromotions_EditCrossRentalPromo_Halfprice
         Try
             ' Remove all items from the viewer
             lstviewPromoViewer.Items.Clear()
+            LineNo = -1
             Dim SQLString As String = "SELECT * FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_NAME = 'HALF PRICE'"
             Dim dta As New OleDb.OleDbDataAdapter(SQLString, VJDBConn)
             Dim dst As New DataSet
