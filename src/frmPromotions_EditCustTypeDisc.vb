@@ -125,6 +125,7 @@ Public Class frmPromotions_EditCustTypeDisc
         Call SubMain.WaitCursor()
         Try
             Me.lstviewPromoViewer.Items.Clear()
+            Me.LineNo = -1
 
             ' Only customer-type promotions are loaded. Other promotion kinds in the same table
             ' are never shown or saved here.
@@ -177,10 +178,10 @@ Public Class frmPromotions_EditCustTypeDisc
                     StrArr1(0) = "UPDATE VJ_RENTAL_PROMOTIONS SET CustType = ? , Discount = ?, " & _
                     " MON = ?, TUE = ?, WED = ? , THUR = ? , FRI = ?"
 
-                    StrArr1(1) = " ,  SAT = ? , SUN = ?"
+                    StrArr1(1) = " ,  SAT = ? , SUN = ? , APPLY_TO = ?"
 
                     ' Placeholders are positional. The parameters below must be added in the same
-                    ' order: CustType, Discount, MON to SUN, then PROMO_ID last.
+                    ' order: CustType, Discount, MON to SUN, APPLY_TO, then PROMO_ID last.
                     Command = StrArr1(0) & StrArr1(1) & "  WHERE PROMO_ID = ?"
 
                     OleCMD.CommandText = Command
@@ -201,6 +202,7 @@ Public Class frmPromotions_EditCustTypeDisc
                     OleCMD.Parameters.AddWithValue("?", CheckActiveBoolen(Me.lstviewPromoViewer.Items(Record).SubItems(8).Text))
                     OleCMD.Parameters.AddWithValue("?", CheckActiveBoolen(Me.lstviewPromoViewer.Items(Record).SubItems(9).Text))
                     OleCMD.Parameters.AddWithValue("?", CheckActiveBoolen(Me.lstviewPromoViewer.Items(Record).SubItems(10).Text))
+                    OleCMD.Parameters.AddWithValue("?", Me.lstviewPromoViewer.Items(Record).SubItems(11).Text)
                     ' PROMO_ID comes from the row's main text, set from the database on load.
                     OleCMD.Parameters.AddWithValue("?", CInt(Me.lstviewPromoViewer.Items(Record).Text))
                     RecordsAffected = OleCMD.ExecuteNonQuery
