@@ -128,6 +128,7 @@ Public Class frmPromotions_EditRentalPromo
             ' Clearing first keeps each list item's index equal to its DataTable row index X,
             ' which the Items(X) calls below depend on.
             Me.lstviewPromoViewer.Items.Clear()
+            LineNo = -1
             ' Same name filter as the Select Case in lstviewPromoViewer_SelectedIndexChanged and
             ' the delete-all statement, so every loaded row is editable.
             Dim strSQL As String = "SELECT * FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_NAME = 'RENTAL PROMOTIONS'"
