@@ -117,8 +117,8 @@ Public Class frmPromotions_NewCrossRentalPromo
                 Exit Sub
             End If
             If cmdRentalCat1.Text = "" Then
-                cmdRentalCat2.Focus()
-                BallonError("", "Please enter the number of rental days", cmdRentalCat2)
+                cmdRentalCat1.Focus()
+                BallonError("", "Please select the first rental category", cmdRentalCat1)
                 Exit Sub
             End If
 
@@ -163,7 +163,7 @@ Public Class frmPromotions_NewCrossRentalPromo
 
     Private Sub cmdSaveAndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
         Save()
-        Close()
+        If Not cmdSave.Enabled Then Close()
     End Sub
 #End Region
 
