@@ -112,7 +112,7 @@ Public Class frmPromotions_NewCustTypeDisc
             ' CInt rounds rather than truncates, so "100.4" passes as 100 and "12.5" becomes 12.
             ' It cannot throw here because the empty and numeric checks run first, and MaxLength 3
             ' keeps the number small.
-            If CInt(tbxDisc.Text) < 0 Or CInt(tbxDisc.Text) > 100 Then
+            If CDbl(tbxDisc.Text) < 0 Or CInt(tbxDisc.Text) > 100 Then
                 tbxDisc.Focus()
                 BallonError("Video Junky", "Invalid %. Please enter a numric discount value (between 0 and 100)", tbxDisc)
 
@@ -154,9 +154,11 @@ Public Class frmPromotions_NewCustTypeDisc
     End Sub
 
     Private Sub cmdSaveAndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
-        ' Save handles its own errors and validation stops, so Close runs whether or not a row was
-        ' saved.
+        ' Save handles its own errors and validation stops, so Close runs only when a row was
+        ' saved (Save disables this button on success).
         Call Save()
-        Me.Close()
+        If Not cmdSaveAndClose.Enabled Then
+            Me.Close()
+        End If
     End Sub
 End Class
