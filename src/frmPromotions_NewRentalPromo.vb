@@ -160,7 +160,9 @@ Public Class frmPromotions_NewRentalPromo
 
     Private Sub cmdSaveAndClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
         Save()
-        Me.Close()
+        If Not cmdSaveAndClose.Enabled Then
+            Me.Close()
+        End If
     End Sub
 
     Private Sub tbxPrice_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles tbxPrice.Validating
