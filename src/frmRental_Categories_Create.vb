@@ -27,8 +27,8 @@ Partial Public Class frmRental_Categories_Create
         tbxRentalCost.Text = FormatCurrency(0, 2)
         tbxLateFee.Text = FormatCurrency(0, 2)
         ' Only the time matters: both pickers show HH:mm and Save stores only the short time text.
-        dtpLateTime.Value = CDate(CStr(Format(Now(), "dd/MM/yyyy")) & " 12:00")
-        dtpCutOffTime.Value = CDate(CStr(Format(Now(), "dd/MM/yyyy")) & " 18:00")
+        dtpLateTime.Value = Date.Today.AddHours(12)
+        dtpCutOffTime.Value = Date.Today.AddHours(18)
 
     End Sub
 
@@ -125,8 +125,8 @@ Partial Public Class frmRental_Categories_Create
             ' reports it. A currency-formatted value such as 2.50 in the user's currency format is
             ' parsed back to 2.5 and written into the SQL as a bare number.
             Dim sSQLQuery As String = "INSERT INTO VJ_RENTAL_CATEGORIES (RENTL_CATEGORY, RENTL_COST, LATE_FEE, LATE_TIME, RETURN_CUTOFF_TIME, CATEGORY_DESC) VALUES (?, " _
-                                                     & CStr(CDbl(Me.tbxRentalCost.Text)) & "," _
-                                                     & CStr(CDbl(Me.tbxLateFee.Text)) & "," _
+                                                     & CDbl(Me.tbxRentalCost.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," _
+                                                     & CDbl(Me.tbxLateFee.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," _
                                                      & "'" & FormatDateTime(Me.dtpLateTime.Value, DateFormat.ShortTime) & "'," _
                                                      & "'" & FormatDateTime(Me.dtpCutOffTime.Value, DateFormat.ShortTime) & "'," _
                                                      & "? )"
