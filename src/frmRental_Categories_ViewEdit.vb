@@ -42,8 +42,8 @@ Public Class frmRental_Categories_ViewEdit
   tbxLateFee.Text = FormatCurrency(0)
   ' Only the hour and minute matter, as rows and saves use the "HH:mm" text. LineNo is still -1
   ' here, so these defaults touch no row.
-  dtpLateTime.Value = CDate(Format(Now, "dd/MM/yyyy") & " 12:00")
-  dtpCutOffTime.Value = CDate(Format(Now, "dd/MM/yyyy") & " 18:00")
+  dtpLateTime.Value = Today.AddHours(12)
+  dtpCutOffTime.Value = Today.AddHours(18)
  End Sub
 
  Private Sub frmRental_Categories_ViewEdit_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
@@ -365,10 +365,10 @@ Public Class frmRental_Categories_ViewEdit
     Me.tbxRentalCost.Text = FormatCurrency(Me.lstviewRentalCategories.SelectedItems(0).SubItems(2).Text)
     Me.tbxLateFee.Text = FormatCurrency(Me.lstviewRentalCategories.SelectedItems(0).SubItems(3).Text)
     Me.tbxDesc.Text = Me.lstviewRentalCategories.SelectedItems(0).SubItems(6).Text
-    ' Today's date is joined to the stored "HH:mm" text so the picker gets a full date and time;
-    ' only the hour and minute are kept.
-    Me.dtpLateTime.Value = CDate(Format(Now, "dd/MM/yyyy") & " " & Me.lstviewRentalCategories.SelectedItems(0).SubItems(4).Text)
-    Me.dtpCutOffTime.Value = CDate(Format(Now, "dd/MM/yyyy") & " " & Me.lstviewRentalCategories.SelectedItems(0).SubItems(5).Text)
+    ' The time of the stored "HH:mm" text is added to today's date so the picker gets a full date
+    ' and time; only the hour and minute are kept.
+    Me.dtpLateTime.Value = Today.Add(CDate(Me.lstviewRentalCategories.SelectedItems(0).SubItems(4).Text).TimeOfDay)
+    Me.dtpCutOffTime.Value = Today.Add(CDate(Me.lstviewRentalCategories.SelectedItems(0).SubItems(5).Text).TimeOfDay)
     LineNo = Me.lstviewRentalCategories.SelectedItems(0).Index
    Else
     LineNo = -1
