@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.Data.OleDb
 Public Class frmRental_Trans_BulkReturns
 
-    Private LineNo As Integer
+    Private LineNo As Integer = -1
     Private tempval As Double
     Private DayDiff As Integer
 
@@ -375,6 +375,7 @@ Public Class frmRental_Trans_BulkReturns
             ' Column order here is relied on by index elsewhere: 1 tag, 2 title, 5 due date, 6
             ' return date, 8 late fee, 9 customer ref, 11 rental transaction id, 12 item id.
             lstviewRentals.Items.Clear()
+            LineNo = -1
 
             mySQLCmd = "SELECT VJ_RENTAL_TRANS_ITEMS.RENTAL_TRANS_ID, VJ_RENTAL_TRANS_ITEMS.ITEM_ID, VJ_RENTAL_ITEM_HEADER.TITLE, VJ_CUSTOMERS.CUST_NAME, " & _
             "VJ_CUSTOMERS.CUST_SURNAME, VJ_RENTAL_TRANS_ITEMS.RENTL_DUE_DTE, VJ_RENTAL_TRANS_HEADER.LAST_UPD_DTE AS DATE_RENTED, " & _
@@ -405,9 +406,8 @@ Public Class frmRental_Trans_BulkReturns
                     lstviewRentals.Items(ctr).SubItems.Add(FormatDateTime(DatSte2.Tables(0).Rows(ctr)("RENTL_DUE_DTE"), DateFormat.ShortDate))
                     ' The return date shown is the load time, not the time the return is saved.
                     lstviewRentals.Items(ctr).SubItems.Add(Format(Now, "dd/MM/yy HH:mm"))
-                    ' This is calculated from the text of the due-date and return-date columns, so
-                    ' both must stay parseable by CDate in the current culture.
-                    lstviewRentals.Items(ctr).SubItems.Add(DateDiff(DateInterval.Day, CDate(lstviewRentals.Items(ctr).SubItems(5).Text), CDate(lstviewRentals.Items(ctr).SubItems(6).Text)))
+                    ' This is calculated from the due-date value and the current time.
+                    lstviewRentals.Items(ctr).SubItems.Add(DateDiff(DateInterval.Day, CDate(DatSte2.Tables(0).Rows(ctr)("RENTL_DUE_DTE")), Now))
 
                     'Calculate Late Fees
                     LateFee = LateFeeAmount(CBool(DatSte2.Tables(0).Rows(ctr)("CONTRCT_CUST")), CInt(DatSte2.Tables(0).Rows(ctr)("CATEGORY_ID")), CDbl(DatSte2.Tables(0).Rows(ctr)("RENTL_COST")), CDbl(DatSte2.Tables(0).Rows(ctr)("LATE_FEE")), CDate(FormatDateTime(DatSte2.Tables(0).Rows(ctr)("LATE_TIME"), DateFormat.ShortTime)), CDate(FormatDateTime(DatSte2.Tables(0).Rows(ctr)("RETURN_CUTOFF_TIME"), DateFormat.ShortTime)), CDate(FormatDateTime(DatSte2.Tables(0).Rows(ctr)("DATE_RENTED"), DateFormat.ShortDate)), CDate(FormatDateTime(DatSte2.Tables(0).Rows(ctr)("RENTL_DUE_DTE"), DateFormat.ShortDate)), CInt(DatSte2.Tables(0).Rows(ctr)("CUST_REF")))
@@ -606,6 +606,8 @@ Public Class frmRental_Trans_BulkReturns
             ' Reloading drops the items just marked IN, because the list only shows rows with
             ' status OUT.
             Call LoadItemsOut()
+            lblSelectedItems.Text = 0
+            cmdSelectAll.Text = "Select All"
             pgbar1.Visible = False
 
         End If
