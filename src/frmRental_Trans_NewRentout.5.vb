@@ -279,6 +279,7 @@ Partial Public Class frmRental_Trans_NewRentout
         ' Draw the new image onto the new bitmap.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(deleteme, 0, 0)
+        gr.Dispose()
 
         ' We don't need the file-locked image anymore.
         deleteme.Dispose()
@@ -303,6 +304,7 @@ Partial Public Class frmRental_Trans_NewRentout
             .TransType = "NewRentalTrans"
             .ShowDialog()
         End With
+        fAdd.Dispose()
     End Sub
 
     ''' <summary>
@@ -351,6 +353,7 @@ Partial Public Class frmRental_Trans_NewRentout
             Dim WishlistsCmd As OleDbCommand
             Dim DelReservationCmd As OleDbCommand
             Dim UpdateContractBal As OleDbCommand
+            Dim Committed As Boolean = False
 
             'put your sql statements in Try/Catch
             Try
@@ -461,6 +464,7 @@ Partial Public Class frmRental_Trans_NewRentout
 
                 'commit all activity
                 MyTransaction.Commit()
+                Committed = True
                 'reload customer details and disable fields
                 GetCustDetails(CustRef)
                 'disable processsing button and add items button for customers contracts
@@ -503,8 +507,12 @@ Partial Public Class frmRental_Trans_NewRentout
                     End With
                 End If
             Catch ex As Exception
-                MyTransaction.Rollback()
-                AppErrors("Unable to process database transaction: " & ex.Message, ex.Source.ToString, "Processing New Rental Transaction", Me.Name.ToString)
+                If Committed Then
+                    AppErrors(ex.Message, ex.Source.ToString, "Printing Rental Receipt", Me.Name.ToString)
+                Else
+                    MyTransaction.Rollback()
+                    AppErrors("Unable to process database transaction: " & ex.Message, ex.Source.ToString, "Processing New Rental Transaction", Me.Name.ToString)
+                End If
             End Try
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Processing New Rental Transaction", Me.Name.ToString)
