@@ -95,6 +95,7 @@ Partial Public Class frmRental_Trans_NewRentout
                     MessageBox.Show("The transaction does not exist.", "Video Junky - Printing Receipt", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ' Setting Cancel cancels the whole print job.
                     e.Cancel = True
+                    Exit Sub
                 End If
                 'CLIENT GETTING ITEMS...
                 strsql = "SELECT VJ_RENTAL_TRANS_ITEMS.RENTAL_TRANS_ID, VJ_RENTAL_ITEMS.TITLE, " & _
@@ -129,11 +130,10 @@ Partial Public Class frmRental_Trans_NewRentout
                 'displays the totals in text format
                 Dim subTotal As String = FormatCurrency(DSInvo.Tables(0).Rows(0).Item("TOTAL_AMOUNT") - DSInvo.Tables(0).Rows(0).Item("TAX_AMT"), 2)
                 Dim totalToFinance As String = FormatCurrency(DSInvo.Tables(0).Rows(0).Item("TOTAL_AMOUNT"), 2)
-                ' Tax rate in whole percent, taken as a share of the total rather than of the
-                ' subtotal: total 115 and tax 15 give 100 / 115 = 0.8696, so 100 - 86.96 rounds to
-                ' 13 %. It parses the formatted currency strings back to numbers, and a zero total
-                ' divides zero by zero and prints NaN.
-                Dim stockTakeQty As String = CStr(Math.Round(100 - ((CDbl(subTotal) / CDbl(totalToFinance)) * 100), 0))
+                ' Tax rate in whole percent, taken as a share of the subtotal: subtotal 100 and
+                ' tax 15 give 15 %. A zero subtotal prints 0 %.
+                Dim taxBase As Double = CDbl(DSInvo.Tables(0).Rows(0).Item("TOTAL_AMOUNT")) - CDbl(DSInvo.Tables(0).Rows(0).Item("TAX_AMT"))
+                Dim stockTakeQty As String = CStr(IIf(taxBase = 0, 0, Math.Round((CDbl(DSInvo.Tables(0).Rows(0).Item("TAX_AMT")) / taxBase) * 100, 0)))
 
                 ' Width and origin come from the label settings file, not the page margins, and
                 ' must be integers.
@@ -280,6 +280,10 @@ Partial Public Class frmRental_Trans_NewRentout
                 ' Errors while loading or drawing are logged instead of raised, so the print job
                 ' continues with whatever was already drawn on the page.
                 AppErrors(ex.Message, ex.Source.ToString, "Printing Receipt", Me.Name.ToString)
+            Finally
+                For Each d As IDisposable In New IDisposable() {headFont, fntCst, myFont, CstName, borderW, rect_headerBorder, StringFormat_, StringFormat_left, StringFormat_name}
+                    If d IsNot Nothing Then d.Dispose()
+                Next
             End Try
 
         Finally
