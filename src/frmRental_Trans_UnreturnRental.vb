@@ -191,7 +191,7 @@ Public Class frmRental_Trans_UnreturnRental
                             ' unpaid fine leaves income untouched.
                             If FinesDataSet.Tables(0).Rows(0)("PAID") = True Then
                                 Dim NewTotalIncome As Double = TotalIncome(FinesDataSet.Tables(0).Rows(0)("ITEM_ID"), MyOleDbTransAction) - FinesDataSet.Tables(0).Rows(0)("FINE_AMNT")
-                                DBQuery = "UPDATE VJ_RENTAL_ITEMS SET TOTAL_INCOME = " & NewTotalIncome & " WHERE ITEM_ID = " & ITEMID
+                                DBQuery = "UPDATE VJ_RENTAL_ITEMS SET TOTAL_INCOME = " & NewTotalIncome.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE ITEM_ID = " & ITEMID
                                 Dim VJRENTALITEMCommand As New OleDbCommand(DBQuery, VJDBConn)
                                 VJRENTALITEMCommand.Transaction = MyOleDbTransAction
                                 DBRows += VJRENTALITEMCommand.ExecuteNonQuery()
@@ -201,7 +201,7 @@ Public Class frmRental_Trans_UnreturnRental
                             MyCustomerCommand2.Transaction = MyOleDbTransAction
                             DBRows += MyCustomerCommand2.ExecuteNonQuery()
 
-                            DBQuery = "UPDATE VJ_CUSTOMERS SET ACC_BAL = " & AccBalance & " WHERE CUST_REF = " & ITEM_CUSTREF
+                            DBQuery = "UPDATE VJ_CUSTOMERS SET ACC_BAL = " & CDbl(AccBalance).ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE CUST_REF = " & ITEM_CUSTREF
                             Dim MyCustomerCommand3 As New OleDbCommand(DBQuery, VJDBConn)
                             MyCustomerCommand3.Transaction = MyOleDbTransAction
                             DBRows += MyCustomerCommand3.ExecuteNonQuery()
