@@ -177,7 +177,8 @@ Public Class frmRental_Trans_VoidRentalTrans
                     lstviewRentals.Items(c).SubItems.Add(DateDiff(DateInterval.Day, CDate(lblRentedDTE.Text), CDate(objVJDataSet.Tables(0).Rows(c).Item("RENTL_DUE_DTE"))))
                     ' The unit price is derived from the line price and the day count just written
                     ' to sub-item 3. For example, 30.00 over 3 days shows 10.00.
-                    lstviewRentals.Items(c).SubItems.Add(FormatCurrency((objVJDataSet.Tables(0).Rows(c).Item("RENTL_PRICE") / CInt(lstviewRentals.Items(c).SubItems.Item(3).Text)), 2))
+                    ' A same-day rental counts as one day here.
+                    lstviewRentals.Items(c).SubItems.Add(FormatCurrency((objVJDataSet.Tables(0).Rows(c).Item("RENTL_PRICE") / If(CInt(lstviewRentals.Items(c).SubItems.Item(3).Text) = 0, 1, CInt(lstviewRentals.Items(c).SubItems.Item(3).Text))), 2))
                     lstviewRentals.Items(c).SubItems.Add(FormatCurrency(objVJDataSet.Tables(0).Rows(c).Item("RENTL_PRICE"), 2))
                     lstviewRentals.Items(c).SubItems.Add(Format(objVJDataSet.Tables(0).Rows(c).Item("RENTL_DUE_DTE"), "dd/MM/yy"))
                     ' Sub-items 7 (TOTAL_INCOME) and 8 (ITEM_ID) have no column header, so they
@@ -217,6 +218,7 @@ Public Class frmRental_Trans_VoidRentalTrans
 
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm_from_file, 0, 0)
+        gr.Dispose()
         bm_from_file.Dispose()
 
         ' Display the result on the PictureBox.
@@ -341,10 +343,6 @@ Public Class frmRental_Trans_VoidRentalTrans
                 updateCmd.Parameters.AddWithValue("?", CDbl(Me.lblTransNo.Text))
                 intAffected = updateCmd.ExecuteNonQuery
 
-                ' The void amount is summed from the checked rows before the list is disabled
-                ' further down.
-                Dim TotalVAmount As Double = TotalVoidAmount()
-
                 If Me.lblPaymentType.Text = "Contract" Then
                     newBalance = CDbl(Me.lblTotal.Text) + CDbl(Me.lblBalance.Text)
                     strSQL = "UPDATE VJ_CUSTOMERS SET ACC_BAL = ? " & _
@@ -357,7 +355,7 @@ Public Class frmRental_Trans_VoidRentalTrans
                     MessageBox.Show("Transaction: " & Me.lblPaymentType.Text & _
                                                       ControlChars.NewLine & ControlChars.NewLine & _
                                                       " Please refund the customer with " & _
-                                                          FormatCurrency(TotalVAmount, 2) & " ", "Video Junky: Void Rental Transaction", _
+                                                          FormatCurrency(CDbl(Me.lblTotal.Text), 2) & " ", "Video Junky: Void Rental Transaction", _
                                                           MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
