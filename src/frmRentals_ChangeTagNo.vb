@@ -86,6 +86,10 @@ Public Class frmRentals_ChangeTagNo
     Private Sub Save()
         Try
             Dim value As String
+            If Trim(Me.tbxNewTag.Text) = "" Then
+                BallonError("Please enter a new tag number", "Video Junky", Me.tbxNewTag)
+                Exit Sub
+            End If
             If IsTagNoTaken(Me.tbxNewTag.Text) Then
                 BallonError("Tag number is in use", "Video Junky", Me.tbxNewTag)
                 Exit Sub
