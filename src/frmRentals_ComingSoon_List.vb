@@ -114,6 +114,8 @@ Public Class frmRentals_ComingSoon_List
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Loading list", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
 
     End Sub
@@ -149,6 +151,8 @@ Public Class frmRentals_ComingSoon_List
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Deleting Items", Me.Name.ToString)
+        Finally
+            RestoreCursor()
         End Try
     End Sub
 
@@ -233,7 +237,7 @@ Public Class frmRentals_ComingSoon_List
                         End With
                     End If
                 Case "AddWhishlistItem"
-                    If Me.lstviewRentals.SelectedItems.Count > 0 Then
+                    If Me.lstviewRentals.SelectedItems.Count > 0 AndAlso Me.lstviewRentals.SelectedItems(0).SubItems.Count > 5 Then
                         With SubMain.Wishlist_Add
                             ' A duplicate is refused if it is either pending in the form or
                             ' already stored. IsRentalAdded gives its own message.
