@@ -4,10 +4,15 @@
 Public Class frmRentals_Edit_EditItem
 
     ''' <summary>
-    ''' Shared by both money boxes. It holds the numeric value of whichever box was last entered
-    ''' with numeric text.
+    ''' Holds the numeric value of the cost price box when it was last entered with numeric
+    ''' text.
     ''' </summary>
     Private tempval As Double
+
+    ''' <summary>
+    ''' Holds the numeric value of the total income box when it was last entered with numeric text.
+    ''' </summary>
+    Private tempIncome As Double
 
     Private Sub frmRentals_Edit_EditItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SubMain.StyleXP(Me)
@@ -34,9 +39,9 @@ Public Class frmRentals_Edit_EditItem
 
             Else
 
-                tbxReason.Focus()
                 tbxReason.Visible = True
                 lblReason.Visible = True
+                tbxReason.Focus()
 
                 Me.Size = New Size(368, 256)
 
@@ -63,7 +68,9 @@ Public Class frmRentals_Edit_EditItem
 
         WaitCursor()
 
-        DoSave()
+        If cmdSave.Enabled Then
+            DoSave()
+        End If
 
     End Sub
 
@@ -310,7 +317,7 @@ Public Class frmRentals_Edit_EditItem
         Try
 
             If tbxTotalIncome.Text = "" Or Not IsNumeric(tbxTotalIncome.Text) Then
-                tbxTotalIncome.Text = CStr(tempval)
+                tbxTotalIncome.Text = CStr(tempIncome)
             End If
 
         Catch errs As Exception
@@ -325,7 +332,7 @@ Public Class frmRentals_Edit_EditItem
 
             ' Unlike cost price, this box is cleared only when it held numeric text.
             If IsNumeric(tbxTotalIncome.Text) Then
-                tempval = CDbl(tbxTotalIncome.Text)
+                tempIncome = CDbl(tbxTotalIncome.Text)
                 tbxTotalIncome.Text = ""
             End If
 
