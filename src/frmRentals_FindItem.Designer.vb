@@ -210,6 +210,7 @@ Partial Class frmRentals_FindItem
         '
         Me.BlendPanel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.BlendPanel1.Blend = New VbPowerPack.BlendFill(VbPowerPack.BlendStyle.ForwardDiagonal, System.Drawing.Color.SteelBlue, System.Drawing.SystemColors.Window)
+        Me.BlendPanel1.Controls.Add(Me.PictureBox1)
         Me.BlendPanel1.Controls.Add(Me.chbTagged)
         Me.BlendPanel1.Controls.Add(Me.cmdOK)
         Me.BlendPanel1.Controls.Add(Me.CommandBar1)
