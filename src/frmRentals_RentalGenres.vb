@@ -125,6 +125,7 @@ Public Class frmRentals_RentalGenres
     Private Sub Save()
 
         SubMain.WaitCursor()
+        Dim myTrans As OleDb.OleDbTransaction = Nothing
         Try
 
             Dim i As Integer
@@ -142,18 +143,22 @@ Public Class frmRentals_RentalGenres
                 ' Save replaces the whole set: every 'Genre' row is deleted and each list item is
                 ' inserted again. The Type filter keeps other lookup types in the shared table
                 ' untouched.
-                myOleDbCommand = New OleDb.OleDbCommand(sSQL, VJDBConn)
+                myTrans = VJDBConn.BeginTransaction()
+                myOleDbCommand = New OleDb.OleDbCommand(sSQL, VJDBConn, myTrans)
                 rows_affected = myOleDbCommand.ExecuteNonQuery()
 
                 'Add the listview items to the database
                 For i = 0 To lstviewGenres.Items.Count - 1
                     sSQL = "INSERT INTO VJ_LIST_LOOKUPS (Type, ListItem) VALUES ('Genre', ?)"
-                    myOleDbCommand = New OleDb.OleDbCommand(sSQL, VJDBConn)
+                    myOleDbCommand = New OleDb.OleDbCommand(sSQL, VJDBConn, myTrans)
                     ' OLE DB binds parameters by position, not by name, so "?" as the name is
                     ' enough for the single placeholder.
                     myOleDbCommand.Parameters.AddWithValue("?", lstviewGenres.Items(i).Text)
                     rows_affected = myOleDbCommand.ExecuteNonQuery()
                 Next
+
+                myTrans.Commit()
+                myTrans = Nothing
 
                 'Disable the controls, there is nothing more we can do now
                 cmdDelete.Enabled = False
@@ -165,6 +170,12 @@ Public Class frmRentals_RentalGenres
             End If
 
         Catch ex As Exception
+            If myTrans IsNot Nothing Then
+                Try
+                    myTrans.Rollback()
+                Catch
+                End Try
+            End If
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Saving Genres", Me.Name.ToString)
         End Try
 

@@ -197,6 +197,10 @@ Namespace Global.System.Data.OleDb
             CommandText = cmdText
             Conn = connection
         End Sub
+        Public Sub New(ByVal cmdText As String, ByVal connection As OleDbConnection, ByVal transaction As OleDbTransaction)
+            Me.New(cmdText, connection)
+            DbTransaction = transaction
+        End Sub
 
         Public Overrides Property CommandText As String = ""
         Public Overrides Property CommandTimeout As Integer = 30
