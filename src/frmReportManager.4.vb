@@ -115,7 +115,7 @@ Partial Public Class frmReportManager
 
     ''' <summary>
     ''' This lists balance adjustments joined to their customers. The data is filled into
-    ''' DS_AllVideoJunky1, not into the customer dataset cleared at the start.
+    ''' DS_AllVideoJunky1; its two tables are cleared at the start with the customer dataset.
     ''' </summary>
     Private Sub Report_BalanceAdjByCustomer()
         Ds_Customers_AllCustomers1.VJ_CUSTOMERS.Clear()
@@ -124,6 +124,8 @@ Partial Public Class frmReportManager
         Ds_Customers_AllCustomers1.VJ_RENTAL_TRANS_FINES.Clear()
         Ds_Customers_AllCustomers1.VJ_CUST_BALANCE_ADJUSTMENTS.Clear()
         Ds_Customers_AllCustomers1.VJ_CONTRACT_PAYMENT_TRANS.Clear()
+        DS_AllVideoJunky1.vw_BalanceAdjustmentsByCustomer.Clear()
+        DS_AllVideoJunky1.VJ_STORE_INFO.Clear()
 
         Dim BalAdjByCustomer As rpt_Customers_BalanceAdjustmentsByCust
         Dim strSQL As String
