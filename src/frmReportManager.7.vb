@@ -405,7 +405,7 @@ Partial Public Class frmReportManager
                 " FROM VJ_PROD_SALES_HEADER INNER JOIN VJ_PROD_SALES_ITEMS " & _
                 "ON VJ_PROD_SALES_HEADER.SALE_ID=VJ_PROD_SALES_ITEMS.SALE_ID " & _
                 " GROUP BY VJ_PROD_SALES_HEADER.SALE_DATE, ('Product Sales'), VJ_PROD_SALES_ITEMS.PROD_TYPE " & _
-                " HAVING (((VJ_PROD_SALES_HEADER.SALE_DATE)>Date())); " & _
+                " HAVING (((VJ_PROD_SALES_HEADER.SALE_DATE)>Date())) " & _
                 " UNION  " & _
                 "SELECT VJ_CONTRACT_PAYMENT_TRANS.LAST_UPD_DTE AS INCOME_DATE, ('Contract Payments') AS TYPE, " & _
                 "IIf(IsNull([CUST_TYPE]),'Undefined Customer Types',[CUST_TYPE]) AS CATEGORY, " & _
@@ -414,7 +414,7 @@ Partial Public Class frmReportManager
                 "ON VJ_CUSTOMERS.CUST_REF = VJ_CONTRACT_PAYMENT_TRANS.CUST_REF " & _
                 " GROUP BY VJ_CONTRACT_PAYMENT_TRANS.LAST_UPD_DTE, ('Contract Payments'), " & _
                 "IIf(IsNull([CUST_TYPE]),'Undefined Customer Types',[CUST_TYPE]) " & _
-                " HAVING (((VJ_CONTRACT_PAYMENT_TRANS.LAST_UPD_DTE)>Date())); " & _
+                " HAVING (((VJ_CONTRACT_PAYMENT_TRANS.LAST_UPD_DTE)>Date())) " & _
                 " UNION  " & _
                 "SELECT VJ_RENTAL_TRANS_FINES.PAID_DATE AS INCOME_DATE, ('Fines') AS TYPE, " & _
                 "IIf([CONTRCT_CUST]=True,'Contract Customers','Cash Customers') AS CATEGORY, " & _
@@ -424,7 +424,7 @@ Partial Public Class frmReportManager
                 " GROUP BY VJ_RENTAL_TRANS_FINES.PAID_DATE, ('Fines'), " & _
                 "IIf([CONTRCT_CUST]=True,'Contract Customers','Cash Customers'), " & _
                 "VJ_RENTAL_TRANS_FINES.PAID " & _
-                " HAVING (((VJ_RENTAL_TRANS_FINES.PAID_DATE)>Date()) AND ((VJ_RENTAL_TRANS_FINES.PAID)=True)); " & _
+                " HAVING (((VJ_RENTAL_TRANS_FINES.PAID_DATE)>Date()) AND ((VJ_RENTAL_TRANS_FINES.PAID)=True)) " & _
                 " UNION  " & _
                 "SELECT VJ_RENTAL_TRANS_HEADER.RENTED_DTE AS INCOME_DATE, ('Cash Rentals') AS TYPE, " & _
                 "VJ_RENTAL_ITEMS.ITEM_TYPE AS CATEGORY, Sum(VJ_RENTAL_TRANS_ITEMS.RENTL_PRICE) AS TOTAL " & _
@@ -434,7 +434,7 @@ Partial Public Class frmReportManager
                 "VJ_RENTAL_TRANS_ITEMS.RENTAL_TRANS_ID " & _
                 " WHERE (((VJ_RENTAL_TRANS_HEADER.PAYMENT_TYPE)='Cash')) " & _
                 " GROUP BY VJ_RENTAL_TRANS_HEADER.RENTED_DTE, ('Cash Rentals'), VJ_RENTAL_ITEMS.ITEM_TYPE " & _
-                " HAVING (((VJ_RENTAL_TRANS_HEADER.RENTED_DTE)>Date())); " & _
+                " HAVING (((VJ_RENTAL_TRANS_HEADER.RENTED_DTE)>Date())) " & _
                 " UNION  " & _
                 "SELECT VJ_RENTAL_TRANS_HEADER.RENTED_DTE AS INCOME_DATE, ('Contract Rentals') AS TYPE, " & _
                 "VJ_RENTAL_ITEMS.ITEM_TYPE AS CATEGORY, Sum(VJ_RENTAL_TRANS_ITEMS.RENTL_PRICE) AS TOTAL " & _
