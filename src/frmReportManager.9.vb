@@ -13,7 +13,7 @@ Partial Public Class frmReportManager
         Try
 
 
-            Dim frmReportViewer As New frmReportViewer
+            Using frmReportViewer As New frmReportViewer
 
             With frmReportViewer
                 .crvDisplay.ReportSource = Report
@@ -26,6 +26,7 @@ Partial Public Class frmReportManager
                 .Refresh()
                 .ShowDialog()
             End With
+            End Using
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Loading Report Viewer", Me.Name.ToString)
@@ -90,6 +91,8 @@ Partial Public Class frmReportManager
     Private Sub cmdLoadReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoadReport.Click
 
         Try
+
+            If Me.trvReportList.SelectedNode Is Nothing Then Exit Sub
 
             If Me.trvReportList.SelectedNode.GetNodeCount(True) = 0 AndAlso CanSelectReport Then
 
