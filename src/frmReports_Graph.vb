@@ -140,6 +140,8 @@ Public Class frmReports_Graph
                 .PrintPreviewControl1.Document = MyPrintDocument
                 .PrintPreviewControl1.Zoom = 1.0
                 .ShowDialog()
+                .Dispose()
+                MyPrintDocument.Dispose()
             End With
 
         Catch ex As Exception
