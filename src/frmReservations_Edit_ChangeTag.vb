@@ -271,6 +271,7 @@ Public Class frmReservations_Edit_ChangeTag
                     .Parameters(4).Value = OrigReserveDate
 
                     intAffRecs = .ExecuteNonQuery   'Execute the transaction
+                    If intAffRecs = 0 Then Throw New Exception("The reservation to move was not found.")
 
                 End With
 
@@ -300,6 +301,7 @@ Public Class frmReservations_Edit_ChangeTag
                     inscommand.Parameters(4).Value = SwopReserveDate
 
                     intAffRecs += inscommand.ExecuteNonQuery
+                    If intAffRecs < 2 Then Throw New Exception("The reserved item to swop was not found.")
 
                     inscommand = Nothing
                 End If
