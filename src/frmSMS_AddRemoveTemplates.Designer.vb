@@ -203,7 +203,7 @@ Partial Class frmSMS_AddRemoveTemplates
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(96, 23)
         Me.Label2.TabIndex = 0
-        Me.Label2.Text = "Template Name"
+        Me.Label2.Text = "Message"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'tbxMessage
