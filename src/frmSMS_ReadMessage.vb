@@ -76,6 +76,7 @@ Public Class frmSMS_ReadMessage
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
 
         gr.DrawImage(bm_from_file, 0, 0)
+        gr.Dispose()
 
         bm_from_file.Dispose()
 
