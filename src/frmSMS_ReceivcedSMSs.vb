@@ -213,7 +213,7 @@ Partial Public Class frmSMS_ReceivcedSMSs
                     For L As Integer = 0 To Me.lstView_SMSList.SelectedItems.Count - 1
                         Dim CMD As New OleDbCommand("DELETE FROM VJ_SMS_RECEIVED_HISTORY WHERE ReceivedID = ?", VJDBConn)
                         CMD.Parameters.AddWithValue("@ReceivedID", CInt(Me.lstView_SMSList.SelectedItems(L).SubItems(5).Text))
-                        iRet = CMD.ExecuteNonQuery
+                        iRet += CMD.ExecuteNonQuery
                     Next
 
                     If iRet > 0 Then
