@@ -25,7 +25,7 @@ Public Class frmSMS_SendSMSs
         ' abort handlers both clear SendSMSStarted, so the dialog can close again afterwards.
         If SendSMSStarted = True And SendSMSComplete = False Then
             e.Cancel = True
-            MessageBox.Show("You cannot close this dialog while messages are being sent.", "Video Junky", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+            MessageBox.Show("You cannot close this dialog while messages are being sent.", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Exit Sub
         End If
 
