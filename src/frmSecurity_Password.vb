@@ -69,7 +69,8 @@ Partial Public Class frmSecurity_Password
                 frmChangePS.StartPosition = FormStartPosition.CenterScreen
                 frmChangePS.Show()
             End If
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub cmdClose_Click() Handles cmdClose.Click
