@@ -16,6 +16,7 @@ Public Class frmTrailerFinder
 #Region "Variables"
 
     Private MediaPlayer As New frmMediaPlayer
+    Private DragFromPlaylist As Boolean
 
 
 #End Region
@@ -282,6 +283,8 @@ Public Class frmTrailerFinder
 
         Catch ex As Exception
             Call SubMain.AppErrors(ex.Message, ex.Source.ToString, "Loading Rentals", Me.Name.ToString)
+        Finally
+            Call SubMain.RestoreCursor()
         End Try
     End Sub
     ''' <summary>
@@ -526,6 +529,7 @@ Public Class frmTrailerFinder
             Me.lstviewPlaylist.Items.Clear()
         Catch ex As Exception
             Call SubMain.AppErrors(ex.Message, ex.Source.ToString, "Browse for Trailer", Me.Name.ToString)
+        Finally
             Call SubMain.RestoreCursor()
         End Try
     End Sub
@@ -602,6 +606,7 @@ Public Class frmTrailerFinder
             ' and marks it as playing.
             If Player.URL = "" And lstviewPlaylist.Items.Count > 0 Then
                 Player.URL = Me.lstviewPlaylist.Items(0).SubItems(2).Text.ToString
+                PlayList_ClearStateImage()
                 Me.lstviewPlaylist.Items(0).ImageIndex = 3
             End If
 
@@ -609,7 +614,7 @@ Public Class frmTrailerFinder
                 With MediaPlayer
                     If .Player.URL = "" And lstviewPlaylist.Items.Count > 0 Then
                         .Player.URL = Me.lstviewPlaylist.Items(0).SubItems(2).Text.ToString
-                        .lblTitlePlaying.Text = Me.lstviewPlaylist.SelectedItems.Item(0).SubItems(1).Text.ToString
+                        .lblTitlePlaying.Text = Me.lstviewPlaylist.Items(0).SubItems(1).Text.ToString
                     End If
 
                     .Player.Ctlcontrols.play()
@@ -642,7 +647,9 @@ Public Class frmTrailerFinder
         Try
             Player.settings.volume = Me.barVolume.Value
             If MediaPlayer.Visible Then
-                cmbMute_Click()
+                If Not Player.settings.mute Then
+                    cmbMute_Click()
+                End If
                 MediaPlayer.Player.settings.volume = Me.barVolume.Value
             End If
         Catch ex As Exception
@@ -983,6 +990,7 @@ Public Class frmTrailerFinder
                 j = j + 1
             End If
         Next
+        DragFromPlaylist = sender Is Me.lstviewPlaylist
         ' This format name must match the one checked in DragEnter and read in DragDrop.
         sender.DoDragDrop(New DataObject("System.Windows.Forms.ListViewItem()", arrRows), DragDropEffects.Move)
     End Sub
@@ -997,8 +1005,8 @@ Public Class frmTrailerFinder
 
     ''' <summary>
     ''' A drop on the playlist appends each packed row as number, title (the row's Text) and path
-    ''' (SubItems(1)), the same layout AddItemToPlaylist builds. A drop on the found list removes
-    ''' the selected playlist row once per dragged entry.
+    ''' (SubItems(1)), the same layout AddItemToPlaylist builds. A drop from the playlist on the
+    ''' found list removes the selected playlist row once per dragged entry.
     ''' </summary>
     Private Sub lstviewPlaylist_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstviewPlaylist.DragDrop, lstviewTrailersFound.DragDrop
         Dim target() As ListViewItem = e.Data.GetData("System.Windows.Forms.ListViewItem()")
@@ -1017,7 +1025,7 @@ Public Class frmTrailerFinder
                     sender.Items(lstviewPlaylist.Items.Count - 1).SubItems.Add(target(i).SubItems(1).Text)
                     sender.Items(lstviewPlaylist.Items.Count - 1).Imageindex = 2
                 End If
-            Else
+            ElseIf DragFromPlaylist AndAlso lstviewPlaylist.SelectedItems.Count > 0 Then
                 'Remove item from playlist
                 Me.lstviewPlaylist.Items.Remove(lstviewPlaylist.SelectedItems(0))
             End If
