@@ -159,6 +159,7 @@ Private Sub LoadUnlockedPhoto(ByVal file_name As String)
     m_Bitmap = New Bitmap(bm.Width, bm.Height)
     Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
     gr.DrawImage(bm, 0, 0)
+    gr.Dispose()
     ' Disposing the source releases the file. From here on, only the in-memory copy is used.
     bm.Dispose()
 
