@@ -170,6 +170,8 @@ Partial Public Class frmUsers_EditUserInfo
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Saving Users Details", Name.ToString)
+        Finally
+            Call RestoreCursor()
         End Try
 
     End Sub
@@ -202,6 +204,8 @@ Partial Public Class frmUsers_EditUserInfo
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Capture Users Photo", Name.ToString)
+        Finally
+            Call RestoreCursor()
         End Try
 
     End Sub
