@@ -68,10 +68,10 @@ Public Class frmVoidTrans_SelectSaleTrans
             OleDA_Sales.SelectCommand.Connection = VJDBConn
             OleDA_Sales.SelectCommand.CommandText = "SELECT  LAST_UPD_DTE, LAST_UPD_PSN, PAYMENT_TYPE, SALE_DATE, " & _
                 "SALE_ID, SUBTOTAL, TAX, TOTAL_AMOUNT  FROM VJ_PROD_SALES_HEADER  WHERE (SALE_DATE = ?)"
-            ' The designer types this parameter as DBDate, but here it is switched to text so the
-            ' "dd/MM/yyyy" string goes to Jet unchanged and is matched against SALE_DATE there.
-            OleDA_Sales.SelectCommand.Parameters(0).OleDbType = OleDb.OleDbType.VarWChar
-            OleDA_Sales.SelectCommand.Parameters(0).Value = SaleDate
+            ' The designer types this parameter as DBDate; here the "dd/MM/yyyy" string is read
+            ' back day-first into a date, so Jet matches SALE_DATE against a date value.
+            OleDA_Sales.SelectCommand.Parameters(0).OleDbType = OleDb.OleDbType.Date
+            OleDA_Sales.SelectCommand.Parameters(0).Value = DateTime.ParseExact(SaleDate, "dd/MM/yyyy", Globalization.CultureInfo.CurrentCulture)
             DS = New DataSet
             OleDA_Sales.Fill(DS)
             ' A date with no sales leaves the list empty.
