@@ -16,10 +16,13 @@ Public Class frmkeyboard
 
     Private Sub Addtext(ByVal CharVal As Char)
         ' Always appends at the end, whatever the caret position, by rebuilding the whole string.
+        If Caps Xor Shift Then
+            CharVal = Char.ToUpper(CharVal)
+        End If
         tbxTypedString.Text = tbxTypedString.Text + CharVal
     End Sub
     Private Sub cmdQ_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdQ.Click
-        Call Addtext("Q")
+        Call Addtext("q")
     End Sub
 
     Private Sub cmdW_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdW.Click
