@@ -175,7 +175,7 @@ Partial Public Class frmContractPayment
         ' Make a copy compatible with this form.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         gr.Dispose()
         bm.Dispose()
 
