@@ -80,7 +80,7 @@ Public Class frmCustomer_PayFines
         ' Drawing into a fresh bitmap lets the file-loaded bitmap be disposed at once, which
         ' releases GDI+'s lock on the photo file.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         gr.Dispose()
 
         ' Release the resources used by bm.
