@@ -202,7 +202,7 @@ Public Class frmCustomer_UnFine
 
         ' Draw the raw bitmap onto the real bitmap.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(temp_bm, 0, 0)
+        gr.DrawImage(temp_bm, 0, 0, temp_bm.Width, temp_bm.Height)
         gr.Dispose()
 
         ' Release the raw bitmap.
