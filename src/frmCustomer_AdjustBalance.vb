@@ -116,7 +116,7 @@ Public Class frmCustomer_AdjustBalance
         Dim gr_temp As Graphics = Graphics.FromImage(m_Bitmap)
 
         ' Draw the image onto the m_Bitmap.
-        gr_temp.DrawImage(bm_temp, 0, 0)
+        gr_temp.DrawImage(bm_temp, 0, 0, bm_temp.Width, bm_temp.Height)
         gr_temp.Dispose()
 
         ' Dispose of the image.
