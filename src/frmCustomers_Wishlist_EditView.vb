@@ -76,7 +76,7 @@ Public Class frmCustomers_Wishlist_EditView
         ' to avoid locking the file.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         gr.Dispose()
 
         ' Dispose of the temporary Bitmap.
