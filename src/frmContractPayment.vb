@@ -16,8 +16,8 @@ Partial Public Class frmContractPayment
 #Region " Variables "
 
     ''' <summary>
-    ''' Holds the photo copy shown in picCustPhoto; LoadUnlockedPhoto disposes it before loading the
-    ''' next one.
+    ''' Holds the photo copy shown in picCustPhoto; LoadUnlockedPhoto disposes it once the next one
+    ''' has been read.
     ''' </summary>
     Dim m_Bitmap As Bitmap
     ''' <summary>
@@ -166,11 +166,11 @@ Partial Public Class frmContractPayment
     ''' screen.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of the old bitmap if there is one.
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load the new image.
         Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Dispose of the old bitmap if there is one.
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Make a copy compatible with this form.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
