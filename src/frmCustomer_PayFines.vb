@@ -68,12 +68,12 @@ Public Class frmCustomer_PayFines
 
     ' Show an unlocked photo.
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
+        ' Load the Bitmap from the file.
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
         ' Release any resources used by the current
         ' contents of the PictureBox.
         If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
-
-        ' Load the Bitmap from the file.
-        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Copy the file into a new Bitmap.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
