@@ -191,11 +191,11 @@ Public Class frmCustomer_UnFine
     ''' built from a file keeps that file locked while it lives.
     ''' </summary>
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Release the old bitmap, if any.
-        If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
-
         ' Load the raw bitmap.
         Dim temp_bm As Bitmap = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Release the old bitmap, if any.
+        If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
 
         ' Create the real bitmap.
         m_Bitmap = New Bitmap(temp_bm.Width, temp_bm.Height)
