@@ -316,6 +316,8 @@ Public Class CustomersTests
                         form.tbxDesc.Text = "Cheaper"
                         form.cmdRentalCat.SelectedIndex = 0
                         form.tbxPrice.Text = "7.50"
+                        Harness.Click(form, "cmdSaveAndClose")
+                        Assert.False(form.IsDisposed, "closed with nothing saved")
                         Harness.Click(form, "cmdAdd")
                         Harness.Click(form, "cmdAdd")
                         Assert.Equal("This category is already added", Balloon())
@@ -338,6 +340,9 @@ Public Class CustomersTests
                         Dim form As frmContractPlans_EditView = Harness.OpenForm(Of frmContractPlans_EditView)()
                         form.cmbPlanName.SelectedIndex = form.cmbPlanName.FindStringExact("CuPlan Free")
                         Assert.Equal("Plan", form.tbxDesc.Text)
+                        form.tbxDesc.Text = ""
+                        Harness.Click(form, "cmdSaveAndClose")
+                        Assert.False(form.IsDisposed, "closed with nothing saved")
                         form.tbxDesc.Text = "Changed"
                         Harness.Click(form, "cmdSave")
                         Assert.Equal("Changed", Sql("SELECT PLAN_DESC FROM VJ_CONTRACT_PLANS WHERE PLAN_ID = ?", free))
@@ -361,6 +366,8 @@ Public Class CustomersTests
                         Dim cust As Integer = Ref("CuContract")
                         Dim form As frmContractPayment = Pick(Of frmContractPayment)("mnuCust_NewContPayment", "CuContract")
                         form.cmbPlanName.SelectedIndex = form.cmbPlanName.FindStringExact("Standard")
+                        Harness.Click(form, "cmdSaveAndClose")
+                        Assert.False(form.IsDisposed, "closed with nothing saved")
                         form.tbxAmount.Text = "100"
                         Harness.Click(form, "cmdSave")
                         Assert.Equal("Standard", form.lblCurrentPlan.Text)
