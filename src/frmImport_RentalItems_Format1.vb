@@ -425,7 +425,7 @@ Public Class frmImport_RentalItems_Format1
                                     SubMain.strQuote(NullHelper(dset.Tables(0).Rows(i).Item("DIRECTOR"))) & "', '" & _
                                     SubMain.strQuote(NullHelper(dset.Tables(0).Rows(i).Item("GENRE"))) & "', '" & _
                                     SubMain.strQuote(NullHelper(dset.Tables(0).Rows(i).Item("REL_YEAR"))) & "', " & _
-                                    _lastrunTime & " , '" & _
+                                    _lastrunTime.ToString(System.Globalization.CultureInfo.InvariantCulture) & " , '" & _
                                     FormatDateTime(Now, DateFormat.GeneralDate) & "','" & SubMain.strQuote(SubMain.CurrUser) & "')"
                             strCmnd = New OleDbCommand(sSql, VJDBConn)
                             strCmnd.Transaction = tran
