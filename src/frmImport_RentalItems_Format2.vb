@@ -201,6 +201,7 @@ Public Class frmImport_RentalItems_Format2
         Dim strTitle As String
         Dim strTotalIncome As String
         Dim strTagNo As String
+        Dim seenTags As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
 
         Try
             '' ----- Create analysis report ------
@@ -287,6 +288,11 @@ Public Class frmImport_RentalItems_Format2
                             If IsTagNoTaken(strTagNo) Then
                                 ErrCount += 1
                                 sBuilder.Append(CStr(ErrCount) & ">Title: " & strTitle & " - Tag number (" & strTagNo & ") is already in use.")
+                                sBuilder.Append(vbCrLf)
+                            End If
+                            If strTagNo <> "" AndAlso Not seenTags.Add(Trim(strTagNo)) Then
+                                ErrCount += 1
+                                sBuilder.Append(CStr(ErrCount) & ">Title: " & strTitle & " - Tag number (" & strTagNo & ") appears more than once in the sheet.")
                                 sBuilder.Append(vbCrLf)
                             End If
 
