@@ -64,6 +64,27 @@ Public Class DatabaseTests
         Return title
     End Function
 
+    ''' <summary>Database > Restore Database, with the backup of that file name selected and Restore clicked.</summary>
+    Private Shared Sub Restore(ByVal file As String)
+        Harness.OnDialog =
+            Function(f)
+                Dim form As frmDB_Restore = TryCast(f, frmDB_Restore)
+                If form Is Nothing OrElse form.Tag IsNot Nothing Then Return form IsNot Nothing
+                form.Tag = True
+                form.BeginInvoke(New MethodInvoker(Sub()
+                                                       form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = file).Selected = True
+                                                       Harness.Click(form, "cmdRestore")
+                                                       form.Close()
+                                                   End Sub))
+                Return True
+            End Function
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_RestoreDB"))
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+    End Sub
+
     ''' <summary>Database > Change Database Passwords on the main and security files; returns the dialogs seen.</summary>
     Private Shared Function ChangePasswords(ByVal oldPassword As String, ByVal newPassword As String) As List(Of String)
         Harness.Dialogs.Clear()
@@ -114,27 +135,21 @@ Public Class DatabaseTests
         Sql(SubMain.VJDBConn, "INSERT INTO VJ_CUSTOMERS (CUST_NAME, CUST_SURNAME) VALUES ('Test', 'NotBackedUp1')")
         Dim old As String = IO.Path.Combine(Setting(1), "Old Databases"), kept As Integer = IO.Directory.GetFiles(old).Length
         Harness.Dialogs.Clear()
-        Harness.OnDialog =
-            Function(f)
-                Dim form As frmDB_Restore = TryCast(f, frmDB_Restore)
-                If form Is Nothing OrElse form.Tag IsNot Nothing Then Return form IsNot Nothing
-                form.Tag = True
-                form.BeginInvoke(New MethodInvoker(Sub()
-                                                       form.lstviewLastBackups.Items.Cast(Of ListViewItem).Single(Function(i) i.SubItems(2).Text = saved).Selected = True
-                                                       Harness.Click(form, "cmdRestore")
-                                                       form.Close()
-                                                   End Sub))
-                Return True
-            End Function
-        Try
-            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "mnuDB_RestoreDB"))
-        Finally
-            Harness.OnDialog = Nothing
-        End Try
+        Restore(saved)
         Assert.Contains("Main database restored to selected date and time", Harness.Dialogs)
         Assert.Equal(1L, Customers("BackedUp1"))
         Assert.Equal(0L, Customers("NotBackedUp1"))
         Assert.Equal(kept + 1, IO.Directory.GetFiles(old).Length)
+        Dim other As String = IO.Path.Combine(Setting(6), "Other.mdb")
+        IO.File.WriteAllText(other, "")
+        Harness.Dialogs.Clear()
+        Try
+            Restore("Other.mdb")
+        Finally
+            IO.File.Delete(other)
+        End Try
+        Assert.Equal("Please select a valid backup created by video junky", SalesSteps.Balloon())
+        Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
     End Sub
 
     <Fact>
