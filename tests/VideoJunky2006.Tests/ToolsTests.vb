@@ -41,6 +41,9 @@ Public Class ToolsTests
         Dim again() As String = Import("cmdRentalsF1_Import", "RENTAL_ITEMS_FORMAT_1.xls")
         Assert.Equal("Cannot Import!", again(0))
         Assert.Contains("1>Title: Imported Odyssey - Tag number (IMP-101) is already in use.", again(1))
+        Dim twice() As String = Import("cmdRentalsF1_Import", "RENTAL_ITEMS_FORMAT_1_TAG_TWICE.xls", "RENTAL_ITEMS_FORMAT_1.xls")
+        Assert.Equal("Cannot Import!", twice(0))
+        Assert.Contains("1>Title: Imported Twins - Tag number (IMP-301) appears more than once in the sheet.", twice(1))
         Assert.Empty(Harness.Dialogs)
     End Sub
 
