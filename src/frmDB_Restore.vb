@@ -369,6 +369,7 @@ Public Class frmDB_Restore
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Restoring Database", Me.Name.ToString)
+            If VJDBConn.State = ConnectionState.Closed Then OpenConnections()
         End Try
 
     End Sub
