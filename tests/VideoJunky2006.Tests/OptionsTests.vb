@@ -216,15 +216,19 @@ Public Class OptionsTests
     Public Sub LabelLayoutIsSavedAndTheTestPageFollowsIt()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Dialogs.Clear()
+        Dim layout As frmOptions_BarcodeLabels = Nothing
         Try
             Options("cmdLabelSettings", Sub(page)
-                                            Dim layout As frmOptions_BarcodeLabels = page
+                                            layout = page
                                             layout.numF1L1_StartPos_x.Value = 300
                                             layout.numF1L1_StartPos_y.Value = 500
                                             Harness.Click(layout, "cmdSave")
                                             Harness.Click(layout, "cmdView")
                                             AssertPreviewInks(layout.PrintPrev_Labels.Document, New Rectangle(300, 500, 45, 30))
-                                        End Sub)
+                                            layout.tbxF1Title_FontStyle.Text = (FontStyle.Bold Or FontStyle.Italic).ToString
+                                            Harness.Click(layout, "cmdTitleFont")
+                                        End Sub,
+                    Sub(fonts) Assert.Equal(FontStyle.Bold Or FontStyle.Italic, layout.FontDialog1.Font.Style))
             Assert.Equal("300", Setting(Labels, "fmt1_lbl1StartPOS_x"))
             Assert.Empty(Harness.Dialogs.Except({NoPrinter}))
         Finally
