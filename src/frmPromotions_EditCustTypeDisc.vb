@@ -443,7 +443,7 @@ Public Class frmPromotions_EditCustTypeDisc
                     ' Only whole-range values from 0 to 100 reach the list. For example, "75" is
                     ' copied and "150" is ignored. Text that is not numeric leaves the row
                     ' unchanged, so the list keeps its last valid discount.
-                    If CInt(Me.tbxDisc.Text) >= 0 And CInt(Me.tbxDisc.Text) <= 100 Then
+                    If CDbl(Me.tbxDisc.Text) >= 0 And CInt(Me.tbxDisc.Text) <= 100 Then
                         Me.lstviewPromoViewer.Items(LineNo).SubItems(3).Text = Me.tbxDisc.Text
                     End If
                 End If
