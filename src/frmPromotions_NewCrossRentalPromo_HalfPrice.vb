@@ -153,8 +153,8 @@ Public Class frmPromotions_NewCrossRentalPromo_HalfPrice
     End Sub
 
     Private Sub cmdSaveAndClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSaveAndClose.Click
-        ' Close runs whatever Save did, including when validation stopped it.
+        ' Save disables this button only after a successful insert, so a failed save stays open.
         Save()
-        Me.Close()
+        If Not cmdSaveAndClose.Enabled Then Me.Close()
     End Sub
 End Class
