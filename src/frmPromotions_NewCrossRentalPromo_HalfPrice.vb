@@ -101,8 +101,8 @@ Public Class frmPromotions_NewCrossRentalPromo_HalfPrice
             End If
             If cmdRentalCat1.Text = "" Then
 
-                cmdRentalCat2.Focus()
-                Call BallonError("", "Please enter the number of rental days", cmdRentalCat2)
+                cmdRentalCat1.Focus()
+                Call BallonError("", "Please select the first rental category", cmdRentalCat1)
                 Exit Sub
             End If
 
