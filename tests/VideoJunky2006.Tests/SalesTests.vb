@@ -216,13 +216,18 @@ Public Class SalesTests
                         sale.tbxRefNo.Text = list.lstviewProducts.Items.Cast(Of ListViewItem).First(Function(i) i.Text = CStr(id)).SubItems(2).Text
                         list.Dispose()
                         Harness.Click(sale, "cmdFindnAdd")
+                        sale.tbxRefNo.Text = "SALESELL"
+                        Harness.Click(sale, "cmdFindnAdd")
+                        sale.lstviewSaleItems.Items(0).Selected = True
+                        Raise(sale.tbxQty, "Enter", EventArgs.Empty)
+                        Raise(sale.tbxQty, "Leave", EventArgs.Empty)
                         sale.rdoCreditCard.Checked = True
                         sale.tbxTender.Text = "30"
                         Harness.Click(sale, "cmdProcess")
                         Assert.False(sale.cmdProcess.Enabled)
                         sale.Dispose()
                     End Sub)
-        Assert.Empty(Harness.Dialogs)
+        Assert.Equal(New String() {"This item is already added!. Please adjust the quanity of the existing item if the customer is taking more than 1."}, Harness.Dialogs.ToArray)
         Dim saleId As Object = Scalar("SELECT SALE_ID FROM VJ_PROD_SALES_ITEMS WHERE PROD_ID = ? AND QTY = 2 AND LINETOTAL = 20", id)
         Dim tax As Double = Math.Round(20 * CDbl(Scalar("SELECT TAX_PERCENT FROM VJ_TAX_OPTIONS WHERE ACTIVE")), 2)
         Assert.Equal("Credit Card", Scalar("SELECT PAYMENT_TYPE FROM VJ_PROD_SALES_HEADER WHERE SALE_ID = ? AND SUBTOTAL = 20 AND TAX = ? AND TOTAL_AMOUNT = ?", saleId, tax, 20 + tax))
