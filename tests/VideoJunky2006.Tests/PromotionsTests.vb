@@ -42,6 +42,10 @@ Public Class PromotionsTests
         DialogChain.Through(SubMain.MainForm, menu, Sub(form)
                                                         Harness.Click(form, "cmdSave")
                                                         Assert.Equal("Please enter the number of items", Balloon())
+                                                        Dim closing As Boolean
+                                                        AddHandler form.FormClosing, Sub() closing = True
+                                                        Harness.Click(form, "cmdSaveAndClose")
+                                                        Assert.False(closing)
                                                         CType(Harness.Part(form, "tbxNoOfItems"), TextBox).Text = "2"
                                                         CType(Harness.Part(form, "cmdRentalCat1"), ComboBox).SelectedValue = first
                                                         CType(Harness.Part(form, "cmdRentalCat2"), ComboBox).SelectedValue = second
@@ -58,6 +62,10 @@ Public Class PromotionsTests
                                                                         Dim form As frmPromotions_NewRentalPromo = f
                                                                         Harness.Click(form, "cmdSave")
                                                                         Assert.Equal("Please enter the number of items", Balloon())
+                                                                        Dim closing As Boolean
+                                                                        AddHandler form.FormClosing, Sub() closing = True
+                                                                        Harness.Click(form, "cmdSaveAndClose")
+                                                                        Assert.False(closing)
                                                                         form.tbxNoOfItems.Text = "3"
                                                                         form.tbxDays.Text = "2"
                                                                         form.tbxPrice.Text = "25"
@@ -111,6 +119,8 @@ Public Class PromotionsTests
                         form.tbxDisc.Text = "15"
                         Harness.Click(form, "cmdSave")
                         Assert.Equal("Please select which customers this discount should be applied to.", Balloon())
+                        Harness.Click(form, "cmdSaveAndClose")
+                        Assert.False(form.IsDisposed)
                         form.cmdApply_To.Text = "Contract Customers"
                         form.tbxDisc.Text = "150"
                         Harness.Click(form, "cmdSave")
@@ -134,8 +144,9 @@ Public Class PromotionsTests
                         form.tbxDisc.Text = "25"
                         form.tbxDisc.Text = "150"
                         form.chbSun.Checked = True
+                        form.cmbApply_To.Text = "Contract Customers"
                         Harness.Click(form, "cmdSave")
-                        Assert.Equal(25.0, CDbl(Scalar("SELECT Discount FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_ID = ? AND SUN AND CustType = 'Promo Silver'", id)))
+                        Assert.Equal(25.0, CDbl(Scalar("SELECT Discount FROM VJ_RENTAL_PROMOTIONS WHERE PROMO_ID = ? AND SUN AND CustType = 'Promo Silver' AND APPLY_TO = 'Contract Customers'", id)))
                         Harness.Click(form, "mnuDelete")
                         form.Dispose()
                     End Sub)
