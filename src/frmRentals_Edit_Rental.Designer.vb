@@ -844,7 +844,7 @@ Partial Class frmRentals_Edit_Rental
         'mnuAddCover
         '
         Me.mnuAddCover.Index = 2
-        Me.mnuAddCover.Shortcut = System.Windows.Forms.Shortcut.CtrlC
+        Me.mnuAddCover.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftC
         Me.mnuAddCover.Text = "Add Cover"
         '
         'MenuItem2
