@@ -405,7 +405,7 @@ Partial Public Class frmRental_Trans_NewRentout
             Try
 
                 Qry = "UPDATE VJ_RENTAL_TRANS_ITEMS SET " & _
-                " RENTL_STATUS = 'IN', RETURN_DTE = '" & Now() & "', LATE_FEE = " & LateFee & " WHERE (ITEM_ID = " & ItemID & ") AND (RENTAL_TRANS_ID = " & RentoutTransID & ")"
+                " RENTL_STATUS = 'IN', RETURN_DTE = '" & Now() & "', LATE_FEE = " & LateFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE (ITEM_ID = " & ItemID & ") AND (RENTAL_TRANS_ID = " & RentoutTransID & ")"
                 Dim UpdateCmnd As New OleDbCommand(Qry, VJDBConn)
                 UpdateCmnd.Transaction = transact
                 Dim done As Short = UpdateCmnd.ExecuteNonQuery
@@ -419,7 +419,7 @@ Partial Public Class frmRental_Trans_NewRentout
                 End If
 
                 Qry = "UPDATE VJ_RENTAL_ITEMS SET " & _
-                " ITEM_RENTL_STATUS = 'IN', TOTAL_INCOME = " & ItemIncomeTotal & " " & _
+                " ITEM_RENTL_STATUS = 'IN', TOTAL_INCOME = " & ItemIncomeTotal.ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                 " WHERE (ITEM_REF = ?)"
 
                 Dim Cmnd1 As New OleDbCommand(Qry, VJDBConn)
@@ -437,7 +437,7 @@ Partial Public Class frmRental_Trans_NewRentout
                     Dim AccBalLateFee As Double = CustAccBal - LateFee
 
                     Qry = "UPDATE VJ_CUSTOMERS SET " & _
-                    " ACC_BAL = " & AccBalLateFee & _
+                    " ACC_BAL = " & AccBalLateFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                     " WHERE (CUST_REF = " & CustRef & ")"
 
                     Dim Cmnd2 As New OleDbCommand(Qry, VJDBConn)
@@ -448,12 +448,12 @@ Partial Public Class frmRental_Trans_NewRentout
                     If ContractCust = True Then
                         Qry = "INSERT INTO VJ_RENTAL_TRANS_FINES " & _
                                 "(CUST_REF, RENTL_TRANS_ID, ITEM_ID, FINE_AMNT, REASON, LAST_UPD_PSN, PAID, PAID_DATE) " & _
-                                "VALUES (" & CustRef & "," & RentoutTransID & "," & ItemID & "," & LateFee & ",?,?,TRUE, '" & Format(Now, "dd/MM/yy HH:mm") & "')"
+                                "VALUES (" & CustRef & "," & RentoutTransID & "," & ItemID & "," & LateFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,?,TRUE, '" & Format(Now, "dd/MM/yy HH:mm") & "')"
 
                     Else
                         Qry = "INSERT INTO VJ_RENTAL_TRANS_FINES " & _
                                 "(CUST_REF, RENTL_TRANS_ID, ITEM_ID, FINE_AMNT, REASON, LAST_UPD_PSN, PAID) " & _
-                                "VALUES (" & CustRef & "," & RentoutTransID & "," & ItemID & "," & LateFee & ",?,?,FALSE)"
+                                "VALUES (" & CustRef & "," & RentoutTransID & "," & ItemID & "," & LateFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",?,?,FALSE)"
                     End If
 
                     Dim Cmnd4 As New OleDbCommand(Qry, VJDBConn)
