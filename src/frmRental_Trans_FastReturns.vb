@@ -350,11 +350,10 @@ Public Class frmRental_Trans_FastReturns
                         lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(DateRented)
                         lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(DueDate)
                         lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(Format(Now, "dd/MM/yy HH:mm"))
-                        ' Days Late is parsed back from the Due Date and Return Date cells
-                        ' (sub-items 5 and 6), so both texts must stay readable by CDate. This
-                        ' count can differ from the fee multiplier. Due on the 10th and returned
-                        ' on the 12th after the cut-off shows 2 but charges 3 days.
-                        lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(DateDiff(DateInterval.Day, CDate(lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems(5).Text), CDate(lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems(6).Text)))
+                        ' Days Late is counted from the due date to now. This count can differ
+                        ' from the fee multiplier. Due on the 10th and returned on the 12th after
+                        ' the cut-off shows 2 but charges 3 days.
+                        lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(DateDiff(DateInterval.Day, DueDate, Now))
                         lstviewRentals.Items(lstviewRentals.Items.Count - 1).SubItems.Add(FormatCurrency(iLateFee, 2))
                         If iLateFee > 0 Then
                             ' State image 1 marks rows where a fine was charged.
