@@ -295,9 +295,9 @@ Public Class frmRental_Trans_PrintReceipt
             transHeaderAdapter.Fill(transHeaderDataSet)
             If transHeaderDataSet.Tables(0).Rows.Count = 0 Then
                 MessageBox.Show("The transaction does not exist.", "Video Junky - Printing Receipt", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ' Cancel stops the print job once this handler returns. The header's Rows(0) is
-                ' still read further down.
+                ' Cancel stops the print job once this handler returns.
                 e.Cancel = True
+                Exit Sub
             End If
 
             'Grab Rental Trans Items
@@ -329,11 +329,10 @@ Public Class frmRental_Trans_PrintReceipt
             ' "Sub Total", not beside "Tax".
             taxAmt = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT") - transHeaderDataSet.Tables(0).Rows(0)("TAX_AMT"), 2)
             Dim totalAmount As String = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT"), 2)
-            ' Despite the name, this is the tax as a share of the total, not of the subtotal. Both
-            ' operands are currency strings that Option Strict Off converts back to numbers.
-            ' Example: total 114.00 and tax 14.00 give a subtotal of 100.00, and 100 - 100/114*100
-            ' = 12.28, which rounds to "12".
-            Dim percent As String = Math.Round(100 - taxAmt / totalAmount * 100, 0)
+            ' The tax as a share of the subtotal. Both operands are currency strings that Option
+            ' Strict Off converts back to numbers. Example: total 114.00 and subtotal 100.00 give
+            ' 14. A zero subtotal gives 0.
+            Dim percent As String = IIf(CDbl(taxAmt) = 0, 0, Math.Round((totalAmount - taxAmt) / taxAmt * 100, 0))
 
             'Set the tab
             Dim rptWidth As Integer = landvEnrollData.MyGet("Rpt_Width")
