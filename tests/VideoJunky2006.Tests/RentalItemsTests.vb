@@ -128,8 +128,10 @@ Public Class RentalItemsTests
                         Harness.Click(SubMain.MainForm, "mnuRentals_ChangeRefNo")
                         Dim change As frmRentals_ChangeTagNo = Harness.OpenForm(Of frmRentals_ChangeTagNo)()
                         change.tbxOldTag.Text = "TAKEN1"
-                        change.tbxNewTag.Text = "TAKEN2"
-                        Harness.Click(change, "cmdSave")
+                        For Each newTag As String In {"TAKEN2", ""}
+                            change.tbxNewTag.Text = newTag
+                            Harness.Click(change, "cmdSave")
+                        Next
                         change.Dispose()
                     End Sub)
         Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'TAKEN1'")))

@@ -276,6 +276,8 @@ Public Class RentalTransactionsTests
         Harness.Run(Sub()
                         Harness.Click(SubMain.MainForm, "mnuTrans_BulkReturns")
                         Dim form As frmRental_Trans_BulkReturns = Harness.OpenForm(Of frmRental_Trans_BulkReturns)()
+                        form.tbxLateFee.Text = "7" ' typed with no row selected: no row's fee changes
+                        Assert.DoesNotContain(form.lstviewRentals.Items.Cast(Of ListViewItem), Function(i) i.SubItems(8).Text = FormatCurrency(7, 2))
                         For Each tag As String In {"RBA1", "RBB1"}
                             form.tbxTagNo.Text = tag
                             Harness.Click(form, "cmdTickItem")
@@ -350,7 +352,7 @@ Public Class RentalTransactionsTests
                         Harness.Click(form, "cmdVoidTransaction")
                     End Sub)
         AssertNoErrors()
-        Assert.Contains(Harness.Dialogs, Function(d) d.Contains("Please refund the customer with"))
+        Assert.Contains(Harness.Dialogs, Function(d) d.Contains("Please refund the customer with " & FormatCurrency(22.8, 2)))
         Assert.Equal(CLng(item), CLng(Sql("SELECT ITEM_ID FROM VJ_VOIDED_TRANSACTIONS WHERE RENTL_TRANS_ID = ? AND CUST_REF = ?", trans, cust)))
         Assert.Equal(0D, Num("SELECT COUNT(*) FROM VJ_RENTAL_TRANS_HEADER WHERE RENTL_TRANS_ID = ?", trans))
         Assert.Equal(0D, Num("SELECT COUNT(*) FROM VJ_RENTAL_TRANS_ITEMS WHERE RENTAL_TRANS_ID = ?", trans))
