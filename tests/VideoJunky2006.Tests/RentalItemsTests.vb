@@ -194,26 +194,31 @@ Public Class RentalItemsTests
         Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM VJ_LIST_LOOKUPS WHERE Type = 'Rental_Item_Type' AND ListItem = 'DVD'")))
     End Sub
 
-    <Fact>
-    Public Sub CreateCategorySavesPriceLateFeeAndTimes()
+    <Theory>
+    <InlineData("en-GB", "3.5", "1.25")>
+    <InlineData("de-DE", "3,5", "1,25")>
+    Public Sub CreateCategorySavesPriceLateFeeAndTimes(ByVal culture As String, ByVal cost As String, ByVal fee As String)
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Dialogs.Clear()
+        Dim was As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Harness.Run(Sub()
+                        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
                         Harness.Click(SubMain.MainForm, "mnuRentals_CreateCategory")
                         Dim form As frmRental_Categories_Create = Harness.OpenForm(Of frmRental_Categories_Create)()
-                        form.tbxName.Text = "Create Cat"
+                        form.tbxName.Text = "Create Cat " & culture
                         form.tbxDesc.Text = "New releases"
-                        form.tbxRentalCost.Text = "3.5"
-                        form.tbxLateFee.Text = "1.25"
+                        form.tbxRentalCost.Text = cost
+                        form.tbxLateFee.Text = fee
                         form.dtpLateTime.Value = Today.AddHours(10)
                         form.dtpCutOffTime.Value = Today.AddHours(17.5)
                         Harness.Answer = DialogResult.No ' not now to "add this category to your contract plans"
                         Harness.Click(form, "cmdSave")
                         Harness.Answer = DialogResult.Yes
                         form.Dispose()
+                        Threading.Thread.CurrentThread.CurrentCulture = was
                     End Sub)
         Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
-        Assert.Equal("10:00 17:30", Sql("SELECT strftime('%H:%M', LATE_TIME) || ' ' || strftime('%H:%M', RETURN_CUTOFF_TIME) FROM VJ_RENTAL_CATEGORIES WHERE RENTL_CATEGORY = 'Create Cat' AND RENTL_COST = 3.5 AND LATE_FEE = 1.25 AND CATEGORY_DESC = 'New releases'"))
+        Assert.Equal("10:00 17:30", Sql("SELECT strftime('%H:%M', LATE_TIME) || ' ' || strftime('%H:%M', RETURN_CUTOFF_TIME) FROM VJ_RENTAL_CATEGORIES WHERE RENTL_CATEGORY = ? AND RENTL_COST = 3.5 AND LATE_FEE = 1.25 AND CATEGORY_DESC = 'New releases'", "Create Cat " & culture))
     End Sub
 
     <Fact>
