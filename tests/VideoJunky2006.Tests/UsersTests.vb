@@ -111,6 +111,17 @@ Public Class UsersTests
     End Sub
 
     <Fact>
+    Public Sub AUserWithoutAPermissionRowKeepsNoneOfThePreviousUsersPermissions()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        NewUser("Nora", "norapw")
+        Sql(SubMain.SecurityDBConn, "DELETE FROM User_Permissions WHERE UserID = (SELECT MAX(UserID) FROM Security)")
+        Harness.Dialogs.Clear()
+        Steps.LogIn("Nora", "norapw")
+        Harness.Run(Sub() Assert.False(SubMain.MainForm.mnuTools_CreateUser.Enabled))
+        Assert.Equal({"There are no permissions assigned to this user. Please assign permissions."}, Harness.Dialogs.ToArray)
+    End Sub
+
+    <Fact>
     Public Sub ChangedPasswordIsStoredAndTheOldOneNoLongerLogsIn()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         NewUser("Pat", "oldpw")
