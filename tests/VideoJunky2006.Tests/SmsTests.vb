@@ -83,6 +83,7 @@ Public Class SmsTests
         WaitFor(Function() Harness.Dialogs.Contains(Done))
         Harness.Run(Sub()
                         Assert.Equal("Complete...", send.lblStatus.Text)
+                        Assert.All(send.lstView_SMSMsgboard.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(1, i.StateImageIndex))
                         Assert.True(send.cmdSend.Enabled And send.cmdClose.Enabled)
                         send.Close()
                     End Sub)
@@ -270,13 +271,22 @@ Public Class SmsTests
                                 Harness.Click(page, "cmdRetrieveSMS")
                                 Assert.Equal("Operation Successfull!", page.lblResult.Text)
                                 Assert.Contains("Modem check", page.listView.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text))
+                                File.WriteAllText(Path.Combine(Box("Inbox"), "keep.txt"), "+27821110044" & vbCrLf & "Keep me")
+                                page.chbInDeleteFromGSM.Checked = False
+                                Harness.Click(page, "cmdRetrieveSMS")
+                                Assert.True(File.Exists(Path.Combine(Box("Inbox"), "keep.txt")))
+                                page.chbInDeleteFromGSM.Checked = True
+                                ASmsCtrl.GsmModem.MarkActivatedForTests(False)
+                                Harness.Click(page, "cmdSendSMS")
+                                ASmsCtrl.GsmModem.MarkActivatedForTests()
                                 page.cmbOutSpeed.Text = "9600"
                                 Harness.Click(page, "cmdSave")
                             End Sub)
         Assert.Equal(1, SentTo("+27821110042"))
         Assert.Equal(1, SentTo("+27821110043"))
         Assert.Equal("9600", DialogChain.Setting("Video_Junky.config", "OutSpeed"))
-        Assert.Equal({"Messages sent successfully!"}, Harness.Dialogs)
+        Dim refused As String = "Error Code: 30001" & vbCrLf & "Error Description: Not activated: no valid licence key"
+        Assert.Equal({"Messages sent successfully!", refused, refused}, Harness.Dialogs)
     End Sub
 
     ''' <summary>A 64 x 64 PNG finger image, white with what draw paints.</summary>
