@@ -63,6 +63,7 @@ Public Class frmBarcodePrinter
     ''' <summary>
     ''' An unrecognised or empty style matches no Case, so the function returns the FontStyle
     ''' default of 0, which is Regular.
+    ''' A combined style such as "Bold, Italic", as the label options store it, is read one name at a time.
     ''' </summary>
     Private Function GetFontStyle(ByVal Style As String) As FontStyle
 
@@ -82,6 +83,15 @@ Public Class frmBarcodePrinter
 
             Case "Underline"
                 Return FontStyle.Underline
+
+            Case Else
+                If Style.Contains(",") Then
+                    Dim combined As FontStyle = FontStyle.Regular
+                    For Each part As String In Style.Split(","c)
+                        combined = combined Or GetFontStyle(part.Trim())
+                    Next
+                    Return combined
+                End If
         End Select
 
 
