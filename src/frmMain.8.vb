@@ -352,8 +352,10 @@ Partial Public Class frmMain
             ' on an MDI child. Every ShowDialog in this class is on a top-level form, and every
             ' MDI child uses Show.
             Options.ShowDialog()
+            Options.Dispose()
 
         Catch ex As Exception
+            AppErrors(ex.Message, ex.Source.ToString, "Opening Options", Me.Name.ToString)
         End Try
 
     End Sub

@@ -251,8 +251,9 @@ Partial Public Class frmMain
             ' A new Options form is created on each click, and the field is replaced each time.
             Options = New frmOptions
             Options.ShowDialog()
+            Options.Dispose()
         Catch ex As Exception
-            'Handle any error that may occur
+            AppErrors(ex.Message, ex.Source.ToString, "Opening Options", Me.Name.ToString)
         Finally
             Call SubMain.RestoreCursor()
         End Try
