@@ -97,6 +97,7 @@ Public Class frmDB_CompactRepair
 
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Running Database Compression", Me.Name.ToString)
+            If VJDBConn.State = ConnectionState.Closed Then OpenConnections()
         End Try
     End Sub
 #End Region
