@@ -240,7 +240,7 @@ Partial Class frmCustomerEdit
         'mnuCapturePhoto
         '
         Me.mnuCapturePhoto.Index = 2
-        Me.mnuCapturePhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlC
+        Me.mnuCapturePhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftC
         Me.mnuCapturePhoto.Text = "Capture Photo"
         '
         'mnuBrowse

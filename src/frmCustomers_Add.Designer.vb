@@ -568,7 +568,7 @@ Partial Class frmCustomers_Add
         '
         Me.mnuCapturePhoto.Enabled = False
         Me.mnuCapturePhoto.Index = 1
-        Me.mnuCapturePhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlC
+        Me.mnuCapturePhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftC
         Me.mnuCapturePhoto.Text = "Capture Photo"
         '
         'mnuBrowse
@@ -619,7 +619,7 @@ Partial Class frmCustomers_Add
         '
         Me.cmdAddPhoto.Enabled = False
         Me.cmdAddPhoto.Image = CType(resources.GetObject("cmdAddPhoto.Image"), System.Drawing.Image)
-        Me.cmdAddPhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlC
+        Me.cmdAddPhoto.Shortcut = System.Windows.Forms.Shortcut.CtrlShiftC
         Me.cmdAddPhoto.ShowText = True
         Me.cmdAddPhoto.Text = "Capture Photo"
         '
