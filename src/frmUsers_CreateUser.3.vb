@@ -141,6 +141,8 @@ Partial Public Class frmUsers_CreateUser
             grpUserDetails.Enabled = False
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Saving User Details", Me.Name.ToString)
+        Finally
+            Call RestoreCursor()
         End Try
     End Sub
 
@@ -163,6 +165,8 @@ Partial Public Class frmUsers_CreateUser
             End With
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Capture Photo", Me.Name.ToString)
+        Finally
+            Call RestoreCursor()
         End Try
     End Sub
 #End Region
