@@ -276,16 +276,17 @@ Partial Public Class frmCustomerEdit
         'Unlocks the file and then loads the image
         Dim bm_temp As Bitmap
 
-        ' Dispose of the old bitmap if there is one.
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load the new bitmap.
         bm_temp = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Dispose of the old bitmap if there is one.
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Make sure the bitmap uses the correct pixel format.
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm_temp, 0, 0)
+        gr.DrawImage(bm_temp, 0, 0, bm_temp.Width, bm_temp.Height)
+        gr.Dispose()
         ' Releases the source file once its pixels are copied into m_Bitmap.
         bm_temp.Dispose()
 
@@ -492,7 +493,8 @@ Partial Public Class frmCustomerEdit
                 ' Make sure the bitmap uses the correct pixel format.
                 m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
                 gr = Graphics.FromImage(m_Bitmap)
-                gr.DrawImage(bm_temp, 0, 0)
+                gr.DrawImage(bm_temp, 0, 0, bm_temp.Width, bm_temp.Height)
+                gr.Dispose()
                 bm_temp.Dispose()
                 'Do a test for file existance
                 If System.IO.File.Exists(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg") = True Then
