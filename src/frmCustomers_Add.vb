@@ -178,16 +178,17 @@ Public Class frmCustomers_Add
     ''' <summary>
     ''' The file is drawn onto a new bitmap and the original is disposed so the file is not kept
     ''' locked. That lets AddFromFile later overwrite the same file. The previous copy in m_Bitmap
-    ''' is disposed first.
+    ''' is disposed once the new file is read.
     ''' </summary>
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
+        Dim original_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         If m_Bitmap Is Nothing = False Then
             m_Bitmap.Dispose()
         End If
-        Dim original_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(original_bm.Width, original_bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(original_bm, 0, 0)
+        gr.DrawImage(original_bm, 0, 0, original_bm.Width, original_bm.Height)
+        gr.Dispose()
         original_bm.Dispose()
         picCustPhoto.Image = m_Bitmap
     End Sub
@@ -454,7 +455,8 @@ Public Class frmCustomers_Add
                 im = New Bitmap(Me.OpenFileDialog1.FileName)
                 new_bm = New Bitmap(im.Width, im.Height)
                 gr = Graphics.FromImage(new_bm)
-                gr.DrawImage(im, 0, 0)
+                gr.DrawImage(im, 0, 0, im.Width, im.Height)
+                gr.Dispose()
                 im.Dispose()
 
                 If System.IO.File.Exists(basepath & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg") = True Then
