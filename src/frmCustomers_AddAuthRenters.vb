@@ -120,14 +120,15 @@ Public Class frmCustomers_AddAuthRenters
     ''' <summary>
     ''' Copies the file into a fresh bitmap and disposes the one read from disk, so GDI+ releases
     ''' its lock on the file. cmdBrowse can then save over the same path later. Any bitmap this
-    ''' method loaded before is disposed first.
+    ''' method loaded before is disposed once the new file is read.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
         Dim bm_temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm_temp, 0, 0)
+        gr.DrawImage(bm_temp, 0, 0, bm_temp.Width, bm_temp.Height)
+        gr.Dispose()
         bm_temp.Dispose()
         picAuthRentPhoto.Image = m_Bitmap
     End Sub
@@ -233,7 +234,8 @@ Public Class frmCustomers_AddAuthRenters
                 Dim bm_temp As New Bitmap(OpenFileDialog1.FileName)
                 m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
                 Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-                gr.DrawImage(bm_temp, 0, 0)
+                gr.DrawImage(bm_temp, 0, 0, bm_temp.Width, bm_temp.Height)
+                gr.Dispose()
                 'now that we've locked this image into memory we dispose of the temporary 
                 'image, in this case the whole file will be copied into memory and then
                 'released by the bm_temp object now
