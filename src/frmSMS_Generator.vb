@@ -92,12 +92,13 @@ Public Class frmSMS_Generator
     ''' open while the photo is shown.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
+        Dim pic_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         ' The previous copy is disposed here because each call creates a new one.
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-        Dim pic_bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(pic_bm.Width, pic_bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(pic_bm, 0, 0)
+        gr.DrawImage(pic_bm, 0, 0, pic_bm.Width, pic_bm.Height)
+        gr.Dispose()
         pic_bm.Dispose()
         Me.picCustPhoto.Image = m_Bitmap
     End Sub
