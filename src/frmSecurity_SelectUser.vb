@@ -55,13 +55,13 @@ Public Class frmSecurity_SelectUser
 #Region " UDF's "
 
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load and store the image with the control.
         Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
         bm.Dispose()
 
         ' Display the new image.
