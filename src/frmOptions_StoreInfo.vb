@@ -119,12 +119,13 @@ Public Class frmOptions_StoreInfo
     ''' not kept locked while the logo is shown.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         ' The previous copy is disposed before picLogo.Image is pointed at the new one.
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
         bm.Dispose()
         picLogo.Image = m_Bitmap
     End Sub
