@@ -140,18 +140,19 @@ Partial Public Class frmUsers_EditUserInfo
     ''' be replaced or deleted while the form still shows it.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose the old bitmap if there is one.
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load the picture into a temporary variable.
         Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Dispose the old bitmap if there is one.
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Make a new bitmap.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
 
         ' Copy the picture into the new Bitmap.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
 
         ' Dispose the bm object.
         bm.Dispose()
