@@ -150,15 +150,14 @@ Partial Public Class frmUsers_CreateUser
 ''' screen.
 ''' </summary>
 Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-    ' Release resources for the old bitmap.
-    If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
     ' Make a new bitmap without a lock.
     Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+    ' Release resources for the old bitmap.
+    If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
     ' The copy has the same pixel size as the source.
     m_Bitmap = New Bitmap(bm.Width, bm.Height)
     Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-    gr.DrawImage(bm, 0, 0)
+    gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
     gr.Dispose()
     ' Disposing the source releases the file. From here on, only the in-memory copy is used.
     bm.Dispose()
