@@ -92,7 +92,8 @@ Public Class frmReservations_Add
         Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
         bm.Dispose()
         Me.picCustPhoto.Image = m_Bitmap
         Me.picCustPhoto.SizeMode = PictureBoxSizeMode.StretchImage
