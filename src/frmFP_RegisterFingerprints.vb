@@ -127,7 +127,7 @@ Public Class frmFP_RegisterFingerprints
 
         ' Copy and fix the image.
         Dim gr As Drawing.Graphics = Drawing.Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         gr.Dispose()
 
         ' Dispose of the old image.
