@@ -217,7 +217,7 @@ Public Class frmRental_Trans_VoidRentalTrans
          bm_from_file.Width, bm_from_file.Height)
 
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm_from_file, 0, 0)
+        gr.DrawImage(bm_from_file, 0, 0, bm_from_file.Width, bm_from_file.Height)
         gr.Dispose()
         bm_from_file.Dispose()
 
