@@ -278,7 +278,7 @@ Partial Public Class frmRental_Trans_NewRentout
 
         ' Draw the new image onto the new bitmap.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(deleteme, 0, 0)
+        gr.DrawImage(deleteme, 0, 0, deleteme.Width, deleteme.Height)
         gr.Dispose()
 
         ' We don't need the file-locked image anymore.
