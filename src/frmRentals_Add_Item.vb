@@ -503,7 +503,7 @@ Public Class frmRentals_Add_Item
 
         Dim gr As Graphics
         gr = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         bm.Dispose()
         Me.picCustPhoto.Image = m_Bitmap
     End Sub
@@ -541,7 +541,7 @@ Public Class frmRentals_Add_Item
                     Img = New Bitmap(OpenFileDialog1.FileName)
                     NewImage = New Bitmap(Img.Width, Img.Height)
                     GR = Graphics.FromImage(NewImage)
-                    GR.DrawImage(Img, 0, 0)
+                    GR.DrawImage(Img, 0, 0, Img.Width, Img.Height)
                     Img.Dispose()
 
                     Dim ReturnVal As DialogResult
