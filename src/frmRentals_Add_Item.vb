@@ -504,6 +504,7 @@ Public Class frmRentals_Add_Item
         Dim gr As Graphics
         gr = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
         bm.Dispose()
         Me.picCustPhoto.Image = m_Bitmap
     End Sub
@@ -542,6 +543,7 @@ Public Class frmRentals_Add_Item
                     NewImage = New Bitmap(Img.Width, Img.Height)
                     GR = Graphics.FromImage(NewImage)
                     GR.DrawImage(Img, 0, 0, Img.Width, Img.Height)
+                    GR.Dispose()
                     Img.Dispose()
 
                     Dim ReturnVal As DialogResult
