@@ -513,11 +513,11 @@ Public Class frmRentals_Add_Item
     '*******************************************
     Private Sub AddFromFile()
         WaitCursor()
+        Dim NewImage As Bitmap = Nothing
 
         Try
 
             Dim ImagePath As String
-            Dim NewImage As Bitmap
             Dim Img As Bitmap
             Dim GR As Graphics
 
@@ -576,6 +576,8 @@ Public Class frmRentals_Add_Item
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Browse For Cover Photo", Me.Name.ToString)
+        Finally
+            If Not NewImage Is Nothing Then NewImage.Dispose()
         End Try
     End Sub
     '**********************************************
