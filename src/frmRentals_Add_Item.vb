@@ -490,15 +490,15 @@ Public Class frmRentals_Add_Item
 
     ''' <summary>
     ''' Copies the picture into a new Bitmap and disposes the one read from the file, so the file is
-    ''' not held open and a later save can overwrite it. The previous image is disposed first.
+    ''' not held open and a later save can overwrite it. The previous image is disposed once the
+    ''' new file has been read.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
+        ' Create a Bitmap from the file and show it.
+        Dim bm As New Bitmap(File.OpenRead(file_name))
         If Not m_Bitmap Is Nothing Then
             m_Bitmap.Dispose()
         End If
-
-        ' Create a Bitmap from the file and show it.
-        Dim bm As New Bitmap(File.OpenRead(file_name))
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
 
         Dim gr As Graphics
