@@ -611,7 +611,7 @@ Public Class frmRentals_Edit_Rental
         ' released. AddFromFile overwrites this same .jpg path, which it could not do while the
         ' file was held open.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(bm, 0, 0)
+        gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
 
         ' Release the file.
         bm.Dispose()
@@ -646,7 +646,7 @@ Public Class frmRentals_Edit_Rental
                 ' destroy the Image object.
                 coverBitmap = New Bitmap(bm.Width, bm.Height)
                 Dim gr As Graphics = Graphics.FromImage(coverBitmap)
-                gr.DrawImage(bm, 0, 0)
+                gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
 
                 ' Release the file.
                 bm.Dispose()
