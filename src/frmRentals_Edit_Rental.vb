@@ -612,6 +612,7 @@ Public Class frmRentals_Edit_Rental
         ' file was held open.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr.Dispose()
 
         ' Release the file.
         bm.Dispose()
@@ -647,6 +648,7 @@ Public Class frmRentals_Edit_Rental
                 coverBitmap = New Bitmap(bm.Width, bm.Height)
                 Dim gr As Graphics = Graphics.FromImage(coverBitmap)
                 gr.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+                gr.Dispose()
 
                 ' Release the file.
                 bm.Dispose()
