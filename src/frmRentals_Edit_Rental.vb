@@ -624,8 +624,8 @@ Public Class frmRentals_Edit_Rental
 
     Private Sub AddFromFile()
 
+        Dim coverBitmap As Bitmap = Nothing
         Try
-            Dim coverBitmap As Bitmap
 
             If Me.tbxTitle.Text = "" Then
                 tbxTitle.Focus()
@@ -678,6 +678,8 @@ Public Class frmRentals_Edit_Rental
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Browse for Cover", Me.Name.ToString)
+        Finally
+            If Not coverBitmap Is Nothing Then coverBitmap.Dispose()
         End Try
 
     End Sub
