@@ -6,7 +6,7 @@ Imports System.Data.OleDb
 ''' </summary>
 Public Class frmRentals_Edit_Rental
     ''' <summary>
-    ''' The cover shown in picCustPhoto. LoadUnlockedPhoto disposes it before loading a new one.
+    ''' The cover shown in picCustPhoto. LoadUnlockedPhoto disposes it once the next one has been read.
     ''' </summary>
     Private m_Bitmap As Bitmap
     ''' <summary>
@@ -598,11 +598,11 @@ Public Class frmRentals_Edit_Rental
 
     'This loads a photo from a file but does not lock the file.
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of any old Bitmap.
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load the unlocked image from the file.
         Dim bm As New Bitmap(IO.File.OpenRead(file_name))
+
+        ' Dispose of any old Bitmap.
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Copy the image into a new bitmap so we can
         ' destroy the Image object.
