@@ -141,7 +141,7 @@ Public Class frmRentals_TransferToStock
         ' Only the copy in m_Bitmap outlives this method. The previous copy is disposed at the top
         ' on the next load.
         Dim gr_dest As Graphics = Graphics.FromImage(m_Bitmap)
-        gr_dest.DrawImage(bm, 0, 0)
+        gr_dest.DrawImage(bm, 0, 0, bm.Width, bm.Height)
 
         ' Free the original Bitmap.
         bm.Dispose()
