@@ -142,6 +142,7 @@ Public Class frmRentals_TransferToStock
         ' on the next load.
         Dim gr_dest As Graphics = Graphics.FromImage(m_Bitmap)
         gr_dest.DrawImage(bm, 0, 0, bm.Width, bm.Height)
+        gr_dest.Dispose()
 
         ' Free the original Bitmap.
         bm.Dispose()
