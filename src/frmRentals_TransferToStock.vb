@@ -131,15 +131,14 @@ Public Class frmRentals_TransferToStock
     ''' image that is not tied to the file on disk.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of any existing Bitmaps.
-        If (Not (m_Bitmap Is Nothing)) Then m_Bitmap.Dispose()
-
         ' Load the actual Bitmap.
         Dim bm As New Bitmap(IO.File.OpenRead(file_name))
+        ' Dispose of any existing Bitmaps.
+        If (Not (m_Bitmap Is Nothing)) Then m_Bitmap.Dispose()
         ' Make the version the user can modify.
         m_Bitmap = New Bitmap(bm.Width, bm.Height)
-        ' Only the copy in m_Bitmap outlives this method. The previous copy is disposed at the top
-        ' on the next load.
+        ' Only the copy in m_Bitmap outlives this method. The previous copy is disposed on the next
+        ' load, once the next file has been read.
         Dim gr_dest As Graphics = Graphics.FromImage(m_Bitmap)
         gr_dest.DrawImage(bm, 0, 0, bm.Width, bm.Height)
         gr_dest.Dispose()
