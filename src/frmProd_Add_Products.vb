@@ -43,7 +43,7 @@ Public Class frmProd_Add_Products
         ' Drawing into a fresh bitmap gives a copy with no tie to the file. The file can then be
         ' released when temp is disposed, which lets AddFromFile overwrite the same cover later.
         Dim g As Graphics = Graphics.FromImage(m_Bitmap)
-        g.DrawImage(temp, 0, 0)
+        g.DrawImage(temp, 0, 0, temp.Width, temp.Height)
         g.Dispose()
         temp.Dispose()
 
@@ -195,7 +195,7 @@ Public Class frmProd_Add_Products
                     'Make an unlocked copy of the bitmap.
                     CoverBitmap = New Bitmap(temp.Width, temp.Height)
                     Dim g As Graphics = Graphics.FromImage(CoverBitmap)
-                    g.DrawImage(temp, 0, 0)
+                    g.DrawImage(temp, 0, 0, temp.Width, temp.Height)
                     g.Dispose()
                     temp.Dispose()
 
