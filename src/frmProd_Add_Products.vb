@@ -29,14 +29,15 @@ Public Class frmProd_Add_Products
     End Sub
 
     ''' <summary>
-    ''' Disposes the previous bitmap before loading, so repeated loads do not keep old images alive.
+    ''' Disposes the previous bitmap once the new file is read, so repeated loads do not keep old
+    ''' images alive.
     ''' </summary>
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of any current m_Bitmap.
-        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
-
         ' Load the new file's contents into a Bitmap.
         Dim temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Dispose of any current m_Bitmap.
+        If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()
 
         ' Make an unlocked copy of the bitmap.
         m_Bitmap = New Bitmap(temp.Width, temp.Height)
