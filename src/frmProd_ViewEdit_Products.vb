@@ -52,7 +52,7 @@ Public Class frmProd_ViewEdit_Products
         ' keeps on a file opened with New Bitmap. The cover file can then be overwritten while it
         ' is still on screen.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
-        gr.DrawImage(tmp, 0, 0)
+        gr.DrawImage(tmp, 0, 0, tmp.Width, tmp.Height)
         tmp.Dispose()
         ' Display the result.
         picProdPhoto.Image = m_Bitmap
@@ -201,7 +201,7 @@ Public Class frmProd_ViewEdit_Products
                 ' Copy the temporary bitmap into bmpCover.
                 bmpCover = New Bitmap(tmp.Width, tmp.Height)
                 Dim gr As Graphics = Graphics.FromImage(bmpCover)
-                gr.DrawImage(tmp, 0, 0)
+                gr.DrawImage(tmp, 0, 0, tmp.Width, tmp.Height)
                 tmp.Dispose()
                 If File.Exists(WaveFilePath & "\Photos\Covers\" & tbxProdName.Text & ".jpg") Then
                     Dim result As DialogResult = MessageBox.Show("This method copies the selected file to the Video Junky file system." & vbNewLine & _
