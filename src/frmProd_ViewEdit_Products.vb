@@ -53,6 +53,7 @@ Public Class frmProd_ViewEdit_Products
         ' is still on screen.
         Dim gr As Graphics = Graphics.FromImage(m_Bitmap)
         gr.DrawImage(tmp, 0, 0, tmp.Width, tmp.Height)
+        gr.Dispose()
         tmp.Dispose()
         ' Display the result.
         picProdPhoto.Image = m_Bitmap
@@ -202,6 +203,7 @@ Public Class frmProd_ViewEdit_Products
                 bmpCover = New Bitmap(tmp.Width, tmp.Height)
                 Dim gr As Graphics = Graphics.FromImage(bmpCover)
                 gr.DrawImage(tmp, 0, 0, tmp.Width, tmp.Height)
+                gr.Dispose()
                 tmp.Dispose()
                 If File.Exists(WaveFilePath & "\Photos\Covers\" & tbxProdName.Text & ".jpg") Then
                     Dim result As DialogResult = MessageBox.Show("This method copies the selected file to the Video Junky file system." & vbNewLine & _
