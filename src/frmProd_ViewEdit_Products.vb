@@ -180,6 +180,7 @@ Public Class frmProd_ViewEdit_Products
     End Sub
     Private Sub AddFromFile()
         WaitCursor()
+        Dim bmpCover As Bitmap = Nothing
         Try
             ' The product name forms the cover file name, so it is required before a picture can
             ' be chosen.
@@ -194,7 +195,6 @@ Public Class frmProd_ViewEdit_Products
             OpenFileDialog1.InitialDirectory = WaveFilePath & "\Photos\Covers"
             OpenFileDialog1.Filter = "(*.BMP;*.JPG;*.GIF)|*.BMP;*.JPG;*.GIF"
             If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-                Dim bmpCover As Bitmap = Nothing
                 ' Dispose of the old bitmap if there is one.
                 If bmpCover IsNot Nothing Then bmpCover.Dispose()
                 ' Load the file into a temporary bitmap.
@@ -230,6 +230,9 @@ Public Class frmProd_ViewEdit_Products
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString, "Browse For Picture", Me.Name.ToString)
+        Finally
+            If bmpCover IsNot Nothing Then bmpCover.Dispose()
+            RestoreCursor()
         End Try
     End Sub
     Private Function CheckRefIsUnique(ByVal RefNo As String) As Boolean
