@@ -42,10 +42,10 @@ Public Class frmProd_ViewEdit_Products
     ''' <param name="file_name"></param>
     ''' <remarks></remarks>
     Friend Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Dispose of the old bitmap if there is one.
-        If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
         ' Load the file into a temporary bitmap.
         Dim tmp As New Bitmap(New MemoryStream(File.ReadAllBytes(file_name)))
+        ' Dispose of the old bitmap if there is one.
+        If m_Bitmap IsNot Nothing Then m_Bitmap.Dispose()
         ' Copy the temporary bitmap into m_Bitmap.
         m_Bitmap = New Bitmap(tmp.Width, tmp.Height)
         ' Drawing the file's image into a fresh bitmap and disposing tmp releases the lock GDI+
