@@ -151,7 +151,7 @@ Public Class frmProd_ViewEdit_Products
             ' cmbProdType is a drop-down list, so this only selects a type already loaded by
             ' LoadProductTypes.
             cmbProdType.Text = NullHelper(ProductsDS.Tables(0).Rows(0).Item("PROD_TYPE"))
-            tbxSellPrice.Text = FormatCurrency(ProductsDS.Tables(0).Rows(0).Item("SELLING_PRICE"), 2)
+            tbxSellPrice.Text = If(IsDBNull(ProductsDS.Tables(0).Rows(0).Item("SELLING_PRICE")), "", FormatCurrency(ProductsDS.Tables(0).Rows(0).Item("SELLING_PRICE"), 2))
             chbApplyTax.Checked = ProductsDS.Tables(0).Rows(0).Item("TAX_APPLIED")
             ' SelectedValue is matched against SUPPL_ID, so GetSuppliers must have bound
             ' cmbSuppName before this runs.
