@@ -295,18 +295,18 @@ Public Class frmProd_ViewEdit_Products
             End If
             Dim strSQL As String = "UPDATE VJ_PRODUCTS  SET " & _
                            " COMMENTS = ?, " & _
-                           "COST_PER_ORDER_ITEM = " & CDbl(tbxCostPerItem.Text) & _
+                           "COST_PER_ORDER_ITEM = " & CDbl(tbxCostPerItem.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                            ",  LAST_UPD_DTE = '" & Format(Now(), "dd/MM/yy HH:mm") & "', " & _
                            "LAST_UPD_PSN = ?, " & _
                            "ORDER_TO_LEVEL = " & CDec(numOrderToLevel.Value) & _
-                           ",  ORDER_UNIT_COST = " & CDbl(tbxCostPerOrderUnit.Text) & _
+                           ",  ORDER_UNIT_COST = " & CDbl(tbxCostPerOrderUnit.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                            ", ORDER_UNIT_ITEM_COUNT = " & CDec(numNoItemsPerUnit.Value) & _
                            ", PHOTO_PATH = ?" & _
                            ",  PROD_NAME = ?, " & _
                            "PROD_REF = ?, " & _
                            "PROD_TYPE = ?" & _
                            ",  REORDER_LEVEL = " & CDec(numReOrderLevel.Value) & ", " & _
-                           "SELLING_PRICE = " & CDbl(tbxSellPrice.Text) & ", " & _
+                           "SELLING_PRICE = " & CDbl(tbxSellPrice.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & _
                            "SUPPL_ID = " & cmbSuppName.SelectedValue & ", " & _
                            " SUPPL_STOCK_CODE = ?, " & _
                            "TAX_APPLIED = " & (chbApplyTax.Checked) & "  WHERE (PROD_ID = ? ) "
