@@ -127,7 +127,7 @@ Partial Public Class frmRentals_TransferredList
                         .Items(intLoop).SubItems.Add(NullHelper(ds.Tables(0).Rows(intLoop)("PROD_REF")))
                         .Items(intLoop).SubItems.Add(NullHelper(ds.Tables(0).Rows(intLoop)("PROD_TYPE")))
                         .Items(intLoop).SubItems.Add(NullHelper(ds.Tables(0).Rows(intLoop)("CURRENT_STOCK")))
-                        .Items(intLoop).SubItems.Add(FormatCurrency(ds.Tables(0).Rows(intLoop)("SELLING_PRICE"), 2))
+                        .Items(intLoop).SubItems.Add(If(IsDBNull(ds.Tables(0).Rows(intLoop)("SELLING_PRICE")), "", FormatCurrency(ds.Tables(0).Rows(intLoop)("SELLING_PRICE"), 2)))
                         ' The Status column reflects the rental item's ITEM_STATUS, not
                         ' VJ_PRODUCTS.STATUS, which the query limits to null.
                         If ds.Tables(0).Rows(intLoop)("ITEM_STATUS") = True Then
