@@ -99,6 +99,7 @@ Public Class frmRentals_RentalTypes
     ''' </summary>
     Private Sub Save()
         WaitCursor()
+        Dim trnSQL As OleDbTransaction = Nothing
         Try
             ' An empty list saves nothing, so the stored types are left as they were rather than
             ' cleared.
@@ -111,18 +112,21 @@ Public Class frmRentals_RentalTypes
                 ' Delete all previous items
 
                 strSQL = "DELETE FROM VJ_LIST_LOOKUPS WHERE Type = 'Rental_Item_Type'"
-                cmdSQL = New OleDbCommand(strSQL, VJDBConn)
+                trnSQL = VJDBConn.BeginTransaction()
+                cmdSQL = New OleDbCommand(strSQL, VJDBConn, trnSQL)
                 intRecordsAffected = cmdSQL.ExecuteNonQuery
 
                 ' Insert the list of rental types
                 For intCount = 0 To lstviewRentalTypes.Items.Count - 1
                     strSQL = "INSERT INTO VJ_LIST_LOOKUPS (Type, ListItem) VALUES ('Rental_Item_Type', ?)"
-                    cmdSQL = New OleDbCommand(strSQL, VJDBConn)
+                    cmdSQL = New OleDbCommand(strSQL, VJDBConn, trnSQL)
                     ' OLE DB binds parameters by position, so the "?" name only has to line up
                     ' with the single placeholder.
                     cmdSQL.Parameters.AddWithValue("?", lstviewRentalTypes.Items.Item(intCount).Text)
                     intRecordsAffected = cmdSQL.ExecuteNonQuery
                 Next
+                trnSQL.Commit()
+                trnSQL = Nothing
 
                 ' After a save the form stays read-only until it is reopened; only Close is left
                 ' usable.
@@ -132,6 +136,7 @@ Public Class frmRentals_RentalTypes
                 grpRentalTypes.Enabled = False
             End If
         Catch ex As Exception
+            If trnSQL IsNot Nothing Then trnSQL.Rollback()
             AppErrors(ex.Message, ex.Source.ToString, "Saving Rental Types", Me.Name.ToString)
         End Try
     End Sub
