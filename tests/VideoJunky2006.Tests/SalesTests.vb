@@ -158,30 +158,38 @@ Public Class SalesTests
         Assert.True(IO.File.Exists(cover))
     End Sub
 
-    <Fact>
-    Public Sub EditAndDeleteProducts()
+    <Theory>
+    <InlineData("en-GB", "7.5")>
+    <InlineData("de-DE", "7,5")>
+    Public Sub EditAndDeleteProducts(ByVal culture As String, ByVal price As String)
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
-        Dim id As Integer = NewProduct("SALESEDIT", 5), gone As Integer = NewProduct("SALESGONE", 5)
+        Dim ref As String = "SALESEDIT" & culture
+        Dim id As Integer = NewProduct(ref, 5), gone As Integer = NewProduct("SALESGONE" & culture, 5)
+        Scalar("UPDATE VJ_PRODUCTS SET SELLING_PRICE = NULL WHERE PROD_ID = ?", id) ' a product with no price
         Using cover As New Bitmap(3, 5)
-            cover.Save(SubMain.GetConSet(1) & "/Photos/Covers/SALESEDIT.jpg", Imaging.ImageFormat.Jpeg)
+            cover.Save(SubMain.GetConSet(1) & "/Photos/Covers/" & ref & ".jpg", Imaging.ImageFormat.Jpeg)
         End Using
+        Dim was As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Harness.Run(Sub()
+                        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
                         ProductList("mnuProd_ViewEditProducts", id)
                         Harness.Click(Harness.OpenForm(Of frmProd_ProductList)(), "cmdOK")
                         Dim form As frmProd_ViewEdit_Products = Harness.OpenForm(Of frmProd_ViewEdit_Products)()
-                        Assert.Equal("SALESEDIT name", form.tbxProdName.Text)
+                        Assert.Equal(ref & " name", form.tbxProdName.Text)
                         Assert.Equal(New Size(3, 5), form.picProdPhoto.Image.Size)
                         Harness.Click(form, "cmdEdit")
                         form.tbxProdName.Text = "Sales Edited"
                         form.numReOrderLevel.Value = 3
+                        form.tbxSellPrice.Text = price
                         Harness.Click(form, "cmdSave")
                         Assert.True(form.cmdEdit.Enabled)
                         form.Dispose()
                         Dim list As frmProd_ProductList = ProductList("mnuProd_ViewEditProducts", gone)
                         Harness.Click(list, "cmdDelete")
                         list.Dispose()
+                        Threading.Thread.CurrentThread.CurrentCulture = was
                     End Sub)
-        Assert.Equal(3L, Scalar("SELECT REORDER_LEVEL FROM VJ_PRODUCTS WHERE PROD_ID = ? AND PROD_NAME = 'Sales Edited'", id))
+        Assert.Equal(3L, Scalar("SELECT REORDER_LEVEL FROM VJ_PRODUCTS WHERE PROD_ID = ? AND PROD_NAME = 'Sales Edited' AND SELLING_PRICE = 7.5", id))
         Assert.Equal(0L, Scalar("SELECT Count(*) FROM VJ_PRODUCTS WHERE PROD_ID = ?", gone))
     End Sub
 
