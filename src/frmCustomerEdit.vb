@@ -512,6 +512,7 @@ Partial Public Class frmCustomerEdit
                 Using photo As IO.Stream = IO.File.Create(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
                     m_Bitmap.Save(photo, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End Using
+                m_Bitmap.Dispose()
                 ' Reloaded through LoadUnlockedPhoto so the file just written is not left locked.
                 Me.LoadUnlockedPhoto(Path & "\Photos\Customers\" & tbxName.Text & tbxSurname.Text & ".jpg")
                 ' Stores the path relative to GetConSet(1). Save writes it to CUST_PHOTO.
