@@ -256,6 +256,7 @@ Public Class frmCustomers_AddAuthRenters
                 & ".jpg")
                     m_Bitmap.Save(photo, System.Drawing.Imaging.ImageFormat.Jpeg)
                 End Using
+                m_Bitmap.Dispose()
                 LoadUnlockedPhoto(ImagePath & "\Photos\" & "Customers" & "\" & tbxName.Text & tbxSurname.Text & ".jpg")
                 ' lblPhotoPath holds the path relative to the photo root. Save stores this text in
                 ' AUTH_PHOTO.
