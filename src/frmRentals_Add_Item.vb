@@ -495,7 +495,7 @@ Public Class frmRentals_Add_Item
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' Create a Bitmap from the file and show it.
-        Dim bm As New Bitmap(File.OpenRead(file_name))
+        Dim bm As New Bitmap(New MemoryStream(File.ReadAllBytes(file_name)))
         If Not m_Bitmap Is Nothing Then
             m_Bitmap.Dispose()
         End If

@@ -599,7 +599,7 @@ Public Class frmRentals_Edit_Rental
     'This loads a photo from a file but does not lock the file.
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' Load the unlocked image from the file.
-        Dim bm As New Bitmap(IO.File.OpenRead(file_name))
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
 
         ' Dispose of any old Bitmap.
         If Not m_Bitmap Is Nothing Then m_Bitmap.Dispose()

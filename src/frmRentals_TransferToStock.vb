@@ -132,7 +132,7 @@ Public Class frmRentals_TransferToStock
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
         ' Load the actual Bitmap.
-        Dim bm As New Bitmap(IO.File.OpenRead(file_name))
+        Dim bm As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
         ' Dispose of any existing Bitmaps.
         If (Not (m_Bitmap Is Nothing)) Then m_Bitmap.Dispose()
         ' Make the version the user can modify.
