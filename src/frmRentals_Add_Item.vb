@@ -289,17 +289,16 @@ Public Class frmRentals_Add_Item
             Dim OleDbAdapGenre As New OleDbDataAdapter("Select * From VJ_LIST_LOOKUPS", VJDBConn)
             Dim dsGenre As New DataSet
             OleDbAdapGenre.Fill(dsGenre)
-            ' Both views share one filled table. dv_Genre holds the Rental_Item_Type rows and
-            ' feeds cmbType; dv_RentalType holds the Genre rows and feeds cmbGenre.
-            dv_Genre.Table = dsGenre.Tables(0)
-            dv_Genre.RowFilter = "Type = 'Rental_Item_Type'"
+            ' Both views share one filled table.
             dv_RentalType.Table = dsGenre.Tables(0)
-            dv_RentalType.RowFilter = "Type = 'Genre'"
+            dv_RentalType.RowFilter = "Type = 'Rental_Item_Type'"
+            dv_Genre.Table = dsGenre.Tables(0)
+            dv_Genre.RowFilter = "Type = 'Genre'"
             ' Once a data source is bound, the lookup rows are the entries shown, in place of the
             ' fixed lists set in the designer.
-            Me.cmbType.DataSource = dv_Genre
+            Me.cmbType.DataSource = dv_RentalType
             Me.cmbType.DisplayMember = "ListItem"
-            Me.cmbGenre.DataSource = dv_RentalType
+            Me.cmbGenre.DataSource = dv_Genre
             Me.cmbGenre.DisplayMember = "ListItem"
 
         Catch ex As Exception
