@@ -9,7 +9,7 @@ Partial Public Class frmRental_Trans_NewRentout
     Private Sub ApplySpecials()
         Dim Day As String
         Dim ItemCount As Integer
-        Dim i, Promo_ID, Rvar As Integer
+        Dim i, NoOfItems, Rvar As Integer
         Dim NoItemCount As Integer
         Dim MyData As OleDbDataAdapter
         Dim myDs As DataSet
@@ -51,8 +51,7 @@ Partial Public Class frmRental_Trans_NewRentout
 
                                 'Assigning the parameters for the Rental Promotion
                                 Rvar = myDs.Tables(0).Rows(i).Item("RENTAl_DAYS")
-                                ' Promo_ID here holds the NO_OF_ITEMS count.
-                                Promo_ID = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
+                                NoOfItems = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
                                 Dim Category1 As Integer = myDs.Tables(0).Rows(i).Item("CATEGORY_1")
                                 Dim totalprice As Double = myDs.Tables(0).Rows(i).Item("TOTAL_PRICE")
                                 ' The count starts again for each promotion row.
@@ -79,10 +78,10 @@ Partial Public Class frmRental_Trans_NewRentout
 
                                 Next
                                 'Checking if the number of rentals meets the promotion
-                                If ItemCount = Promo_ID Then
+                                If ItemCount = NoOfItems Then
                                     ' The count must equal NO_OF_ITEMS exactly. Renting more or
                                     ' fewer items of the category gets no offer.
-                                    If MessageBox.Show("Promotion: Rent " & Promo_ID & " from category " & Category1 & " for " & Rvar & " day(s) at a total price of " & FormatCurrency(totalprice, 2) & "." & vbCrLf & vbCrLf & "The Customer is renting " & Promo_ID & " from category " & Category1 & "." & vbCrLf & "A rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                                    If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " for " & Rvar & " day(s) at a total price of " & FormatCurrency(totalprice, 2) & "." & vbCrLf & vbCrLf & "The Customer is renting " & NoOfItems & " from category " & Category1 & "." & vbCrLf & "A rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                         ' The bundle total is spread over every line in the list,
                                         ' not only the matching category, then divided by the
                                         ' rental days to give a daily price. For example, 30.00
@@ -109,7 +108,7 @@ Partial Public Class frmRental_Trans_NewRentout
                                 Dim TotalRentals As Integer
 
                                 'Assigning the parameters for the CROSS CATEGORY Promotion
-                                Promo_ID = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
+                                NoOfItems = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
                                 Category1 = myDs.Tables(0).Rows(i).Item("CATEGORY_1")
                                 Category2 = myDs.Tables(0).Rows(i).Item("CATEGORY_2")
                                 Category1Count = 0
@@ -135,12 +134,12 @@ Partial Public Class frmRental_Trans_NewRentout
                                 ' the free item comes on top of the qualifying ones.
                                 ' Category2Count is not part of the test, and TotalRentals needs
                                 ' at least two unused lines.
-                                If (Category1Count >= Promo_ID And TotalRentals >= 2 And Not Category1 = Category2) Or (Category1 = Category2 And Category1Count >= Promo_ID + 1 And TotalRentals >= 2) Then
+                                If (Category1Count >= NoOfItems And TotalRentals >= 2 And Not Category1 = Category2) Or (Category1 = Category2 And Category1Count >= NoOfItems + 1 And TotalRentals >= 2) Then
                                     For NoItemCount = 0 To lstviewRentals.Items.Count - 1
                                         'Doing the Cross Category
                                         If Not lstviewRentals.Items(NoItemCount).SubItems(8).Text = "" Then
                                             If CDbl(lstviewRentals.Items(NoItemCount).SubItems(8).Text) = Category2 Then
-                                                If MessageBox.Show("Promotion: Rent " & Promo_ID & " from category " & Category1 & " and get 1 free from category " & Category2 & "." & vbCrLf & vbCrLf & "The Customer is renting an Item from Category " & Category1 & "." & vbCrLf & "A cross rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                                                If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " and get 1 free from category " & Category2 & "." & vbCrLf & vbCrLf & "The Customer is renting an Item from Category " & Category1 & "." & vbCrLf & "A cross rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                                                     ' The free item's daily price is set to zero and
                                                     ' copied to column 9, so a later percentage discount
                                                     ' keeps it at zero.
@@ -176,7 +175,7 @@ Partial Public Class frmRental_Trans_NewRentout
                                 Dim TotalRentals As Integer
 
                                 'Assigning the parameters for the HALF PRICE Promotion
-                                Promo_ID = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
+                                NoOfItems = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
                                 Category1 = myDs.Tables(0).Rows(i).Item("CATEGORY_1")
                                 Category2 = myDs.Tables(0).Rows(i).Item("CATEGORY_2")
                                 Category1Count = 0
@@ -193,12 +192,12 @@ Partial Public Class frmRental_Trans_NewRentout
                                         TotalRentals = TotalRentals + 1
                                     End If
                                 Next
-                                If (Category1Count >= Promo_ID And TotalRentals >= 2 And Not Category1 = Category2) Or (Category1 = Category2 And Category1Count >= Promo_ID + 1 And TotalRentals >= 2) Then
+                                If (Category1Count >= NoOfItems And TotalRentals >= 2 And Not Category1 = Category2) Or (Category1 = Category2 And Category1Count >= NoOfItems + 1 And TotalRentals >= 2) Then
                                     For NoItemCount = 0 To lstviewRentals.Items.Count - 1
                                         'Doing the Cross Category
                                         If Not lstviewRentals.Items(NoItemCount).SubItems(8).Text = "" Then
                                             If CDbl(lstviewRentals.Items(NoItemCount).SubItems(8).Text) = Category2 Then
-                                                If MessageBox.Show("Promotion: Rent " & Promo_ID & " from category " & Category1 & " and get 1 at half price from category " & Category2 & "." & vbCrLf & vbCrLf & "The Customer is renting an Item from Category " & Category1 & "." & vbCrLf & "A cross rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                                                If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " and get 1 at half price from category " & Category2 & "." & vbCrLf & vbCrLf & "The Customer is renting an Item from Category " & Category1 & "." & vbCrLf & "A cross rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                                                     ' Halves the current daily price, which may already
                                                     ' reflect an earlier promotion row.
                                                     lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(CDbl(lstviewRentals.Items(NoItemCount).SubItems(3).Text) / 2, 2)
