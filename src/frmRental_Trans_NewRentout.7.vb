@@ -9,7 +9,7 @@ Partial Public Class frmRental_Trans_NewRentout
     Private Sub ApplySpecials()
         Dim Day As String
         Dim ItemCount As Integer
-        Dim i, NoOfItems, Rvar As Integer
+        Dim i, NoOfItems, RentalDays As Integer
         Dim NoItemCount As Integer
         Dim MyData As OleDbDataAdapter
         Dim myDs As DataSet
@@ -50,7 +50,7 @@ Partial Public Class frmRental_Trans_NewRentout
                             If myDs.Tables(0).Rows(i).Item("APPLY_TO") = "ALL" Or (rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Contract Customers") Or (Not rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Non-Contract Customers") Then
 
                                 'Assigning the parameters for the Rental Promotion
-                                Rvar = myDs.Tables(0).Rows(i).Item("RENTAl_DAYS")
+                                RentalDays = myDs.Tables(0).Rows(i).Item("RENTAl_DAYS")
                                 NoOfItems = myDs.Tables(0).Rows(i).Item("NO_OF_ITEMS")
                                 Dim Category1 As Integer = myDs.Tables(0).Rows(i).Item("CATEGORY_1")
                                 Dim totalprice As Double = myDs.Tables(0).Rows(i).Item("TOTAL_PRICE")
@@ -65,7 +65,7 @@ Partial Public Class frmRental_Trans_NewRentout
                                             ItemCount = ItemCount + 1
 
                                             'Checking the Return Date of the items
-                                            If CDbl(lstviewRentals.Items(NoItemCount).SubItems(4).Text) = Rvar Then
+                                            If CDbl(lstviewRentals.Items(NoItemCount).SubItems(4).Text) = RentalDays Then
                                             Else
                                                 ' One matching item with a rental period other than
                                                 ' RENTAl_DAYS abandons this whole promotion row.
@@ -81,14 +81,14 @@ Partial Public Class frmRental_Trans_NewRentout
                                 If ItemCount = NoOfItems Then
                                     ' The count must equal NO_OF_ITEMS exactly. Renting more or
                                     ' fewer items of the category gets no offer.
-                                    If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " for " & Rvar & " day(s) at a total price of " & FormatCurrency(totalprice, 2) & "." & vbCrLf & vbCrLf & "The Customer is renting " & NoOfItems & " from category " & Category1 & "." & vbCrLf & "A rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+                                    If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " for " & RentalDays & " day(s) at a total price of " & FormatCurrency(totalprice, 2) & "." & vbCrLf & vbCrLf & "The Customer is renting " & NoOfItems & " from category " & Category1 & "." & vbCrLf & "A rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                                         ' The bundle total is spread over every line in the list,
                                         ' not only the matching category, then divided by the
                                         ' rental days to give a daily price. For example, 30.00
                                         ' over 3 lines for 2 days gives 5.00 per line per day.
                                         For NoItemCount = 0 To lstviewRentals.Items.Count - 1
                                             'Distributing the price
-                                            lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / lstviewRentals.Items.Count / Rvar, 2), 2)
+                                            lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / lstviewRentals.Items.Count / RentalDays, 2), 2)
                                             ' Column 9 keeps the promotional daily price as the
                                             ' base that the customer type discount works from.
                                             lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
