@@ -102,7 +102,7 @@ Partial Public Class frmRental_Trans_NewRentout
                             End If
                         Case "CROSS CATEGORY"
                             If myDs.Tables(0).Rows(i).Item("APPLY_TO") = "ALL" Or (rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Contract Customers") Or (Not rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Non-Contract Customers") Then
-                                Dim Promo_ID2 As Integer
+                                Dim ListIndex As Integer
                                 Dim Category1, Category2 As Integer
                                 Dim Category1Count, Category2Count As Integer
                                 Dim TotalRentals As Integer
@@ -148,10 +148,10 @@ Partial Public Class frmRental_Trans_NewRentout
                                                     ' Every line of either category loses its category,
                                                     ' including lines beyond the qualifying count, so no
                                                     ' other promotion can reuse them.
-                                                    For Promo_ID2 = 0 To lstviewRentals.Items.Count - 1
-                                                        If Not lstviewRentals.Items(Promo_ID2).SubItems(8).Text = "" Then
-                                                            If CDbl(lstviewRentals.Items(Promo_ID2).SubItems(8).Text) = Category1 Or CDbl(lstviewRentals.Items(Promo_ID2).SubItems(8).Text) = Category2 Then
-                                                                lstviewRentals.Items(Promo_ID2).SubItems(8).Text = ""
+                                                    For ListIndex = 0 To lstviewRentals.Items.Count - 1
+                                                        If Not lstviewRentals.Items(ListIndex).SubItems(8).Text = "" Then
+                                                            If CDbl(lstviewRentals.Items(ListIndex).SubItems(8).Text) = Category1 Or CDbl(lstviewRentals.Items(ListIndex).SubItems(8).Text) = Category2 Then
+                                                                lstviewRentals.Items(ListIndex).SubItems(8).Text = ""
                                                             End If
                                                         End If
                                                     Next
@@ -169,7 +169,7 @@ Partial Public Class frmRental_Trans_NewRentout
                             End If
                         Case "HALF PRICE"
                             If myDs.Tables(0).Rows(i).Item("APPLY_TO") = "ALL" Or (rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Contract Customers") Or (Not rdoContract.Checked And myDs.Tables(0).Rows(i).Item("APPLY_TO") = "Non-Contract Customers") Then
-                                Dim Promo_ID2 As Integer
+                                Dim ListIndex As Integer
                                 Dim Category1, Category2 As Integer
                                 Dim Category1Count, Category2Count As Integer
                                 Dim TotalRentals As Integer
@@ -202,10 +202,10 @@ Partial Public Class frmRental_Trans_NewRentout
                                                     ' reflect an earlier promotion row.
                                                     lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(CDbl(lstviewRentals.Items(NoItemCount).SubItems(3).Text) / 2, 2)
                                                     lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
-                                                    For Promo_ID2 = 0 To lstviewRentals.Items.Count - 1
-                                                        If Not lstviewRentals.Items(Promo_ID2).SubItems(8).Text = "" Then
-                                                            If CDbl(lstviewRentals.Items(Promo_ID2).SubItems(8).Text) = Category1 Or CDbl(lstviewRentals.Items(Promo_ID2).SubItems(8).Text) = Category2 Then
-                                                                lstviewRentals.Items(Promo_ID2).SubItems(8).Text = ""
+                                                    For ListIndex = 0 To lstviewRentals.Items.Count - 1
+                                                        If Not lstviewRentals.Items(ListIndex).SubItems(8).Text = "" Then
+                                                            If CDbl(lstviewRentals.Items(ListIndex).SubItems(8).Text) = Category1 Or CDbl(lstviewRentals.Items(ListIndex).SubItems(8).Text) = Category2 Then
+                                                                lstviewRentals.Items(ListIndex).SubItems(8).Text = ""
                                                             End If
                                                         End If
                                                     Next
