@@ -237,7 +237,7 @@ Public Class frmRental_Trans_PrintReceipt
         Dim dbConnection As New OleDbConnection
         Try
             Dim sSQL As String
-            Dim storeName, address, contactPerson, cell, office, email, taxAmt As String
+            Dim storeName, address, contactPerson, cell, office, email, subTotal As String
             Dim rentedDte As Date
             Dim fontDefault, FontTitle, FontBold, FontText As Font
             'Get Label Setting Info
@@ -325,14 +325,12 @@ Public Class frmRental_Trans_PrintReceipt
             'Get Rental Trans Info
             rentedDte = transHeaderDataSet.Tables(0).Rows(0)("RENTED_DTE")
             Dim returnDte As String = RentalTransId
-            ' taxAmt holds TOTAL_AMOUNT minus TAX_AMT, the subtotal. It is the figure drawn beside
-            ' "Sub Total", not beside "Tax".
-            taxAmt = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT") - transHeaderDataSet.Tables(0).Rows(0)("TAX_AMT"), 2)
+            subTotal = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT") - transHeaderDataSet.Tables(0).Rows(0)("TAX_AMT"), 2)
             Dim totalAmount As String = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT"), 2)
             ' The tax as a share of the subtotal. Both operands are currency strings that Option
             ' Strict Off converts back to numbers. Example: total 114.00 and subtotal 100.00 give
             ' 14. A zero subtotal gives 0.
-            Dim percent As String = IIf(CDbl(taxAmt) = 0, 0, Math.Round((totalAmount - taxAmt) / taxAmt * 100, 0))
+            Dim percent As String = IIf(CDbl(subTotal) = 0, 0, Math.Round((totalAmount - subTotal) / subTotal * 100, 0))
 
             'Set the tab
             Dim rptWidth As Integer = landvEnrollData.MyGet("Rpt_Width")
@@ -428,7 +426,7 @@ Public Class frmRental_Trans_PrintReceipt
             Dim subtotalRect As RectangleF = New RectangleF(startX + 200, priceStart + 15, 100, 40)
             e.Graphics.DrawString("Sub Total", FontTitle, Brushes.Black, subtotalRect, rentalFormat)
             Dim subtotalAmountRect As New RectangleF(subtotalRect.X + 120, subtotalRect.Y, 80, 40)
-            e.Graphics.DrawString(taxAmt, FontTitle, Brushes.Black, subtotalAmountRect, rentalFormat)
+            e.Graphics.DrawString(subTotal, FontTitle, Brushes.Black, subtotalAmountRect, rentalFormat)
             Dim taxRect As New RectangleF(subtotalRect.X, subtotalRect.Y + 25, 100, 40)
             e.Graphics.DrawString("Tax", FontTitle, Brushes.Black, taxRect, rentalFormat)
             Dim taxAmountRect As New RectangleF(subtotalRect.X + 140, subtotalRect.Y + 25, 80, 40)
