@@ -324,7 +324,7 @@ Public Class frmRental_Trans_PrintReceipt
 
             'Get Rental Trans Info
             rentedDte = transHeaderDataSet.Tables(0).Rows(0)("RENTED_DTE")
-            Dim returnDte As String = RentalTransId
+            Dim invoiceNo As String = RentalTransId
             subTotal = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT") - transHeaderDataSet.Tables(0).Rows(0)("TAX_AMT"), 2)
             Dim totalAmount As String = FormatCurrency(transHeaderDataSet.Tables(0).Rows(0)("TOTAL_AMOUNT"), 2)
             ' The tax as a share of the subtotal. Both operands are currency strings that Option
@@ -385,7 +385,7 @@ Public Class frmRental_Trans_PrintReceipt
             e.Graphics.DrawString("Date: " & rentedDte, FontTitle, Brushes.Black, writtenDteRect, addressFormat)
 
             Dim invoiceRect As New RectangleF(startX, writtenDteRect.Y + 25, rptWidth, 20)
-            e.Graphics.DrawString("Invoice No#: " & returnDte, FontTitle, Brushes.Black, invoiceRect, addressFormat)
+            e.Graphics.DrawString("Invoice No#: " & invoiceNo, FontTitle, Brushes.Black, invoiceRect, addressFormat)
             'Line
             e.Graphics.DrawLine(textLine, startX, invoiceRect.Y + 25, rptWidth + startX - 20, invoiceRect.Y + 25)
 
