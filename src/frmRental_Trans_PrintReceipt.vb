@@ -241,8 +241,8 @@ Public Class frmRental_Trans_PrintReceipt
             Dim rentedDte As Date
             Dim fontDefault, FontTitle, FontBold, FontText As Font
             'Get Label Setting Info
-            Dim landvEnrollData As New clsConfigSettingClass
-            landvEnrollData.DocumentName = Application.StartupPath & "\Video_Junky_LabelSettings.config"
+            Dim labelSettings As New clsConfigSettingClass
+            labelSettings.DocumentName = Application.StartupPath & "\Video_Junky_LabelSettings.config"
             fontDefault = New Font("Trebuchet MS", 16, FontStyle.Bold)
             FontBold = New Font("Trebuchet MS", 8, FontStyle.Bold)
             FontTitle = New Font("Trebuchet MS", 10, FontStyle.Bold)
@@ -333,9 +333,9 @@ Public Class frmRental_Trans_PrintReceipt
             Dim percent As String = IIf(CDbl(subTotal) = 0, 0, Math.Round((totalAmount - subTotal) / subTotal * 100, 0))
 
             'Set the tab
-            Dim rptWidth As Integer = landvEnrollData.MyGet("Rpt_Width")
-            Dim startX As Integer = landvEnrollData.MyGet("Rpt_StartX")
-            Dim startY As Integer = landvEnrollData.MyGet("Rpt_StartY")
+            Dim rptWidth As Integer = labelSettings.MyGet("Rpt_Width")
+            Dim startX As Integer = labelSettings.MyGet("Rpt_StartX")
+            Dim startY As Integer = labelSettings.MyGet("Rpt_StartY")
             Dim textLine As New Pen(Color.Black)
             Dim dashLine As New Pen(Color.LightGray, 1)
             dashLine.DashStyle = Drawing2D.DashStyle.Dash
@@ -438,10 +438,10 @@ Public Class frmRental_Trans_PrintReceipt
             e.Graphics.DrawLine(textLine, startX, totalRect.Y + 30, rptWidth + startX - 20, totalRect.Y + 30)
             ' MyGet returns text, which is converted to Boolean here. Text other than True/False
             ' throws and the Catch reports it.
-            If landvEnrollData.MyGet("Rpt_ApplyDisclaimer") Then
+            If labelSettings.MyGet("Rpt_ApplyDisclaimer") Then
                 'Disclaimer
                 Dim disclaimerRect As New RectangleF(startX + 20, totalRect.Y + 35, rptWidth - 40, 100)
-                e.Graphics.DrawString(landvEnrollData.MyGet("Rpt_Disclaimer"), FontText, Brushes.DarkGray, disclaimerRect, rentalFormat)
+                e.Graphics.DrawString(labelSettings.MyGet("Rpt_Disclaimer"), FontText, Brushes.DarkGray, disclaimerRect, rentalFormat)
                 e.Graphics.DrawLine(textLine, startX, totalRect.Y + 90, rptWidth + startX - 20, totalRect.Y + 90)
                 'Date Footer
                 Dim printedRect As New RectangleF(startX + 20, taxRect.Y + 120, 150, 20)
