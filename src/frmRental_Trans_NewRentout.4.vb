@@ -257,7 +257,7 @@ Partial Public Class frmRental_Trans_NewRentout
             & vbNewLine & "Possible Cause: The rental status of the rental item or transaction was changed outside of Video Junky." _
             & vbNewLine & vbNewLine & "Video Junky will now attempt to correct this.", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
-            Dim Ststus As String = "IN"
+            Dim Status As String = "IN"
             Qry = "SELECT VJ_RENTAL_ITEMS.ITEM_REF, VJ_RENTAL_TRANS_ITEMS.RENTL_STATUS " & _
             " FROM VJ_RENTAL_TRANS_ITEMS INNER JOIN VJ_RENTAL_ITEMS ON VJ_RENTAL_TRANS_ITEMS.ITEM_ID = VJ_RENTAL_ITEMS.ITEM_ID " & _
             " WHERE (VJ_RENTAL_ITEMS.ITEM_REF = ? ) AND (VJ_RENTAL_TRANS_ITEMS.RENTL_STATUS = 'OUT')"
@@ -270,12 +270,12 @@ Partial Public Class frmRental_Trans_NewRentout
             ' The transaction table decides the status: any OUT transaction row marks the item
             ' OUT, otherwise IN.
             If dtset.Tables(0).Rows.Count > 0 Then
-                Ststus = "OUT"
+                Status = "OUT"
             Else
-                Ststus = "IN"
+                Status = "IN"
             End If
 
-            Qry = "UPDATE VJ_RENTAL_ITEMS SET ITEM_RENTL_STATUS = '" & Ststus & "' WHERE ITEM_REF = ? "
+            Qry = "UPDATE VJ_RENTAL_ITEMS SET ITEM_RENTL_STATUS = '" & Status & "' WHERE ITEM_REF = ? "
             Dim cmnd1 As New OleDbCommand(Qry, VJDBConn)
             cmnd1.Parameters.AddWithValue("?", TagNo)
             Dim i As Short = cmnd1.ExecuteNonQuery()
