@@ -199,7 +199,7 @@ Public Class ToolsTests
         Through(SubMain.MainForm, "mnuHelp_About", Sub(about) Assert.StartsWith("Version ", CType(about, frmAbout).lblVersion.Text))
     End Sub
 
-    ''' <summary>Issue 8: each form of the program is made and shown without a resource error.</summary>
+    ''' <summary>Each form of the program is made and shown without a resource error.</summary>
     <Fact>
     Public Sub EveryFormOpensWithItsResources()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
