@@ -42,7 +42,6 @@ Module SubMain
     Public RptRevenue As Boolean
     Public RptTrans As Boolean
     Public RptReserve As Boolean
-    Public RtpCust As Boolean
     Public RptRentals As Boolean
 
     'Configuration Database Connection 
