@@ -1,4 +1,0 @@
-Partial Public Class frmUsers_CreateUser
-    Inherits System.Windows.Forms.Form
-
-End Class
