@@ -892,18 +892,16 @@ Public Class frmBarcodePrinter
                                 sfBCAlign.Alignment = StringAlignment.Far
                         End Select
 
-                        Dim recStore As New RectangleF(lblStartX, lblStartY + TitleSpace, lblWidthF, lblHeightF)
-                        Dim rectTitle As New RectangleF(lblStartX, lblStartY + TagSpace, lblWidthF, lblHeightF)
+                        Dim recTitle As New RectangleF(lblStartX, lblStartY + TitleSpace, lblWidthF, lblHeightF)
+                        Dim recTag As New RectangleF(lblStartX, lblStartY + TagSpace, lblWidthF, lblHeightF)
                         Dim recBarcode As New RectangleF(lblStartX, lblStartY + BCSpace, lblWidthF, lblHeightF)
                         Dim recShop As New RectangleF(lblStartX, lblStartY + ShopSpace, lblWidthF, lblHeightF)
                         Dim recAddress As New RectangleF(lblStartX, lblStartY + AddressSpace, lblWidthF, lblHeightF)
                         Dim recCtctPsn As New RectangleF(lblStartX, lblStartY + CtctPsnSpace, lblWidthF, lblHeightF)
                         Dim recCtctTel As New RectangleF(lblStartX, lblStartY + CtctTelSpace, lblWidthF, lblHeightF)
 
-                        ' recStore carries the item title (SubItems(2)) and rectTitle carries the
-                        ' reference (SubItems(1)).
-                        e.Graphics.DrawString(Me.lstviewRentals.Items(CurrItem - 1).SubItems(2).Text, TextFont, Brushes.Black, recStore, sfTextAlign)
-                        e.Graphics.DrawString(Me.lstviewRentals.Items(CurrItem - 1).SubItems(1).Text, TextFont, Brushes.Black, rectTitle, sfTextAlign)
+                        e.Graphics.DrawString(Me.lstviewRentals.Items(CurrItem - 1).SubItems(2).Text, TextFont, Brushes.Black, recTitle, sfTextAlign)
+                        e.Graphics.DrawString(Me.lstviewRentals.Items(CurrItem - 1).SubItems(1).Text, TextFont, Brushes.Black, recTag, sfTextAlign)
 
                         ' The asterisks frame the reference as start/stop characters for a Code 39
                         ' barcode font set in fmt2_BCFont.
