@@ -277,7 +277,7 @@ Public Class frmProdSales_NewTrans
             Dim ScalarReturn As Object
             Dim Quantity As Double
             Dim currRemainingStock As Object
-            Dim SaleItemId As Double
+            Dim NewIncome As Double
             Dim SQLTransact As OleDbTransaction
 
             'Start Processing the Transaction
@@ -354,13 +354,10 @@ Public Class frmProdSales_NewTrans
                             NoRowsAff = NoRowsAff + CShort(SQLCommand2.ExecuteNonQuery)
                             'Only execute the following code if the item has any rental
                             If CDbl(.Items(Count).SubItems(7).Text) <> 0 Then
-                                ' SaleItemId here holds the new income, which is the stored
-                                ' TOTAL_INCOME plus this line total. For example, 40.00 + 12.50
-                                ' gives 52.50.
-                                SaleItemId = CDbl(TotalIncome(.Items(Count).SubItems(7).Text, SQLTransact)) + CDbl(.Items(Count).SubItems(6).Text)
+                                NewIncome = CDbl(TotalIncome(.Items(Count).SubItems(7).Text, SQLTransact)) + CDbl(.Items(Count).SubItems(6).Text)
                                 SQL = "UPDATE VJ_RENTAL_ITEMS SET  TOTAL_INCOME = ?  WHERE (ITEM_ID = ? )"
                                 SQLCommand4 = New OleDbCommand(SQL, VJDBConn)
-                                SQLCommand4.Parameters.AddWithValue("@TOTAL_INCOME", SaleItemId)
+                                SQLCommand4.Parameters.AddWithValue("@TOTAL_INCOME", NewIncome)
                                 SQLCommand4.Parameters.AddWithValue("@ITEM_ID", CInt(.Items(Count).SubItems(7).Text))
                                 SQLCommand4.Transaction = SQLTransact
                                 NoRowsAff = NoRowsAff + CShort(SQLCommand4.ExecuteNonQuery)
