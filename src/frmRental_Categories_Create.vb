@@ -100,9 +100,7 @@ Partial Public Class frmRental_Categories_Create
 
         objOleDbCommand = New OleDb.OleDbCommand("SELECT COUNT(PLAN_ID) FROM VJ_CONTRACT_PLANS", VJDBConn)
         ' COUNT returns 0 on an empty table, so this never reads a null.
-        Dim cNumCourses As Integer = CInt(objOleDbCommand.ExecuteScalar())
-
-        Return cNumCourses
+        Return CInt(objOleDbCommand.ExecuteScalar())
     End Function
     Private Sub Save()
 
