@@ -383,7 +383,6 @@ Public Class frmImport_RentalItems_Format2
 
         Dim cmdReader As OleDb.OleDbCommand
         Dim MyComm As OleDb.OleDbCommand
-        Dim echo As Short
         Dim intMaxRenId As Integer
 
         Try
@@ -453,7 +452,7 @@ Public Class frmImport_RentalItems_Format2
                                     cmdReader.Parameters.AddWithValue("@LAST_UPD_DTE", FormatDateTime(Now()))
                                     cmdReader.Parameters.AddWithValue("@LAST_UPD_PSN", If(CurrUser, ""))
                                     cmdReader.Transaction = trans
-                                    echo = cmdReader.ExecuteNonQuery()
+                                    cmdReader.ExecuteNonQuery()
 
                                     '/// get the rental id for the rental audit table
                                     MyComm = New OleDb.OleDbCommand("SELECT @@IDENTITY", VJDBConn)
