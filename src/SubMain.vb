@@ -491,10 +491,8 @@ Module SubMain
     Public Sub BallonError(ByVal HeaderString As String, ByVal Message As String, ByRef Control As Object)
 
         ' Needs MainForm to exist, with at least one image in ImageList1.
-        Dim img As Bitmap = MainForm.ImageList1.Images.Item(0)
-        Dim imgx As Bitmap = img
         ' Made once: nothing frees the icon handle GetHicon returns.
-        Static ico As Icon = Icon.FromHandle(imgx.GetHicon)
+        Static ico As Icon = Icon.FromHandle(CType(MainForm.ImageList1.Images.Item(0), Bitmap).GetHicon)
 
         ' Each call replaces the previous balloon held in the module field.
         BalloonHelp = New NETXP.Controls.BalloonHelp()
