@@ -226,19 +226,6 @@ Public Class frmRental_Trans_VoidRentalTrans
     End Sub
 
     ''' <summary>
-    ''' This sums the line cost of checked rows only. It returns 0 when none are checked.
-    ''' </summary>
-    Private Function TotalVoidAmount() As Double
-        Dim d As Double
-        For c As Integer = 0 To Me.lstviewRentals.CheckedItems.Count - 1
-            ' The line cost is stored as formatted currency text, so this parse relies on the same
-            ' regional settings FormatCurrency used when the list was loaded.
-            d = d + CType(Me.lstviewRentals.CheckedItems(c).SubItems(5).Text, Double)
-        Next
-        TotalVoidAmount = d
-    End Function
-
-    ''' <summary>
     ''' Every list row gets its line cost removed from the item's income and its status set to IN.
     ''' </summary>
     Private Sub UpdateRentalItems()
