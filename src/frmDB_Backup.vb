@@ -100,13 +100,7 @@ Public Class frmDB_Backup
             ' list stays empty.
             Dim diFile As New System.IO.DirectoryInfo(tbxBacktoFolder.Text)
             Dim files() As IO.FileInfo = diFile.GetFiles(strGrep)
-            Dim keys(files.Length - 1) As DateTime
-            Dim k As Integer
-            For k = 0 To files.Length - 1
-                keys(k) = files(k).CreationTime
-            Next
-            Array.Sort(keys, files)
-            Array.Reverse(files)
+            Array.Sort(files, Function(a, b) b.CreationTime.CompareTo(a.CreationTime))
             For Each file As IO.FileInfo In files
                 ' Add the item to listview
                 lstviewLastBackups.Items.Add(file.CreationTime.ToUniversalTime)
