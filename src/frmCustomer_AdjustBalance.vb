@@ -103,11 +103,11 @@ Public Class frmCustomer_AdjustBalance
     ''' held in m_Bitmap and shown in the picture box.
     ''' </summary>
     Private Sub LoadUnlockedPhoto(ByVal file_name As String)
-        ' Keep the old m_Bitmap (if any) so it can be disposed once it is no longer displayed.
-        Dim old_bitmap As Bitmap = m_Bitmap
-
         ' Load the image from the file.
         Dim bm_temp As New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(file_name)))
+
+        ' Dispose of the old m_Bitmap (if any) to free resources.
+        If Not (m_Bitmap Is Nothing) Then m_Bitmap.Dispose()
 
         ' Make a new bitmap at the same resolution.
         m_Bitmap = New Bitmap(bm_temp.Width, bm_temp.Height)
@@ -124,9 +124,6 @@ Public Class frmCustomer_AdjustBalance
 
         ' Display the result.
         picCustPhoto.Image = m_Bitmap
-
-        ' Dispose of the old m_Bitmap (if any) to free resources.
-        If Not (old_bitmap Is Nothing) Then old_bitmap.Dispose()
 
     End Sub
 
