@@ -176,7 +176,7 @@ Public Class frmSecurity_SelectUser
             If tbxPassWord.Text <> Me.lstviewUsers.SelectedItems.Item(0).SubItems(2).Text Then
                 picStop.Visible = True
                 Check = False
-                Me.NotificationWindow1.Notify("Video Junky: Incorrect Password " + Password + vbNewLine + _
+                Me.NotificationWindow1.Notify("Video Junky: Incorrect Password" + vbNewLine + _
                                               "Please re-enter your password.")
                 SubMain.BallonError("Video Junky", "Your Password is Incorrect, Please re-enter your password.", tbxPassWord)
             Else

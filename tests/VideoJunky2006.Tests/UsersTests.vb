@@ -141,6 +141,10 @@ Public Class UsersTests
         window = Steps.LogIn("Pat", "oldpw")
         Harness.Run(Sub()
                         Assert.True(window.picStop.Visible)
+                        Dim notes = From f In Application.OpenForms.Cast(Of Form)() From p In f.Controls.OfType(Of VbPowerPack.BlendPanel)()
+                                    From l In p.Controls.OfType(Of Label)() Select l.Text
+                        Assert.Contains(notes, Function(t) t.StartsWith("Video Junky: Incorrect Password"))
+                        Assert.DoesNotContain(notes, Function(t) t.Contains("oldpw")) ' the typed password is not shown
                         window.Dispose()
                     End Sub)
         Steps.LogIn("Pat", "newpw")
