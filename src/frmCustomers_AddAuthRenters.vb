@@ -105,6 +105,7 @@ Public Class frmCustomers_AddAuthRenters
             cmbPG.Enabled = False
             cmdAddNew.Enabled = True
             cmdSave.Enabled = False
+            cmdSave2.Enabled = False
             cmdCapturePhoto.Enabled = False
             cmdBrowse.Enabled = False
         Catch EX As Exception

@@ -180,6 +180,23 @@ Public Class CustomersTests
     End Sub
 
     <Fact>
+    Public Sub AuthorisedRenterIsSavedOnce()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Harness.Run(Sub()
+                        Dim form As frmCustomers_Add = AddCustomer("CuRenterOnce")
+                        Harness.Click(form, "cmdAddRenters")
+                        Dim renters As frmCustomers_AddAuthRenters = Harness.OpenForm(Of frmCustomers_AddAuthRenters)()
+                        renters.tbxName.Text = "Kid"
+                        renters.tbxSurname.Text = "CuRenterOnce"
+                        Harness.Click(renters, "cmdSave")
+                        Harness.Click(renters, "cmdSave2")
+                        Assert.Equal(1D, Num("SELECT COUNT(*) FROM VJ_AUTH_RENTERS WHERE CUST_REF = ?", Ref("CuRenterOnce")))
+                        renters.Close()
+                        form.Close()
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ClosingTheCameraWithoutADeviceBringsBackTheCustomer()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
