@@ -316,6 +316,7 @@ Partial Class frmCustomers_AddAuthRenters
         '
         'cmdSave2
         '
+        Me.cmdSave2.Enabled = False
         Me.cmdSave2.Location = New System.Drawing.Point(96, 448)
         Me.cmdSave2.Name = "cmdSave2"
         Me.cmdSave2.TabIndex = 8

@@ -303,7 +303,7 @@ Public Class frmCustomers_AddAuthRenters
             cmbPG.Enabled = True
             cmbPG.Text = ""
             cmdAddNew.Enabled = False
-            cmdSave.Enabled = True
+            cmdSave.Enabled = False
             cmdCapturePhoto.Enabled = False
             cmdBrowse.Enabled = False
             ' Resets the picture for the next renter. lblPhotoPath was cleared above, so an

@@ -180,14 +180,18 @@ Public Class CustomersTests
     End Sub
 
     <Fact>
-    Public Sub AuthorisedRenterIsSavedOnce()
+    Public Sub AuthorisedRenterIsSavedOnceAndNeverWithoutAName()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
                         Dim form As frmCustomers_Add = AddCustomer("CuRenterOnce")
                         Harness.Click(form, "cmdAddRenters")
                         Dim renters As frmCustomers_AddAuthRenters = Harness.OpenForm(Of frmCustomers_AddAuthRenters)()
+                        Harness.Click(renters, "cmdSave2")
                         renters.tbxName.Text = "Kid"
                         renters.tbxSurname.Text = "CuRenterOnce"
+                        Harness.Click(renters, "cmdSave")
+                        Harness.Click(renters, "cmdSave2")
+                        Harness.Click(renters, "cmdAddNew")
                         Harness.Click(renters, "cmdSave")
                         Harness.Click(renters, "cmdSave2")
                         Assert.Equal(1D, Num("SELECT COUNT(*) FROM VJ_AUTH_RENTERS WHERE CUST_REF = ?", Ref("CuRenterOnce")))
