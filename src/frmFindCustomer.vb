@@ -389,7 +389,7 @@ Public Class frmFindCustomer
         Try
             If lstviewCustomers.SelectedItems.Count = 0 Then
                 BallonError("", "Please select a customer", lstviewCustomers)
-                Exit Try
+                Exit Sub
             End If
 
             ' The caller must set TransType before the user confirms. A value matching no Case
@@ -400,7 +400,7 @@ Public Class frmFindCustomer
                     Try
                         If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                             MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Try
+                            Exit Sub
                         End If
 
                         Dim Cont_Pay As New frmContractPayment
@@ -438,6 +438,7 @@ Public Class frmFindCustomer
                     ' is logged through AppErrors.
                     If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                         MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        Exit Sub
                     Else
                         Reserve_Add = New frmReservations_Add
                         With Reserve_Add
@@ -471,7 +472,7 @@ Public Class frmFindCustomer
                     Try
                         If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                             MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Try
+                            Exit Sub
                         End If
 
                         NewRentalTrans = New frmRental_Trans_NewRentout
@@ -542,7 +543,7 @@ Public Class frmFindCustomer
                             If .lblContractCust.Text = "YES" Then
                                 MessageBox.Show("This customer is a contract customer. This function does not apply for contract customers.", "Video Junky: Fine Payment", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 .Dispose()
-                                Exit Try
+                                Exit Sub
                             End If
 
                             .LoadFines(.CustRef)
@@ -627,7 +628,7 @@ Public Class frmFindCustomer
                     Try
                         If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                             MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Try
+                            Exit Sub
                         End If
 
                         Wishlist_Add = New frmCustomers_Wishlist_Add
@@ -660,7 +661,7 @@ Public Class frmFindCustomer
                     Try
                         If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                             MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Try
+                            Exit Sub
                         End If
 
                         Dim fWishlist As New frmCustomers_Wishlist_EditView
@@ -698,7 +699,7 @@ Public Class frmFindCustomer
                     Try
                         If lstviewCustomers.SelectedItems(0).SubItems(6).Text = "In-Active" Then
                             MessageBox.Show("This account is In-Active. You cannot process this transaction", "Video Junky", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                            Exit Try
+                            Exit Sub
                         End If
 
                         Dim FPReg As New frmFP_RegisterFingerprints
@@ -733,8 +734,8 @@ Public Class frmFindCustomer
             ' The inner exception text is logged when present, otherwise the exception source.
             AppErrors(e.Message, If(e.InnerException IsNot Nothing, e.InnerException.ToString, e.Source), "Customer Selected", Me.Name.ToString)
         End Try
-        ' Close runs after every path through the Try, including the no-selection balloon and the
-        ' In-Active messages. The window closes once OK is reached.
+        ' The no-selection balloon, the In-Active messages and the contract-customer refusal leave
+        ' OK early, so the window stays open for another pick. Every other path closes it here.
         Me.Close()
 
     End Sub

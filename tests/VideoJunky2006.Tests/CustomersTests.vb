@@ -157,6 +157,32 @@ Public Class CustomersTests
     End Sub
 
     <Fact>
+    Public Sub FindCustomerStaysOpenWhenOKIsRefused()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Harness.Run(Sub()
+                        AddCustomer("CuRefused").Close()
+                        Sql("UPDATE VJ_CUSTOMERS SET ACC_STATUS = FALSE, CONTRCT_CUST = TRUE WHERE CUST_SURNAME = 'CuRefused'")
+                        For Each menu As String In {"mnuCust_NewContPayment", "mnuCust_PayFines"}
+                            Harness.Click(SubMain.MainForm, menu)
+                            Dim search As frmFindCustomer = Harness.OpenForm(Of frmFindCustomer)()
+                            Harness.Click(search, "cmdOK")
+                            Assert.Equal("Please select a customer", Balloon())
+                            Assert.False(search.IsDisposed, menu & ": no selection")
+                            search.cmbSearchBy.Text = "Surname"
+                            search.cmbSearchType.Text = "Equals"
+                            search.tbxSearchValue.Text = "CuRefused"
+                            Harness.Click(search, "cmdSearch")
+                            search.lstviewCustomers.Items(0).Selected = True
+                            Harness.Dialogs.Clear()
+                            Harness.Click(search, "cmdOK")
+                            Assert.Single(Harness.Dialogs)
+                            Assert.False(search.IsDisposed, menu & ": " & Harness.Dialogs(0))
+                            search.Close()
+                        Next
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AuthorisedRenterAddedFromTheNewCustomerShowsOnBothForms()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Run(Sub()
