@@ -313,6 +313,7 @@ Partial Public Class frmRental_Trans_NewRentout
         End Try
     End Sub
 
+    Private FinesRow As Integer
     Private Sub printDoc_ViewFines_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles printDoc_ViewFines.PrintPage
         Dim ReportTitleFont As New Font("Harbor Script", 36, FontStyle.Regular)
         Dim ReportDescriptionFont As New Font("Trebuchet MS", 8, FontStyle.Bold)
@@ -389,7 +390,8 @@ Partial Public Class frmRental_Trans_NewRentout
             ' Rows start at y 180, just under the 140 to 170 header band, and each row takes 20
             ' units. For example, the 10th row is drawn at 360.
             Dim y As Integer = 180
-            For i = 0 To ds.Tables(0).Rows.Count - 1
+            For i = FinesRow To ds.Tables(0).Rows.Count - 1
+                If y >= 400 Then Exit For
                 e.Graphics.DrawImage(imgList_Icons.Images(0), 30, y)
                 e.Graphics.DrawString(ds.Tables(0).Rows(i)("ITEM_TYPE"), BodyFont, Brushes.Black, 50, y)
                 e.Graphics.DrawString(ds.Tables(0).Rows(i)("ITEM_REF"), BodyFont, Brushes.Black, 110, y)
@@ -404,9 +406,16 @@ Partial Public Class frmRental_Trans_NewRentout
                 e.Graphics.DrawString(FormatCurrency(ds.Tables(0).Rows(i)("FINE_AMNT"), 2, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault), BodyFont, Brushes.Black, 740, y)
                 y += 20 ' linesspace
             Next
-            ' y ends at 180 + 20 × rows, so 11 rows end at exactly 400 and finish the job, while
-            ' 12 rows end at 420 and request another page.
-            If y > 400 Then e.HasMorePages = True Else e.HasMorePages = False
+            FinesRow = i
+
+            ' A page holds 11 rows (180 + 20 × 11 = 400); the next page goes on from FinesRow,
+            ' which goes back to 0 after the last page.
+            If FinesRow < ds.Tables(0).Rows.Count Then
+                e.HasMorePages = True
+            Else
+                e.HasMorePages = False
+                FinesRow = 0
+            End If
         End If
     End Sub
 

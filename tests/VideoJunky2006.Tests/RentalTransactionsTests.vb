@@ -504,6 +504,29 @@ Public Class RentalTransactionsTests
     End Sub
 
     <Fact>
+    Public Sub PrintedFinesGoOnFromTheRowReached()
+        Dim cust As Integer = NewCustomer("RentPrintFines", withPhoto:=True)
+        Dim item As Integer = NewCopy("Rent Print Fines", "RTPF1", NewCategory("RT Print Fines"))
+        For n As Integer = 1 To 12
+            Sql("INSERT INTO VJ_RENTAL_TRANS_FINES (CUST_REF, ITEM_ID, FINE_AMNT, REASON, PAID) VALUES (?, ?, 10, 'Late', 0)", cust, item)
+        Next
+        Harness.Dialogs.Clear()
+        Dim form As frmRental_Trans_NewRentout = OpenRental("RentPrintFines")
+        Dim pages As Integer = 0
+        Harness.Run(Sub()
+                        AddHandler form.printDoc_ViewFines.PrintPage, Sub(s, e)
+                                                                          pages += 1
+                                                                          e.HasMorePages = e.HasMorePages AndAlso pages < 5 ' a list that never ends stops here
+                                                                      End Sub
+                        form.printDoc_ViewFines.Print()
+                        form.printDoc_ViewFines.Print() ' printed again, it starts from the first row
+                        form.Dispose()
+                    End Sub)
+        AssertNoErrors()
+        Assert.Equal(4, pages)
+    End Sub
+
+    <Fact>
     Public Sub SwapTagMovesTheReservationToAnotherCopy()
         Dim cust As Integer = NewCustomer("RentChangeTag")
         Dim cat As Integer = NewCategory("RT Change Tag")
