@@ -82,20 +82,24 @@ Partial Public Class frmRental_Trans_NewRentout
                                     ' The count must equal NO_OF_ITEMS exactly. Renting more or
                                     ' fewer items of the category gets no offer.
                                     If MessageBox.Show("Promotion: Rent " & NoOfItems & " from category " & Category1 & " for " & RentalDays & " day(s) at a total price of " & FormatCurrency(totalprice, 2) & "." & vbCrLf & vbCrLf & "The Customer is renting " & NoOfItems & " from category " & Category1 & "." & vbCrLf & "A rental promotion has been configured for today." & vbCrLf & vbCrLf & "Would you like to apply this special?", "Video Junky: Promotions", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
-                                        ' The bundle total is spread over every line in the list,
-                                        ' not only the matching category, then divided by the
-                                        ' rental days to give a daily price. For example, 30.00
-                                        ' over 3 lines for 2 days gives 5.00 per line per day.
+                                        ' The bundle total is spread over the unused lines of the
+                                        ' matching category only, then divided by the rental days
+                                        ' to give a daily price. For example, 30.00 over 3 lines
+                                        ' for 2 days gives 5.00 per line per day.
                                         For NoItemCount = 0 To lstviewRentals.Items.Count - 1
-                                            'Distributing the price
-                                            lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / lstviewRentals.Items.Count / RentalDays, 2), 2)
-                                            ' Column 9 keeps the promotional daily price as the
-                                            ' base that the customer type discount works from.
-                                            lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
-                                            ' Clearing the category marks the line as used, so
-                                            ' later promotion rows and the cross-category checks
-                                            ' skip it.
-                                            lstviewRentals.Items(NoItemCount).SubItems(8).Text = ""
+                                            If Not lstviewRentals.Items(NoItemCount).SubItems(8).Text = "" Then
+                                                If CDbl(lstviewRentals.Items(NoItemCount).SubItems(8).Text) = Category1 Then
+                                                    'Distributing the price
+                                                    lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / NoOfItems / RentalDays, 2), 2)
+                                                    ' Column 9 keeps the promotional daily price as the
+                                                    ' base that the customer type discount works from.
+                                                    lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
+                                                    ' Clearing the category marks the line as used, so
+                                                    ' later promotion rows and the cross-category checks
+                                                    ' skip it.
+                                                    lstviewRentals.Items(NoItemCount).SubItems(8).Text = ""
+                                                End If
+                                            End If
                                         Next
                                     End If
                                 End If

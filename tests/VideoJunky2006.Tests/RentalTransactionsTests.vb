@@ -202,7 +202,8 @@ Public Class RentalTransactionsTests
             Dim carts = {New With {.Cust = "RentPromo1", .Type = "RentTest", .Copies = {p, p}, .Total = 30D},
                          New With {.Cust = "RentPromo2", .Type = "RentTest", .Copies = {c1, c2}, .Total = 20D},
                          New With {.Cust = "RentPromo3", .Type = "RentTest", .Copies = {h1, h2}, .Total = 30D},
-                         New With {.Cust = "RentPromo4", .Type = "RentPromoType", .Copies = {plain}, .Total = 18D}}
+                         New With {.Cust = "RentPromo4", .Type = "RentPromoType", .Copies = {plain}, .Total = 18D},
+                         New With {.Cust = "RentPromo5", .Type = "RentTest", .Copies = {plain, p, p}, .Total = 50D}}
             For Each cart In carts
                 NewCustomer(cart.Cust, custType:=cart.Type)
                 Dim form As frmRental_Trans_NewRentout = OpenRental(cart.Cust)
