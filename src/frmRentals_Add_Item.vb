@@ -47,7 +47,7 @@ Public Class frmRentals_Add_Item
     'Save Rental
     '**************************************************
     Private Sub cmdSave2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave2.Click
-        If tbxActor.Focus = True Then
+        If tbxActor.Focused = True Then
             If tbxActor.Text = "" Then Exit Sub
             lstViewActors.Items.Add(tbxActor.Text)
             tbxActor.Text = ""

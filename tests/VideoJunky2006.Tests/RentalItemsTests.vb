@@ -57,6 +57,31 @@ Public Class RentalItemsTests
     End Sub
 
     <Fact>
+    Public Sub SecondSaveButtonSavesUnlessTheActorBoxHasFocus()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Harness.Dialogs.Clear()
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
+                        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
+                        form.tbxTitle.Text = "Save Two Title"
+                        form.cmbType.SelectedIndex = 0
+                        form.tbxCostPrice.Text = "8"
+                        form.tbxTagNo.Text = "SAVE2A"
+                        Harness.Click(form, "cmdAdd")
+                        form.tbxActor.Text = "Typed Actor"
+                        form.tbxActor.Focus()
+                        Harness.Click(form, "cmdSave2")
+                        Assert.Equal("Typed Actor", form.lstViewActors.Items(0).Text)
+                        form.tbxTitle.Focus()
+                        Harness.Click(form, "cmdSave2")
+                        Assert.False(form.cmdSave.Enabled)
+                        form.Dispose()
+                    End Sub)
+        Assert.Empty(Harness.Dialogs)
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'SAVE2A' AND TITLE = 'Save Two Title'")))
+    End Sub
+
+    <Fact>
     Public Sub ViewEditChangesTheTitleItsActorsAndCopies()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Dim rentlId As Integer = NewTitle("Edit Title 1", "ED1")
