@@ -89,7 +89,7 @@ Public Class frmRentals_Edit_Rental
     Private Sub cmdSave2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave2.Click
 
         WaitCursor()
-        If tbxActor.Focus() = True Then
+        If tbxActor.Focused = True Then
             If tbxActor.Text <> "" Then
                 lstViewActors.Items.Add(tbxActor.Text)
                 tbxActor.Text = ""

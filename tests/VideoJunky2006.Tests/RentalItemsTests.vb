@@ -76,9 +76,24 @@ Public Class RentalItemsTests
                         Harness.Click(form, "cmdSave2")
                         Assert.False(form.cmdSave.Enabled)
                         form.Dispose()
+                        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
+                        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
+                        find.tbxSearchValue.Text = "Save Two Title"
+                        Harness.Click(find, "cmdSearch")
+                        find.lstviewRentalItems.Items(0).Selected = True
+                        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
+                        find.Dispose()
+                        Dim edit As frmRentals_Edit_Rental = Harness.OpenForm(Of frmRentals_Edit_Rental)()
+                        Harness.Click(edit, "cmdEdit")
+                        edit.tbxDirector.Text = "Saved Twice"
+                        edit.tbxTitle.Focus()
+                        Harness.Click(edit, "cmdSave2")
+                        Assert.False(edit.cmdSave.Enabled)
+                        edit.Dispose()
                     End Sub)
         Assert.Empty(Harness.Dialogs)
         Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'SAVE2A' AND TITLE = 'Save Two Title'")))
+        Assert.Equal("Saved Twice", Sql("SELECT DIRECTOR FROM VJ_RENTAL_ITEM_HEADER WHERE TITLE = 'Save Two Title'"))
     End Sub
 
     <Fact>
