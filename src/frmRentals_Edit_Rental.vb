@@ -15,10 +15,10 @@ Public Class frmRentals_Edit_Rental
     ''' </summary>
     Public Rentl_ID As String
     ''' <summary>
-    ''' Holds the last numeric value taken on Enter of either the cost box or the income box. Both
-    ''' Leave handlers restore from this one field.
+    ''' Holds the last numeric value taken on Enter of the cost box (tempval) and of the income box
+    ''' (tempIncome). Each box's Leave handler restores from its own field.
     ''' </summary>
-    Dim tempval As Double
+    Dim tempval, tempIncome As Double
 
     Public Sub New()
         MyBase.New()
@@ -921,9 +921,7 @@ Public Class frmRentals_Edit_Rental
 
         Try
             If tbxTotalIncome.Text = "" Or IsNumeric(tbxTotalIncome.Text) = False Then
-                ' Restores from the same tempval the cost box uses, so this gets whichever box
-                ' last stored a number.
-                tbxTotalIncome.Text = CStr(tempval)
+                tbxTotalIncome.Text = CStr(tempIncome)
             End If
         Catch ex As Exception
             AppErrors(ex.Message, ex.Source.ToString(), "Validating Total Income", Me.Name.ToString)
@@ -938,7 +936,7 @@ Public Class frmRentals_Edit_Rental
 
         Try
             If IsNumeric(tbxTotalIncome.Text) = True Then
-                tempval = CDbl(tbxTotalIncome.Text)
+                tempIncome = CDbl(tbxTotalIncome.Text)
                 tbxTotalIncome.Text = ""
             End If
         Catch ex As Exception

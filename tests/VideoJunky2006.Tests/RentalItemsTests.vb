@@ -149,6 +149,36 @@ Public Class RentalItemsTests
     End Sub
 
     <Fact>
+    Public Sub LeavingTheEmptyIncomeBoxDoesNotFillItWithTheCost()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim rentlId As Integer = NewTitle("Income Title", "INC0")
+        Harness.Dialogs.Clear()
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
+                        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
+                        find.tbxSearchValue.Text = "Income Title"
+                        Harness.Click(find, "cmdSearch")
+                        find.lstviewRentalItems.Items(0).Selected = True
+                        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
+                        find.Dispose()
+                        Dim form As frmRentals_Edit_Rental = Harness.OpenForm(Of frmRentals_Edit_Rental)()
+                        Harness.Click(form, "cmdEdit")
+                        form.cmbType.Text = "DVD"
+                        form.tbxCostPrice.Text = "7"
+                        SalesSteps.Raise(form.tbxCostPrice, "Enter", EventArgs.Empty) ' back into the cost box
+                        form.tbxCostPrice.Text = "7"
+                        SalesSteps.Raise(form.tbxCostPrice, "Leave", EventArgs.Empty)
+                        SalesSteps.Raise(form.tbxTotalIncome, "Enter", EventArgs.Empty) ' tabbing through the empty income box
+                        SalesSteps.Raise(form.tbxTotalIncome, "Leave", EventArgs.Empty)
+                        form.tbxTagNo.Text = "INC1"
+                        Harness.Click(form, "cmdAdd")
+                        form.Dispose()
+                    End Sub)
+        Assert.Empty(Harness.Dialogs)
+        Assert.Equal(0.0, CDbl(Sql("SELECT TOTAL_INCOME FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'INC1' AND ITEM_COST = 7 AND RENTL_ID = ?", rentlId)))
+    End Sub
+
+    <Fact>
     Public Sub TagNumbersInUseAreRefused()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         NewTitle("Taken Title", "TAKEN1", "TAKEN2")
