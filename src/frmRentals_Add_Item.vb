@@ -430,8 +430,9 @@ Public Class frmRentals_Add_Item
                 ' error is reported here and is not passed to the outer handler.
                 OleDbTransaction.Rollback()
                 AppErrors("Unable to process database transaction: " & ex.Message, ex.Source.ToString, "Saving New Rental", Me.Name.ToString)
+                Exit Sub
             End Try
-            ' Locks the form once the save block has finished. Another title is entered through
+            ' Locks the form once the save has been committed. Another title is entered through
             ' cmdnew or mnuNew, which open a fresh form.
             tbxTitle.Enabled = False
             cmbItemCategory.Enabled = False

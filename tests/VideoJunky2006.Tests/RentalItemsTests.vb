@@ -97,6 +97,32 @@ Public Class RentalItemsTests
     End Sub
 
     <Fact>
+    Public Sub AFailedSaveLeavesTheNewTitleOpenToSaveAgain()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim db As Common.DbConnection = CType(SubMain.VJDBConn.GetType.GetField("Db", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(SubMain.VJDBConn), Common.DbConnection)
+        Sql(db, "CREATE TRIGGER REFUSE_ACTOR BEFORE INSERT ON VJ_RENTAL_ITEM_ACTORS WHEN NEW.ACTORS_NAME = 'Refused Actor' BEGIN SELECT RAISE(ABORT, 'disk full'); END")
+        Harness.Dialogs.Clear()
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
+                        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
+                        form.tbxTitle.Text = "Retry Title"
+                        form.cmbType.SelectedIndex = 0
+                        form.tbxCostPrice.Text = "6"
+                        form.tbxTagNo.Text = "RETRY1"
+                        Harness.Click(form, "cmdAdd")
+                        form.tbxActor.Text = "Refused Actor"
+                        Harness.Click(form, "cmdAddActor")
+                        Harness.Click(form, "cmdSave")
+                        Sql(db, "DROP TRIGGER REFUSE_ACTOR")
+                        Harness.Click(form, "cmdSave")
+                        form.Dispose()
+                    End Sub)
+        Assert.Contains("disk full", Assert.Single(Harness.Dialogs))
+        Assert.Equal("Refused Actor", Sql("SELECT ACTORS_NAME FROM VJ_RENTAL_ITEM_ACTORS WHERE RENTL_ID = (SELECT RENTL_ID FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'RETRY1')"))
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM VJ_RENTAL_ITEM_HEADER WHERE TITLE = 'Retry Title'")))
+    End Sub
+
+    <Fact>
     Public Sub ViewEditChangesTheTitleItsActorsAndCopies()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Dim rentlId As Integer = NewTitle("Edit Title 1", "ED1")
