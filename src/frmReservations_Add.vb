@@ -113,6 +113,7 @@ Public Class frmReservations_Add
 
     Private Sub Save()
         WaitCursor()
+        Dim trnSQL As OleDbTransaction = Nothing
         Try
             Dim x As Integer
             Dim cmdTrans As OleDbCommand
@@ -130,9 +131,11 @@ Public Class frmReservations_Add
 
             ' ExecuteNonQuery does not open the connection, so VJDBConn must already be open.
             cmdTrans.Connection = VJDBConn
+            ' One INSERT per row, all in one transaction, so an exception part way rolls back the
+            ' rows already inserted and leaves Save enabled for a retry.
+            trnSQL = VJDBConn.BeginTransaction()
+            cmdTrans.Transaction = trnSQL
 
-            ' One INSERT per row with no transaction, so an exception part way jumps to the
-            ' handler with earlier rows already saved and the lockdown below skipped.
             For x = 0 To (lstviewReservations.Items.Count - 1)
 
                 ' Only the exact text "YES" counts as tagged; any other value saves as not tagged.
@@ -159,6 +162,8 @@ Public Class frmReservations_Add
                 intrec = cmdTrans.ExecuteNonQuery()
 
             Next
+            trnSQL.Commit()
+            trnSQL = Nothing
 
             'Set Save to false
             Me.cmdSave.Enabled = False
@@ -173,6 +178,7 @@ Public Class frmReservations_Add
             Me.cmdnew.Enabled = True
 
         Catch myexception As Exception
+            If trnSQL IsNot Nothing Then trnSQL.Rollback()
             'Displays an error message if an exception occurs.
             AppErrors(myexception.Message, myexception.Source.ToString, "Saving Reservations", Me.Name.ToString)
         End Try

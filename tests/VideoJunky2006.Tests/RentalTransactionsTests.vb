@@ -444,6 +444,28 @@ Public Class RentalTransactionsTests
         AssertNoErrors()
     End Sub
 
+    <Fact>
+    Public Sub NewReservationWithABadRowSavesNothingAndARetrySavesEachRowOnce()
+        Dim cust As Integer = NewCustomer("RentReserveFail")
+        NewCopy("Rent Reserve Fail", "RRF1", NewCategory("RT Reserve Fail"))
+        Harness.Dialogs.Clear()
+        Dim form As frmReservations_Add = Reserve("RentReserveFail", "Rent Reserve Fail", Today.AddDays(3))
+        Dim bad As ListViewItem = Nothing
+        Harness.Run(Sub()
+                        bad = CType(form.lstviewReservations.Items(0).Clone(), ListViewItem)
+                        bad.SubItems(4).Text = "not a date"
+                        form.lstviewReservations.Items.Add(bad)
+                        Harness.Click(form, "cmdSave")
+                    End Sub)
+        Assert.Contains(Harness.Dialogs, Function(d) d.StartsWith("Error: Saving Reservations"))
+        Assert.Equal(0D, Num("SELECT COUNT(*) FROM VJ_RESERVATIONS WHERE CUST_REF = ?", cust))
+        Harness.Run(Sub()
+                        bad.SubItems(4).Text = form.lstviewReservations.Items(0).SubItems(4).Text
+                        Harness.Click(form, "cmdSave")
+                    End Sub)
+        Assert.Equal(2D, Num("SELECT COUNT(*) FROM VJ_RESERVATIONS WHERE CUST_REF = ?", cust))
+    End Sub
+
     ''' <summary>Transactions > View/Edit Reservations, filtered to the day; returns the form.</summary>
     Private Shared Function ManageReservations(ByVal day As Date) As frmReservations_Edit
         Dim form As frmReservations_Edit = Nothing
