@@ -241,6 +241,10 @@ Partial Public Class frmReservations_Edit
                 Call SubMain.BallonError("", "Please add items to Delete", Me.lstviewReservations)
                 Exit Sub
             End If
+            ' The rows are kept before the box is shown: when it closes the form is activated
+            ' again and Activated reloads the list, which drops the selection.
+            Dim Selected(Me.lstviewReservations.SelectedItems.Count - 1) As ListViewItem
+            Me.lstviewReservations.SelectedItems.CopyTo(Selected, 0)
 
             Dim DelMsg As DialogResult = MessageBox.Show("Are you sure you want to delete these items?", "Deleting Reservations", System.Windows.Forms.MessageBoxButtons.YesNo, System.Windows.Forms.MessageBoxIcon.Question)
             ' Any answer other than Yes leaves the reservations untouched.
@@ -250,9 +254,8 @@ Partial Public Class frmReservations_Edit
             Dim NoEffected As Short
             ' The delete command is given the shared connection before each batch of deletes.
             Me.OleDbDA_DeleteCommand.DeleteCommand.Connection = SubMain.VJDBConn
-            ' The list is not changed inside this loop, so SelectedItems stays stable; the reload
-            ' comes only after every delete has run.
-            For Index = 0 To Me.lstviewReservations.SelectedItems.Count - 1
+            ' The loop reads the rows kept above; the reload comes only after every delete has run.
+            For Index = 0 To Selected.Length - 1
 
                 ' The delete statement binds by position in the order ITEM_ID, CUST_REF,
                 ' RESERVE_DTE, so the sub-items read below must stay 6, 7 and 3 in that order.
@@ -260,11 +263,11 @@ Partial Public Class frmReservations_Edit
                 Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(1).OleDbType = OleDbType.VarWChar
                 Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(2).OleDbType = OleDbType.VarWChar
 
-                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(0).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(6).Text
-                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(1).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(7).Text
+                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(0).Value = Selected(Index).SubItems(6).Text
+                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(1).Value = Selected(Index).SubItems(7).Text
                 ' Item id, customer ref and reserve date together pick out the reservation row to
                 ' remove.
-                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(2).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(3).Text
+                Me.OleDbDA_DeleteCommand.DeleteCommand.Parameters(2).Value = Selected(Index).SubItems(3).Text
                 NoEffected = Me.OleDbDA_DeleteCommand.DeleteCommand.ExecuteNonQuery
             Next
             Me.LoadReserveList()
@@ -582,12 +585,16 @@ Partial Public Class frmReservations_Edit
                 Call SubMain.BallonError("Video Junky: Reservations", "Please select items to tag as ready.", Me.lstviewReservations)
                 Exit Sub
             End If
+            ' The rows are kept first: when a warning box below closes, the form is activated again
+            ' and Activated reloads the list, which drops the selection.
+            Dim Selected(Me.lstviewReservations.SelectedItems.Count - 1) As ListViewItem
+            Me.lstviewReservations.SelectedItems.CopyTo(Selected, 0)
 
-            For Index = 0 To Me.lstviewReservations.SelectedItems.Count - 1
+            For Index = 0 To Selected.Length - 1
                 ' An item still "OUT" is skipped with a message; the other selected items are
                 ' still tagged.
-                If Me.lstviewReservations.SelectedItems(Index).SubItems(8).Text = "OUT" Then
-                    MessageBox.Show("Cannot tag " & Me.lstviewReservations.SelectedItems(Index).SubItems(2).Text & " (" & Me.lstviewReservations.SelectedItems(Index).SubItems(1).Text & ") as ready because this rental has not been returned.", "Video Junky: Reservations", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If Selected(Index).SubItems(8).Text = "OUT" Then
+                    MessageBox.Show("Cannot tag " & Selected(Index).SubItems(2).Text & " (" & Selected(Index).SubItems(1).Text & ") as ready because this rental has not been returned.", "Video Junky: Reservations", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Else
                     ' Jet binds "?" markers by position, not by name, so Parameters(0) to (3) must
                     ' stay in the order TAGGED, reserve date, item id, customer ref as written in
@@ -598,9 +605,9 @@ Partial Public Class frmReservations_Edit
                     ' The reserve date is taken from the list's display text, so it is sent as a
                     ' string in the "dd MMMM yyyy" form the loaders wrote.
                     Me.OleDbUpdateCommand1.Parameters(1).OleDbType = OleDbType.VarWChar
-                    Me.OleDbUpdateCommand1.Parameters(1).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(3).Text
-                    Me.OleDbUpdateCommand1.Parameters(2).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(6).Text
-                    Me.OleDbUpdateCommand1.Parameters(3).Value = Me.lstviewReservations.SelectedItems(Index).SubItems(7).Text
+                    Me.OleDbUpdateCommand1.Parameters(1).Value = Selected(Index).SubItems(3).Text
+                    Me.OleDbUpdateCommand1.Parameters(2).Value = Selected(Index).SubItems(6).Text
+                    Me.OleDbUpdateCommand1.Parameters(3).Value = Selected(Index).SubItems(7).Text
                     NoEffected = Me.OleDbUpdateCommand1.ExecuteNonQuery
                 End If
             Next

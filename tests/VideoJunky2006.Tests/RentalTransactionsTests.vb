@@ -503,6 +503,42 @@ Public Class RentalTransactionsTests
     End Sub
 
     <Fact>
+    Public Sub DeleteAndTagActOnTheRowsSelectedBeforeTheirMessageBoxes()
+        Dim cust As Integer = NewCustomer("RentManageBoxes")
+        Dim cat As Integer = NewCategory("RT Manage Boxes")
+        Dim day As Date = Today.AddDays(15)
+        For Each tag As String In {"RMB1", "RMB2", "RMB3"}
+            Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage Boxes", tag, cat), cust, day)
+        Next
+        Rent(cust, CInt(Sql("SELECT ITEM_ID FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'RMB1'")), 1)
+        Harness.Dialogs.Clear()
+        Dim form As frmReservations_Edit = ManageReservations(day)
+        ' As on Windows, the form is activated again when each message box closes.
+        Harness.OnDialog = Function(d)
+                               If d.GetType.Name = "MessageBoxForm" Then form.GetType.GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form, {EventArgs.Empty})
+                               Return False
+                           End Function
+        Try
+            Harness.Run(Sub()
+                            For Each item As ListViewItem In form.lstviewReservations.Items ' RMB1 (out) is refused with a box first
+                                item.Selected = True
+                            Next
+                            Harness.Click(form, "cmdTag")
+                        End Sub)
+            Assert.Equal(2D, Num("SELECT COUNT(*) FROM VJ_RESERVATIONS WHERE CUST_REF = ? AND TAGGED", cust))
+            Harness.Run(Sub()
+                            Row(form.lstviewReservations, 1, "RMB2").Selected = True
+                            Row(form.lstviewReservations, 1, "RMB3").Selected = True
+                            Harness.Click(form, "cmdDeleteItem")
+                        End Sub)
+        Finally
+            Harness.OnDialog = Nothing
+        End Try
+        AssertNoErrors()
+        Assert.Equal(1D, Num("SELECT COUNT(*) FROM VJ_RESERVATIONS WHERE CUST_REF = ?", cust))
+    End Sub
+
+    <Fact>
     Public Sub PrintedReservationListGoesOnFromTheRowReached()
         Dim cust As Integer = NewCustomer("RentPrintList")
         Dim cat As Integer = NewCategory("RT Print List")
