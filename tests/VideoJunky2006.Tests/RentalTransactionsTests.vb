@@ -539,6 +539,24 @@ Public Class RentalTransactionsTests
     End Sub
 
     <Fact>
+    Public Sub TagAndUnTagKeepTheListOfAllReservations()
+        Dim cust As Integer = NewCustomer("RentManageAll")
+        Dim cat As Integer = NewCategory("RT Manage All")
+        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage All", "RMAL1", cat), cust, Today.AddDays(17))
+        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage All", "RMAL2", cat), cust, Today.AddDays(18))
+        Harness.Dialogs.Clear()
+        Dim form As frmReservations_Edit = ManageReservations(Today.AddDays(17))
+        Harness.Run(Sub()
+                        Harness.Click(form, "cmbLoadAll")
+                        Row(form.lstviewReservations, 1, "RMAL1").Selected = True
+                        Harness.Click(form, "cmdTag")
+                        Assert.Equal("YES", Row(form.lstviewReservations, 1, "RMAL1").SubItems(9).Text)
+                        Assert.Equal("NO", Row(form.lstviewReservations, 1, "RMAL2").SubItems(9).Text)
+                    End Sub)
+        AssertNoErrors()
+    End Sub
+
+    <Fact>
     Public Sub PrintedReservationListGoesOnFromTheRowReached()
         Dim cust As Integer = NewCustomer("RentPrintList")
         Dim cat As Integer = NewCategory("RT Print List")
