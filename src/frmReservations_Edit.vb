@@ -642,7 +642,7 @@ Partial Public Class frmReservations_Edit
                 NoEffected = Me.OleDbUpdateCommand1.ExecuteNonQuery
 
             Next
-            Call Me.LoadByDate(Format(Me.dtpFilterDate.Value, "dd MMMM yyyy"))
+            Call Me.LoadReserveList()
         Catch ex As Exception
             SubMain.AppErrors(ex.Message, ex.Source.ToString, "Un-Tagging Reservations", Me.Name.ToString)
         End Try

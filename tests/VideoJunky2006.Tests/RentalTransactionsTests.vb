@@ -552,6 +552,10 @@ Public Class RentalTransactionsTests
                         Harness.Click(form, "cmdTag")
                         Assert.Equal("YES", Row(form.lstviewReservations, 1, "RMAL1").SubItems(9).Text)
                         Assert.Equal("NO", Row(form.lstviewReservations, 1, "RMAL2").SubItems(9).Text)
+                        Row(form.lstviewReservations, 1, "RMAL1").Selected = True
+                        Harness.Click(form, "cmdUnTag")
+                        Assert.Equal("NO", Row(form.lstviewReservations, 1, "RMAL1").SubItems(9).Text)
+                        Assert.Equal("NO", Row(form.lstviewReservations, 1, "RMAL2").SubItems(9).Text)
                     End Sub)
         AssertNoErrors()
     End Sub
