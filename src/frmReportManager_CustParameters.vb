@@ -139,10 +139,9 @@ Public Class frmReportManager_CustParameters
             OleDbDA.SelectCommand.Parameters(0).OleDbType = OleDb.OleDbType.VarWChar
             OleDbDA.SelectCommand.Parameters(1).OleDbType = OleDb.OleDbType.VarWChar
 
-            ' Turning the picker value into text and back drops its time of day. Reading the text
-            ' back into a Date relies on the current culture putting the day before the month.
-            start_date = Format(dtpFromDate.Value, "dd/MM/yyyy")
-            end_date = Format(dtpToDate.Value, "dd/MM/yyyy")
+            ' Only the date part of each picker value is used, so its time of day is dropped.
+            start_date = dtpFromDate.Value.Date
+            end_date = dtpToDate.Value.Date
 
             OleDbDA.SelectCommand.Parameters(0).Value = start_date
             ' The upper bound is the day after the chosen To date, so anything stamped during the
@@ -219,8 +218,8 @@ Public Class frmReportManager_CustParameters
             OleDbDA.SelectCommand.Parameters(0).OleDbType = OleDb.OleDbType.VarWChar
             OleDbDA.SelectCommand.Parameters(1).OleDbType = OleDb.OleDbType.VarWChar
 
-            Dim start_date As Date = Format(dtpFromDate.Value, "dd/MM/yyyy")
-            Dim end_date As Date = Format(dtpToDate.Value, "dd/MM/yyyy")
+            Dim start_date As Date = dtpFromDate.Value.Date
+            Dim end_date As Date = dtpToDate.Value.Date
 
             OleDbDA.SelectCommand.Parameters(0).Value = start_date
             OleDbDA.SelectCommand.Parameters(1).Value = DateAdd(DateInterval.Day, 1, end_date)

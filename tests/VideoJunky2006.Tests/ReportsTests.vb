@@ -66,7 +66,7 @@ Public Class ReportsTests
     End Function
 
     ''' <summary>Picks the customer in the Find Customer window the report opens and runs the report for all dates or a period.</summary>
-    Private Shared Sub ForCustomer(ByVal surname As String, ByVal fromDate As Date?)
+    Private Shared Sub ForCustomer(ByVal surname As String, ByVal fromDate As Date?, Optional ByVal toDate As Date? = Nothing)
         Dim find As frmFindCustomer = Harness.OpenForm(Of frmFindCustomer)()
         find.tbxSearchValue.Text = surname
         Harness.Click(find, "cmdSearch")
@@ -76,6 +76,7 @@ Public Class ReportsTests
         options.rdoLoadAll.Checked = Not fromDate.HasValue
         options.rdoSpecPeriod.Checked = fromDate.HasValue
         If fromDate.HasValue Then options.dtpFromDate.Value = fromDate.Value
+        If toDate.HasValue Then options.dtpToDate.Value = toDate.Value
         Harness.Click(options, "cmdRunReport")
     End Sub
 
@@ -175,6 +176,28 @@ Public Class ReportsTests
         Assert.Contains(Report("cmdCusReports", "All Fines By Customer", Sub() ForCustomer("Fined1", Nothing)), Function(row) row.Contains("|Late return|"))
         Assert.Contains(Report("cmdCusReports", "Items Rented By Customer", Sub() ForCustomer("Fined1", Today.AddDays(-10))), Function(row) row.StartsWith("Report Fined|"))
         Assert.Contains(Report("cmdCusReports", "Items Rented By Customer", Sub() ForCustomer("Fined1", Nothing)), Function(row) row.StartsWith("Report Fined|"))
+        Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
+    End Sub
+
+    <Fact>
+    Public Sub PerCustomerPeriodReportsReadTheDatesUnderAMonthFirstCulture()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        StoreInfo()
+        Dim cust As Integer = NewCustomer("Fined2")
+        Dim item As Integer = NewCopy("Report Fined US", "RPF2")
+        Dim day As New Date(2003, 5, 15)
+        NewRental(cust, item, day, day.AddDays(1))
+        Sql("INSERT INTO VJ_RENTAL_TRANS_FINES (CUST_REF, RENTL_TRANS_ID, ITEM_ID, FINE_AMNT, REASON, LAST_UPD_DTE) VALUES (?, (SELECT max(RENTL_TRANS_ID) FROM VJ_RENTAL_TRANS_HEADER WHERE CUST_REF = ?), ?, 9, 'Late in May', ?)", cust, cust, item, day)
+        ' The steps run under the culture of the thread that hands them to the program's thread.
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Harness.Dialogs.Clear()
+        Try
+            Assert.Contains(Report("cmdCusReports", "All Fines By Customer", Sub() ForCustomer("Fined2", day.AddDays(-1), day)), Function(row) row.Contains("|Late in May|"))
+            Assert.Contains(Report("cmdCusReports", "Items Rented By Customer", Sub() ForCustomer("Fined2", day.AddDays(-1), day)), Function(row) row.StartsWith("Report Fined US|"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Assert.DoesNotContain(Harness.Dialogs, Function(d) d.StartsWith("Error:"))
     End Sub
 
