@@ -98,8 +98,8 @@ Partial Public Class frmMain
             Dim FP_Settings As New clsConfigSettingClass
             FP_Settings.DocumentName = Application.StartupPath & "\Video_Junky_FingerprintSettings.config"
             With FP_Settings
-                ' If this setting cannot be converted to a Boolean, the exception is swallowed and
-                ' neither customer dialog opens.
+                ' If this setting cannot be converted to a Boolean, neither customer dialog opens
+                ' and the Catch below reports the error.
                 If CBool(.MyGet("UseFPIdentification")) = True Then
                     ' The flag is set only after the dialog is shown. While it stays True, every
                     ' later click only shows the error message and no second dialog opens.
@@ -128,7 +128,7 @@ Partial Public Class frmMain
                 End If
             End With
         Catch ex As Exception
-
+            AppErrors(ex.Message, ex.Source, "New Rental", Me.Name.ToString)
         End Try
     End Sub
 

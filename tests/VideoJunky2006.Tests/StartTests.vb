@@ -50,4 +50,18 @@ Public Class StartTests
                         Assert.Contains("Error: Openning Connections: Not a valid password.", Harness.Dialogs)
                     End Sub)
     End Sub
+
+    <Fact>
+    Public Sub NewRentalButtonReportsAnUnreadableFingerprintSetting()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Dim config As New clsConfigSettingClass With {.DocumentName = IO.Path.Combine(Application.StartupPath, "Video_Junky_FingerprintSettings.config")}
+        Harness.Dialogs.Clear()
+        config.MyPut("UseFPIdentification", "")
+        Try
+            Harness.Run(Sub() Harness.Click(SubMain.MainForm, "cmdbarNewRentalTrans"))
+        Finally
+            config.MyPut("UseFPIdentification", "False")
+        End Try
+        Assert.Contains(Harness.Dialogs, Function(d) d.StartsWith("Error: New Rental:"))
+    End Sub
 End Class
