@@ -462,11 +462,14 @@ Public Class frmSMS_Generator
                 Me.tbxAddGenSMS_Msg.Focus()
             Else
                 ' CustRef 0 marks a number not tied to a customer account. "None" stands in for
-                ' the photo path.
+                ' the photo path. The fields are cleared only when a row was added.
+                Dim Rows As Integer = Me.lstView_Customers.Items.Count
                 AddSMSPacket(True, 0, Me.tbxRecipientName.Text, Me.tbxAddGenSMS_CellNo.Text, Me.tbxAddGenSMS_Msg.Text, "None")
-                Me.tbxRecipientName.Text = ""
-                Me.tbxAddGenSMS_CellNo.Text = ""
-                Me.tbxAddGenSMS_Msg.Text = ""
+                If Me.lstView_Customers.Items.Count > Rows Then
+                    Me.tbxRecipientName.Text = ""
+                    Me.tbxAddGenSMS_CellNo.Text = ""
+                    Me.tbxAddGenSMS_Msg.Text = ""
+                End If
                 Me.tbxAddGenSMS_CellNo.Focus()
             End If
         Catch ex As Exception : AppErrors(ex.Message, ex.Source.ToString, "Adding Customer From Search engine", Me.Name.ToString)

@@ -141,6 +141,28 @@ Public Class SmsTests
     End Sub
 
     <Fact>
+    Public Sub GeneralSmsWithAnInvalidNumberKeepsWhatWasTyped()
+        Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
+        Harness.Dialogs.Clear()
+        Harness.Run(Sub()
+                        Harness.Click(SubMain.MainForm, "mnuTools_SendSMSs")
+                        Dim gen As frmSMS_Generator = Harness.OpenForm(Of frmSMS_Generator)()
+                        gen.tbxAddGenSMS_CellNo.Text = "821110041"
+                        gen.tbxRecipientName.Text = "Walk-in"
+                        gen.tbxAddGenSMS_Msg.Text = "Your film is in"
+                        Harness.Click(gen, "cmdAddSMS")
+                        Assert.Equal(0, gen.lstView_Customers.Items.Count)
+                        Assert.Equal({"821110041", "Walk-in", "Your film is in"}, {gen.tbxAddGenSMS_CellNo.Text, gen.tbxRecipientName.Text, gen.tbxAddGenSMS_Msg.Text})
+                        gen.tbxAddGenSMS_CellNo.Text = "+27821110041"
+                        Harness.Click(gen, "cmdAddSMS")
+                        Assert.Equal("+27821110041", gen.lstView_Customers.Items(0).SubItems(2).Text)
+                        Assert.Equal({"", "", ""}, {gen.tbxAddGenSMS_CellNo.Text, gen.tbxRecipientName.Text, gen.tbxAddGenSMS_Msg.Text})
+                        gen.Close()
+                    End Sub)
+        Assert.StartsWith("The Cell Number of the customer you are trying to add is invalid.", Harness.Dialogs.Single())
+    End Sub
+
+    <Fact>
     Public Sub StopEndsTheBatchBeforeTheNextMessage()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Modem(True)
