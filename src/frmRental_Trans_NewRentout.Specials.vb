@@ -87,18 +87,16 @@ Partial Public Class frmRental_Trans_NewRentout
                                         ' to give a daily price. For example, 30.00 over 3 lines
                                         ' for 2 days gives 5.00 per line per day.
                                         For NoItemCount = 0 To lstviewRentals.Items.Count - 1
-                                            If Not lstviewRentals.Items(NoItemCount).SubItems(8).Text = "" Then
-                                                If CDbl(lstviewRentals.Items(NoItemCount).SubItems(8).Text) = Category1 Then
-                                                    'Distributing the price
-                                                    lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / NoOfItems / RentalDays, 2), 2)
-                                                    ' Column 9 keeps the promotional daily price as the
-                                                    ' base that the customer type discount works from.
-                                                    lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
-                                                    ' Clearing the category marks the line as used, so
-                                                    ' later promotion rows and the cross-category checks
-                                                    ' skip it.
-                                                    lstviewRentals.Items(NoItemCount).SubItems(8).Text = ""
-                                                End If
+                                            If lstviewRentals.Items(NoItemCount).SubItems(8).Text <> "" AndAlso CDbl(lstviewRentals.Items(NoItemCount).SubItems(8).Text) = Category1 Then
+                                                'Distributing the price
+                                                lstviewRentals.Items(NoItemCount).SubItems(3).Text = FormatCurrency(System.Math.Round(totalprice / NoOfItems / RentalDays, 2), 2)
+                                                ' Column 9 keeps the promotional daily price as the
+                                                ' base that the customer type discount works from.
+                                                lstviewRentals.Items(NoItemCount).SubItems(9).Text = lstviewRentals.Items(NoItemCount).SubItems(3).Text
+                                                ' Clearing the category marks the line as used, so
+                                                ' later promotion rows and the cross-category checks
+                                                ' skip it.
+                                                lstviewRentals.Items(NoItemCount).SubItems(8).Text = ""
                                             End If
                                         Next
                                     End If
