@@ -21,6 +21,32 @@ Public Class RentalItemsTests
         Return cover
     End Function
 
+    ''' <summary>Rental Items > New Rental Item with the title, the first type, the cost and a copy per tag added; call inside Harness.Run.</summary>
+    Private Shared Function NewItemForm(ByVal title As String, ByVal cost As String, ByVal ParamArray tags() As String) As frmRentals_Add_Item
+        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
+        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
+        form.tbxTitle.Text = title
+        form.cmbType.SelectedIndex = 0
+        form.tbxCostPrice.Text = cost
+        For Each tag As String In tags
+            form.tbxTagNo.Text = tag
+            Harness.Click(form, "cmdAdd")
+        Next
+        Return form
+    End Function
+
+    ''' <summary>Rental Items > View/Edit, the title searched for and its row opened; call inside Harness.Run.</summary>
+    Private Shared Function OpenEditRental(ByVal title As String) As frmRentals_Edit_Rental
+        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
+        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
+        find.tbxSearchValue.Text = title
+        Harness.Click(find, "cmdSearch")
+        find.lstviewRentalItems.Items(0).Selected = True
+        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
+        find.Dispose()
+        Return Harness.OpenForm(Of frmRentals_Edit_Rental)()
+    End Function
+
     <Fact>
     Public Sub NewRentalItemSavesTitleCopiesActorsCoverAndTrailer()
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
@@ -28,15 +54,7 @@ Public Class RentalItemsTests
         IO.File.WriteAllText(trailer, "")
         Harness.Dialogs.Clear()
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
-                        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
-                        form.tbxTitle.Text = "Add Title 1"
-                        form.cmbType.SelectedIndex = 0
-                        form.tbxCostPrice.Text = "12"
-                        For Each tag As String In {"ADD1", "ADD2"}
-                            form.tbxTagNo.Text = tag
-                            Harness.Click(form, "cmdAdd")
-                        Next
+                        Dim form As frmRentals_Add_Item = NewItemForm("Add Title 1", "12", "ADD1", "ADD2")
                         form.tbxActor.Text = "Actor One"
                         Harness.Click(form, "cmdAddActor")
                         Harness.AnswerFileDialog(form.OpenFileDialog1, cover)
@@ -61,13 +79,7 @@ Public Class RentalItemsTests
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         Harness.Dialogs.Clear()
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
-                        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
-                        form.tbxTitle.Text = "Save Two Title"
-                        form.cmbType.SelectedIndex = 0
-                        form.tbxCostPrice.Text = "8"
-                        form.tbxTagNo.Text = "SAVE2A"
-                        Harness.Click(form, "cmdAdd")
+                        Dim form As frmRentals_Add_Item = NewItemForm("Save Two Title", "8", "SAVE2A")
                         form.tbxActor.Text = "Typed Actor"
                         form.tbxActor.Focus()
                         Harness.Click(form, "cmdSave2")
@@ -76,14 +88,7 @@ Public Class RentalItemsTests
                         Harness.Click(form, "cmdSave2")
                         Assert.False(form.cmdSave.Enabled)
                         form.Dispose()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
-                        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
-                        find.tbxSearchValue.Text = "Save Two Title"
-                        Harness.Click(find, "cmdSearch")
-                        find.lstviewRentalItems.Items(0).Selected = True
-                        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
-                        find.Dispose()
-                        Dim edit As frmRentals_Edit_Rental = Harness.OpenForm(Of frmRentals_Edit_Rental)()
+                        Dim edit As frmRentals_Edit_Rental = OpenEditRental("Save Two Title")
                         Harness.Click(edit, "cmdEdit")
                         edit.tbxDirector.Text = "Saved Twice"
                         edit.tbxTitle.Focus()
@@ -103,13 +108,7 @@ Public Class RentalItemsTests
         Sql(db, "CREATE TRIGGER REFUSE_ACTOR BEFORE INSERT ON VJ_RENTAL_ITEM_ACTORS WHEN NEW.ACTORS_NAME = 'Refused Actor' BEGIN SELECT RAISE(ABORT, 'disk full'); END")
         Harness.Dialogs.Clear()
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
-                        Dim form As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
-                        form.tbxTitle.Text = "Retry Title"
-                        form.cmbType.SelectedIndex = 0
-                        form.tbxCostPrice.Text = "6"
-                        form.tbxTagNo.Text = "RETRY1"
-                        Harness.Click(form, "cmdAdd")
+                        Dim form As frmRentals_Add_Item = NewItemForm("Retry Title", "6", "RETRY1")
                         form.tbxActor.Text = "Refused Actor"
                         Harness.Click(form, "cmdAddActor")
                         Harness.Click(form, "cmdSave")
@@ -130,14 +129,7 @@ Public Class RentalItemsTests
         Dim cover As String = NewCover("Edit Title 1")
         Harness.Dialogs.Clear()
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
-                        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
-                        find.tbxSearchValue.Text = "Edit Title 1"
-                        Harness.Click(find, "cmdSearch")
-                        find.lstviewRentalItems.Items(0).Selected = True
-                        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
-                        find.Dispose()
-                        Dim form As frmRentals_Edit_Rental = Harness.OpenForm(Of frmRentals_Edit_Rental)()
+                        Dim form As frmRentals_Edit_Rental = OpenEditRental("Edit Title 1")
                         Assert.Equal("Old Actor", form.lstViewActors.Items(0).Text)
                         Assert.Equal("ED1", form.lstviewRentalItems.Items(0).SubItems(4).Text)
                         Harness.Click(form, "cmdEdit")
@@ -180,14 +172,7 @@ Public Class RentalItemsTests
         Dim rentlId As Integer = NewTitle("Income Title", "INC0")
         Harness.Dialogs.Clear()
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_ViewEditRentalItems")
-                        Dim find As frmRentals_FindItem = Harness.OpenForm(Of frmRentals_FindItem)()
-                        find.tbxSearchValue.Text = "Income Title"
-                        Harness.Click(find, "cmdSearch")
-                        find.lstviewRentalItems.Items(0).Selected = True
-                        Harness.Click(find, "lstviewRentalItems", "DoubleClick")
-                        find.Dispose()
-                        Dim form As frmRentals_Edit_Rental = Harness.OpenForm(Of frmRentals_Edit_Rental)()
+                        Dim form As frmRentals_Edit_Rental = OpenEditRental("Income Title")
                         Harness.Click(form, "cmdEdit")
                         form.cmbType.Text = "DVD"
                         form.tbxCostPrice.Text = "7"
@@ -209,15 +194,7 @@ Public Class RentalItemsTests
         Steps.LogIn(Steps.SeededUser, Steps.SeededPassword)
         NewTitle("Taken Title", "TAKEN1", "TAKEN2")
         Harness.Run(Sub()
-                        Harness.Click(SubMain.MainForm, "mnuRentals_NewRentalItem")
-                        Dim add As frmRentals_Add_Item = Harness.OpenForm(Of frmRentals_Add_Item)()
-                        add.tbxTitle.Text = "Tag Check Title"
-                        add.cmbType.SelectedIndex = 0
-                        add.tbxCostPrice.Text = "5"
-                        For Each tag As String In {"TAKEN1", "FREE1", "FREE1"}
-                            add.tbxTagNo.Text = tag
-                            Harness.Click(add, "cmdAdd")
-                        Next
+                        Dim add As frmRentals_Add_Item = NewItemForm("Tag Check Title", "5", "TAKEN1", "FREE1", "FREE1")
                         Assert.Equal(1, add.lstviewRentalItems.Items.Count)
                         Assert.Equal("FREE1", add.tbxTagNo.Text)
                         add.Dispose()

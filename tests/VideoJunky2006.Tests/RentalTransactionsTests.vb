@@ -466,6 +466,24 @@ Public Class RentalTransactionsTests
         Assert.Equal(2D, Num("SELECT COUNT(*) FROM VJ_RESERVATIONS WHERE CUST_REF = ?", cust))
     End Sub
 
+    ''' <summary>An untagged reservation of the copy for the customer on the day.</summary>
+    Private Shared Sub NewReservation(ByVal itemId As Integer, ByVal custRef As Integer, ByVal day As Date)
+        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", itemId, custRef, day)
+    End Sub
+
+    ''' <summary>Runs print and counts the pages the document lays out; a list that never ends stops at the fifth page.</summary>
+    Private Shared Function PagesPrinted(ByVal doc As Printing.PrintDocument, ByVal print As Action) As Integer
+        Dim pages As Integer = 0
+        Dim count As Printing.PrintPageEventHandler = Sub(s, e)
+                                                          pages += 1
+                                                          e.HasMorePages = e.HasMorePages AndAlso pages < 5
+                                                      End Sub
+        AddHandler doc.PrintPage, count
+        print()
+        RemoveHandler doc.PrintPage, count
+        Return pages
+    End Function
+
     ''' <summary>Transactions > View/Edit Reservations, filtered to the day; returns the form.</summary>
     Private Shared Function ManageReservations(ByVal day As Date) As frmReservations_Edit
         Dim form As frmReservations_Edit = Nothing
@@ -483,7 +501,7 @@ Public Class RentalTransactionsTests
         Dim cust As Integer = NewCustomer("RentManage")
         Dim item As Integer = NewCopy("Rent Manage A", "RMA1", NewCategory("RT Manage"))
         Dim day As Date = Today.AddDays(9)
-        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", item, cust, day)
+        NewReservation(item, cust, day)
         Harness.Dialogs.Clear()
         Dim form As frmReservations_Edit = ManageReservations(day)
         Harness.Run(Sub()
@@ -508,7 +526,7 @@ Public Class RentalTransactionsTests
         Dim cat As Integer = NewCategory("RT Manage Boxes")
         Dim day As Date = Today.AddDays(15)
         For Each tag As String In {"RMB1", "RMB2", "RMB3"}
-            Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage Boxes", tag, cat), cust, day)
+            NewReservation(NewCopy("Rent Manage Boxes", tag, cat), cust, day)
         Next
         Rent(cust, CInt(Sql("SELECT ITEM_ID FROM VJ_RENTAL_ITEMS WHERE ITEM_REF = 'RMB1'")), 1)
         Harness.Dialogs.Clear()
@@ -542,8 +560,8 @@ Public Class RentalTransactionsTests
     Public Sub TagAndUnTagKeepTheListOfAllReservations()
         Dim cust As Integer = NewCustomer("RentManageAll")
         Dim cat As Integer = NewCategory("RT Manage All")
-        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage All", "RMAL1", cat), cust, Today.AddDays(17))
-        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Manage All", "RMAL2", cat), cust, Today.AddDays(18))
+        NewReservation(NewCopy("Rent Manage All", "RMAL1", cat), cust, Today.AddDays(17))
+        NewReservation(NewCopy("Rent Manage All", "RMAL2", cat), cust, Today.AddDays(18))
         Harness.Dialogs.Clear()
         Dim form As frmReservations_Edit = ManageReservations(Today.AddDays(17))
         Harness.Run(Sub()
@@ -566,22 +584,16 @@ Public Class RentalTransactionsTests
         Dim cat As Integer = NewCategory("RT Print List")
         Dim day As Date = Today.AddDays(13)
         For n As Integer = 1 To 12
-            Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", NewCopy("Rent Print List", "RPL" & n, cat), cust, day)
+            NewReservation(NewCopy("Rent Print List", "RPL" & n, cat), cust, day)
         Next
         Harness.Dialogs.Clear()
         Dim form As frmReservations_Edit = ManageReservations(day)
-        Dim pages As Integer = 0
         Harness.Run(Sub()
                         Assert.Equal(12, form.lstviewReservations.Items.Count)
-                        AddHandler form.PrintDoc_Reservations.PrintPage, Sub(s, e)
-                                                                            pages += 1
-                                                                            e.HasMorePages = e.HasMorePages AndAlso pages < 5 ' a list that never ends stops here
-                                                                        End Sub
-                        Harness.Click(form, "cmdPrint")
+                        Assert.Equal(2, PagesPrinted(form.PrintDoc_Reservations, Sub() Harness.Click(form, "cmdPrint")))
                         form.Dispose()
                     End Sub)
         AssertNoErrors()
-        Assert.Equal(2, pages)
     End Sub
 
     <Fact>
@@ -593,18 +605,12 @@ Public Class RentalTransactionsTests
         Next
         Harness.Dialogs.Clear()
         Dim form As frmRental_Trans_NewRentout = OpenRental("RentPrintFines")
-        Dim pages As Integer = 0
         Harness.Run(Sub()
-                        AddHandler form.printDoc_ViewFines.PrintPage, Sub(s, e)
-                                                                          pages += 1
-                                                                          e.HasMorePages = e.HasMorePages AndAlso pages < 5 ' a list that never ends stops here
-                                                                      End Sub
-                        form.printDoc_ViewFines.Print()
-                        form.printDoc_ViewFines.Print() ' printed again, it starts from the first row
+                        Assert.Equal(2, PagesPrinted(form.printDoc_ViewFines, AddressOf form.printDoc_ViewFines.Print))
+                        Assert.Equal(2, PagesPrinted(form.printDoc_ViewFines, AddressOf form.printDoc_ViewFines.Print)) ' printed again, it starts from the first row
                         form.Dispose()
                     End Sub)
         AssertNoErrors()
-        Assert.Equal(4, pages)
     End Sub
 
     <Fact>
@@ -613,7 +619,7 @@ Public Class RentalTransactionsTests
         Dim cat As Integer = NewCategory("RT Change Tag")
         Dim a As Integer = NewCopy("Rent Change Tag", "RCT1", cat), b As Integer = NewCopy("Rent Change Tag", "RCT2", cat)
         Dim day As Date = Today.AddDays(11)
-        Sql("INSERT INTO VJ_RESERVATIONS (ITEM_ID, CUST_REF, RESERVE_DTE, RESERVE_STATUS, TAGGED) VALUES (?, ?, ?, 'RESERVED', 0)", a, cust, day)
+        NewReservation(a, cust, day)
         Harness.Dialogs.Clear()
         Dim form As frmReservations_Edit = ManageReservations(day)
         Harness.Run(Sub() Row(form.lstviewReservations, 1, "RCT1").Selected = True)
